@@ -1,0 +1,851 @@
+using java.lang;
+using java.io;
+using java.util;
+using java.util.logging;
+using IKVM.Runtime;
+using org.jpos.iso;
+using com.bridator.iso;
+using com.bridator.obdarix.dto;
+using com.bridator.obdarix.util;
+
+namespace com.bridator.obdarix
+{
+    /// <summary>
+    /// Client for the transfer host. Every public operation builds one 0220 message, sends it on
+    /// the channel and parses the reply. Each one then disconnects the channel in its finally
+    /// block. None of them reconnects, so after the first call the channel stays disconnected.
+    /// </summary>
+    public class Giros : Object
+    {
+        /// <summary>
+        /// Takes a channel built elsewhere. It does not call connect; whoever creates the channel
+        /// decides its connection state. The static logger is not assigned here, so it holds
+        /// whatever the host/port constructor last set.
+        /// </summary>
+        public Giros(Channel channel)
+        {
+            this.channel = (Channel)null;
+            this.channel = channel;
+        }
+
+        /// <summary>
+        /// Opens its own channel and connects right away, so a failure to connect surfaces from the
+        /// constructor. It also assigns the static logger, which every instance shares.
+        /// </summary>
+        public Giros(string host, int port)
+        {
+            channel = (Channel)null;
+            // The logger is static, so this assignment replaces the one seen by all instances.
+            logger = LogSocketListener.getInstance();
+            channel = new Channel(host, port);
+            logger.log("" + (object)this.getClass() + " " + "Conectando ");
+            channel.connect();
+        }
+
+        /// <summary>
+        /// Lists the sending offices using processing code 660001. Returns null if the host replies
+        /// with anything other than "00", if there is no reply, or if a Java exception occurs.
+        /// Otherwise it returns one DTO per office entry.
+        /// </summary>
+        public virtual OficinaGiroDTO[] getOficinas()
+        {
+            OficinaGiroDTO[] oficinaGiroDtoArray = (OficinaGiroDTO[])null;
+            try
+            {
+                ISOMsg isoMsg1 = new ISOMsg();
+                isoMsg1.setMTI("0220");
+                ISOMsg isoMsg2 = isoMsg1;
+                ISOField isoField = new ISOField(3, "660001");
+                isoMsg2.set((ISOComponent)isoField);
+                ISOMsg isoMsg3 = isoMsg1;
+                isoField = new ISOField(7, ISODate.getDateTime(new Date()));
+                isoMsg3.set((ISOComponent)isoField);
+                ISOMsg msg = isoMsg1;
+                // Blocks until the host answers. A null reply is treated the same as a rejected
+                // request.
+                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                // In ISO 8583, response code "00" in field 39 means approved. Any other code
+                // leaves the result null.
+                if (responseMsg != null && responseMsg.getString(39).Equals("00"))
+                {
+                    // Field 63 holds entries separated by "|", and each entry is
+                    // "codigo;descripcion".
+                    string[] strArray = StringUtil.separar(responseMsg.getString(63), "|");
+                    logger.log(responseMsg.getString(63));
+                    // The last element that separar returns is not turned into a DTO. For example,
+                    // three elements produce an array of two offices.
+                    oficinaGiroDtoArray = new OficinaGiroDTO[strArray.Length - 1];
+                    for (int index = 0; index < strArray.Length - 1; ++index)
+                    {
+                        OficinaGiroDTO oficinaGiroDto = new OficinaGiroDTO();
+                        // Index 0 is the office code and index 1 the description. An entry without
+                        // ";" has no index 1.
+                        oficinaGiroDto.setCodigo(StringUtil.separar(strArray[index], ";")[0]);
+                        oficinaGiroDto.setDescripcion(StringUtil.separar(strArray[index], ";")[1]);
+                        oficinaGiroDtoArray[index] = oficinaGiroDto;
+                    }
+                }
+            }
+            catch (System.Exception ex)
+            {
+                // Only exceptions that map to java.lang.Exception are logged and swallowed, and
+                // the method then returns what it built so far. Anything else is rethrown.
+                Exception exception = ByteCodeHelper.MapException<Exception>(ex, ByteCodeHelper.MapFlags.None);
+                if (exception == null)
+                    throw;
+                exception.printStackTrace(logger.getPrintStream());
+            }
+            finally
+            {
+                // Runs whether the exchange succeeded, failed or threw. This is why each instance
+                // serves only one request.
+                if (this.channel != null)
+                {
+                    try
+                    {
+                        this.channel.disconnect();
+                    }
+                    catch (IOException ex)
+                    {
+                        IOException iOexception = ex;
+                        // A failure to disconnect is only logged, so it never hides the method's
+                        // result.
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                    }
+                }
+            }
+
+            return oficinaGiroDtoArray;
+        }
+
+        /// <summary>
+        /// Lists the destination offices reachable from codigoOficina using processing code 660002.
+        /// The office code travels trimmed in field 42. This request sends no field 7. The reply is
+        /// parsed exactly as in getOficinas.
+        /// </summary>
+        public virtual OficinaGiroDTO[] getOficinasDestino(string codigoOficina)
+        {
+            OficinaGiroDTO[] oficinaGiroDtoArray = (OficinaGiroDTO[])null;
+            try
+            {
+                ISOMsg isoMsg1 = new ISOMsg();
+                isoMsg1.setMTI("0220");
+                ISOMsg isoMsg2 = isoMsg1;
+                ISOField isoField = new ISOField(3, "660002");
+                isoMsg2.set((ISOComponent)isoField);
+                ISOMsg isoMsg3 = isoMsg1;
+                // A null codigoOficina throws here, before anything is sent.
+                isoField = new ISOField(42, codigoOficina.Trim());
+                isoMsg3.set((ISOComponent)isoField);
+                ISOMsg msg = isoMsg1;
+                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                if (responseMsg != null && responseMsg.getString(39).Equals("00"))
+                {
+                    string[] strArray = StringUtil.separar(responseMsg.getString(63), "|");
+                    logger.log(responseMsg.getString(63));
+                    oficinaGiroDtoArray = new OficinaGiroDTO[strArray.Length - 1];
+                    for (int index = 0; index < strArray.Length - 1; ++index)
+                    {
+                        OficinaGiroDTO oficinaGiroDto = new OficinaGiroDTO();
+                        oficinaGiroDto.setCodigo(StringUtil.separar(strArray[index], ";")[0]);
+                        oficinaGiroDto.setDescripcion(StringUtil.separar(strArray[index], ";")[1]);
+                        oficinaGiroDtoArray[index] = oficinaGiroDto;
+                    }
+                }
+            }
+            catch (System.Exception ex)
+            {
+                Exception exception = ByteCodeHelper.MapException<Exception>(ex, ByteCodeHelper.MapFlags.None);
+                if (exception == null)
+                    throw;
+                exception.printStackTrace(logger.getPrintStream());
+            }
+            finally
+            {
+                if (this.channel != null)
+                {
+                    try
+                    {
+                        this.channel.disconnect();
+                    }
+                    catch (IOException ex)
+                    {
+                        IOException iOexception = ex;
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                    }
+                }
+            }
+
+            return oficinaGiroDtoArray;
+        }
+
+        /// <summary>
+        /// Quotes a transfer using processing code 660003. All inputs are packed into field 63.
+        /// Returns null unless the reply is "00".
+        /// </summary>
+        public virtual CotizacionDTO cotizar(
+          string idOficinaRem,
+          string idOficinaDest,
+          int valor,
+          bool cargos)
+        {
+            // Holds the charges flag as 1 or 0 so it can go in the request string.
+            int num = cargos ? 1 : 0;
+            CotizacionDTO cotizacionDto = (CotizacionDTO)null;
+            try
+            {
+                ISOMsg isoMsg1 = new ISOMsg();
+                isoMsg1.setMTI("0220");
+                ISOMsg isoMsg2 = isoMsg1;
+                ISOField isoField = new ISOField(3, "660003");
+                isoMsg2.set((ISOComponent)isoField);
+                ISOMsg isoMsg3 = isoMsg1;
+                isoField = new ISOField(7, ISODate.getDateTime(new Date()));
+                isoMsg3.set((ISOComponent)isoField);
+                ISOMsg isoMsg4 = isoMsg1;
+                // Field 63 format is "rem:dest:valor:flag". For example, offices 001 and 002, a
+                // value of 50000 and charges set give "001:002:50000:1".
+                isoField = new ISOField(63, idOficinaRem + ":" + idOficinaDest + ":" + (object)valor + ":" + (num == 0 ? (object)"0" : (object)"1"));
+                isoMsg4.set((ISOComponent)isoField);
+                ISOMsg msg = isoMsg1;
+                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                if (responseMsg != null && responseMsg.getString(39).Equals("00"))
+                {
+                    // The reply has five "|"-separated numbers in the order valor giro, flete,
+                    // otros, otros1, total. A missing element or an unparseable number throws and
+                    // is swallowed by the catch, which yields null.
+                    string[] strArray = StringUtil.separar(responseMsg.getString(63), "|");
+                    cotizacionDto = new CotizacionDTO();
+                    cotizacionDto.setValorGiro(Double.parseDouble(strArray[0]));
+                    cotizacionDto.setValorFlete(Double.parseDouble(strArray[1]));
+                    cotizacionDto.setValorOtros(Double.parseDouble(strArray[2]));
+                    cotizacionDto.setValorOtros1(Double.parseDouble(strArray[3]));
+                    cotizacionDto.setValorTotal(Double.parseDouble(strArray[4]));
+                }
+            }
+            catch (System.Exception ex)
+            {
+                Exception exception = ByteCodeHelper.MapException<Exception>(ex, ByteCodeHelper.MapFlags.None);
+                if (exception == null)
+                    throw;
+                exception.printStackTrace(logger.getPrintStream());
+            }
+            finally
+            {
+                if (this.channel != null)
+                {
+                    try
+                    {
+                        this.channel.disconnect();
+                    }
+                    catch (IOException ex)
+                    {
+                        IOException iOexception = ex;
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                    }
+                }
+            }
+
+            return cotizacionDto;
+        }
+
+        /// <summary>
+        /// Creates a transfer using processing code 660004. Once a reply arrives a ResponseGiroDTO
+        /// always comes back, carrying the host's code in estado. Returns null only when there is
+        /// no reply or a Java exception occurs.
+        /// </summary>
+        public virtual ResponseGiroDTO crearGiro(
+          GiroDTO giroDTO,
+          UsuarioDTO usuarioDTO)
+        {
+            ResponseGiroDTO responseGiroDto = (ResponseGiroDTO)null;
+            try
+            {
+                ISOMsg isoMsg1 = new ISOMsg();
+                isoMsg1.setMTI("0220");
+                ISOMsg isoMsg2 = isoMsg1;
+                ISOField isoField1 = new ISOField(3, "660004");
+                isoMsg2.set((ISOComponent)isoField1);
+                // Amounts are sent in hundredths, padded with zeros to 12 digits. For example, a
+                // value of 1500 gives 150000, which is sent as "000000150000". The getter's result
+                // is cast to int before the multiplication. The product is an int, so it must stay
+                // within int range.
+                int num1 = (int)giroDTO.getValor() * 100;
+                ISOMsg isoMsg3 = isoMsg1;
+                ISOField isoField2 = new ISOField(4, ISOUtil.zeropad(Integer.toString(num1), 12));
+                isoMsg3.set((ISOComponent)isoField2);
+                // Flete goes in field 5 with the same cents and zero-padding rule as the value.
+                int num2 = (int)giroDTO.getFlete() * 100;
+                ISOMsg isoMsg4 = isoMsg1;
+                ISOField isoField3 = new ISOField(5, ISOUtil.zeropad(Integer.toString(num2), 12));
+                isoMsg4.set((ISOComponent)isoField3);
+                // Otros goes in field 6 with the same rule.
+                int num3 = (int)giroDTO.getOtros() * 100;
+                ISOMsg isoMsg5 = isoMsg1;
+                ISOField isoField4 = new ISOField(6, ISOUtil.zeropad(Integer.toString(num3), 12));
+                isoMsg5.set((ISOComponent)isoField4);
+                ISOMsg isoMsg6 = isoMsg1;
+                ISOField isoField5 = new ISOField(7, ISODate.getDateTime(new Date()));
+                isoMsg6.set((ISOComponent)isoField5);
+                ISOMsg isoMsg7 = isoMsg1;
+                // Field 32 carries the merchant id, 41 the terminal, 42 the point of sale and 43
+                // the user's clave. Payment and cancellation send the same four fields.
+                ISOField isoField6 = new ISOField(32, usuarioDTO.getComercioId());
+                isoMsg7.set((ISOComponent)isoField6);
+                ISOMsg isoMsg8 = isoMsg1;
+                ISOField isoField7 = new ISOField(41, usuarioDTO.getTerminalId());
+                isoMsg8.set((ISOComponent)isoField7);
+                ISOMsg isoMsg9 = isoMsg1;
+                ISOField isoField8 = new ISOField(42, usuarioDTO.getPuntodeventaId());
+                isoMsg9.set((ISOComponent)isoField8);
+                ISOMsg isoMsg10 = isoMsg1;
+                ISOField isoField9 = new ISOField(43, usuarioDTO.getClave());
+                isoMsg10.set((ISOComponent)isoField9);
+                ISOMsg isoMsg11 = isoMsg1;
+                // Sender and recipient are serialized through their ToString methods into fields
+                // 61 and 62. The transfer itself goes into field 63, so the host depends on the
+                // format those methods produce.
+                ISOField isoField10 = new ISOField(61, giroDTO.getRemitente().ToString());
+                isoMsg11.set((ISOComponent)isoField10);
+                ISOMsg isoMsg12 = isoMsg1;
+                ISOField isoField11 = new ISOField(62, giroDTO.getDestinatario().ToString());
+                isoMsg12.set((ISOComponent)isoField11);
+                ISOMsg isoMsg13 = isoMsg1;
+                ISOField isoField12 = new ISOField(63, giroDTO.ToString());
+                isoMsg13.set((ISOComponent)isoField12);
+                ISOMsg msg = isoMsg1;
+                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                if (responseMsg != null)
+                {
+                    responseGiroDto = new ResponseGiroDTO();
+                    responseGiroDto.setEstado(responseMsg.getString(39));
+                    // Only an approved reply carries the transfer data. Any other code carries the
+                    // host's message in field 123.
+                    if (responseMsg.getString(39).Equals("00"))
+                    {
+                        // Field 62 of the reply is "idGiro:factura:claveGiro:resolucion", and
+                        // field 37 is the transaction id.
+                        string[] strArray = StringUtil.separar(responseMsg.getString(62), ":");
+                        responseGiroDto.setIdTransaccion(responseMsg.getString(37));
+                        responseGiroDto.setIdGiro(strArray[0]);
+                        responseGiroDto.setFactura(strArray[1]);
+                        responseGiroDto.setClaveGiro(strArray[2]);
+                        responseGiroDto.setResolucion(strArray[3]);
+                    }
+                    else
+                        responseGiroDto.setError(responseMsg.getString(123));
+                }
+            }
+            catch (System.Exception ex)
+            {
+                Exception exception = ByteCodeHelper.MapException<Exception>(ex, ByteCodeHelper.MapFlags.None);
+                if (exception == null)
+                    throw;
+                exception.printStackTrace(logger.getPrintStream());
+            }
+            finally
+            {
+                if (this.channel != null)
+                {
+                    try
+                    {
+                        this.channel.disconnect();
+                    }
+                    catch (IOException ex)
+                    {
+                        IOException iOexception = ex;
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                    }
+                }
+            }
+
+            return responseGiroDto;
+        }
+
+        /// <summary>
+        /// Looks up a transfer by document and pin using processing code 660005. Returns null
+        /// unless the reply is "00".
+        /// </summary>
+        public virtual ResponseGiroDTO consultarGiro(
+          string documento,
+          string pin)
+        {
+            ResponseGiroDTO responseGiroDto = (ResponseGiroDTO)null;
+            try
+            {
+                ISOMsg isoMsg1 = new ISOMsg();
+                isoMsg1.setMTI("0220");
+                ISOMsg isoMsg2 = isoMsg1;
+                ISOField isoField1 = new ISOField(3, "660005");
+                isoMsg2.set((ISOComponent)isoField1);
+                ISOMsg isoMsg3 = isoMsg1;
+                ISOField isoField2 = new ISOField(7, ISODate.getDateTime(new Date()));
+                isoMsg3.set((ISOComponent)isoField2);
+                ISOMsg isoMsg4 = isoMsg1;
+                // The trace number is the fixed string "1" here, unlike payment and cancellation,
+                // which take it from the user.
+                ISOField isoField3 = new ISOField(11, "1");
+                isoMsg4.set((ISOComponent)isoField3);
+                ISOMsg isoMsg5 = isoMsg1;
+                // The pin goes in field 63 and the document in field 123. Other operations use
+                // these fields differently.
+                ISOField isoField4 = new ISOField(63, pin);
+                isoMsg5.set((ISOComponent)isoField4);
+                ISOMsg isoMsg6 = isoMsg1;
+                ISOField isoField5 = new ISOField(123, documento);
+                isoMsg6.set((ISOComponent)isoField5);
+                ISOMsg msg = isoMsg1;
+                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                if (responseMsg != null && responseMsg.getString(39).Equals("00"))
+                {
+                    // Field 63 of the reply is ";"-separated. Index 0 is put in error, 1 is the
+                    // id, 2 the value, 7 and 8 are the sender's document and name, and 9 and 10
+                    // the recipient's document and name. Indices 3 to 6 are not read. Fewer than
+                    // 11 elements throws, and the catch turns that into null.
+                    string[] str = StringUtil.separar(responseMsg.getString(63), ";");
+                    responseGiroDto = new ResponseGiroDTO();
+                    responseGiroDto.setValor(str[2]);
+                    responseGiroDto.setIdGiro(str[1]);
+                    responseGiroDto.setEstado(responseMsg.getString(39));
+                    responseGiroDto.setError(str[0]);
+                    PersonaGiroDTO personaGiroDto1 = new PersonaGiroDTO();
+                    personaGiroDto1.setNombres(str[8]);
+                    personaGiroDto1.setNumDoc(str[7]);
+                    responseGiroDto.setRemitente(personaGiroDto1);
+                    PersonaGiroDTO personaGiroDto2 = new PersonaGiroDTO();
+                    personaGiroDto2.setNumDoc(str[9]);
+                    personaGiroDto2.setNombres(str[10]);
+                    responseGiroDto.setDestinatario(personaGiroDto2);
+                }
+            }
+            catch (System.Exception ex)
+            {
+                Exception exception = ByteCodeHelper.MapException<Exception>(ex, ByteCodeHelper.MapFlags.None);
+                if (exception == null)
+                    throw;
+                exception.printStackTrace(logger.getPrintStream());
+            }
+            finally
+            {
+                if (this.channel != null)
+                {
+                    try
+                    {
+                        this.channel.disconnect();
+                    }
+                    catch (IOException ex)
+                    {
+                        IOException iOexception = ex;
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                    }
+                }
+            }
+
+            return responseGiroDto;
+        }
+
+        /// <summary>
+        /// Pays out a transfer using processing code 660006. A reply always produces a DTO carrying
+        /// the host's code, the field 37 id and the field 123 message, whatever the outcome.
+        /// </summary>
+        public virtual ResponseGiroDTO pagaGiro(
+          UsuarioDTO usuarioDTO,
+          string idGiro,
+          string pin)
+        {
+            ResponseGiroDTO responseGiroDto = (ResponseGiroDTO)null;
+            try
+            {
+                ISOMsg isoMsg1 = new ISOMsg();
+                isoMsg1.setMTI("0220");
+                ISOMsg isoMsg2 = isoMsg1;
+                ISOField isoField1 = new ISOField(3, "660006");
+                isoMsg2.set((ISOComponent)isoField1);
+                ISOMsg isoMsg3 = isoMsg1;
+                ISOField isoField2 = new ISOField(7, ISODate.getDateTime(new Date()));
+                isoMsg3.set((ISOComponent)isoField2);
+                ISOMsg isoMsg4 = isoMsg1;
+                // The user's trace number appears twice: padded to 6 digits for field 11 and to 12
+                // digits for field 37. For example, 42 becomes "000042" and "000000000042".
+                ISOField isoField3 = new ISOField(11, ISOUtil.zeropad(Integer.toString(usuarioDTO.getTrace()), 6));
+                isoMsg4.set((ISOComponent)isoField3);
+                ISOMsg isoMsg5 = isoMsg1;
+                ISOField isoField4 = new ISOField(37, ISOUtil.zeropad(Integer.toString(usuarioDTO.getTrace()), 12));
+                isoMsg5.set((ISOComponent)isoField4);
+                ISOMsg isoMsg6 = isoMsg1;
+                ISOField isoField5 = new ISOField(32, usuarioDTO.getComercioId());
+                isoMsg6.set((ISOComponent)isoField5);
+                ISOMsg isoMsg7 = isoMsg1;
+                ISOField isoField6 = new ISOField(41, usuarioDTO.getTerminalId());
+                isoMsg7.set((ISOComponent)isoField6);
+                ISOMsg isoMsg8 = isoMsg1;
+                ISOField isoField7 = new ISOField(42, usuarioDTO.getPuntodeventaId());
+                isoMsg8.set((ISOComponent)isoField7);
+                ISOMsg isoMsg9 = isoMsg1;
+                ISOField isoField8 = new ISOField(43, usuarioDTO.getClave());
+                isoMsg9.set((ISOComponent)isoField8);
+                ISOMsg isoMsg10 = isoMsg1;
+                // The pin goes in field 62 and the transfer id in field 63. Cancellation puts the
+                // transfer id in field 62 instead.
+                ISOField isoField9 = new ISOField(62, pin);
+                isoMsg10.set((ISOComponent)isoField9);
+                ISOMsg isoMsg11 = isoMsg1;
+                ISOField isoField10 = new ISOField(63, idGiro);
+                isoMsg11.set((ISOComponent)isoField10);
+                ISOMsg msg = isoMsg1;
+                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                if (responseMsg != null)
+                {
+                    responseGiroDto = new ResponseGiroDTO();
+                    responseGiroDto.setEstado(responseMsg.getString(39));
+                    responseGiroDto.setIdTransaccion(responseMsg.getString(37));
+                    responseGiroDto.setError(responseMsg.getString(123));
+                }
+            }
+            catch (System.Exception ex)
+            {
+                Exception exception = ByteCodeHelper.MapException<Exception>(ex, ByteCodeHelper.MapFlags.None);
+                if (exception == null)
+                    throw;
+                exception.printStackTrace(logger.getPrintStream());
+            }
+            finally
+            {
+                if (this.channel != null)
+                {
+                    try
+                    {
+                        this.channel.disconnect();
+                    }
+                    catch (IOException ex)
+                    {
+                        IOException iOexception = ex;
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                    }
+                }
+            }
+
+            return responseGiroDto;
+        }
+
+        /// <summary>
+        /// Cancels a transfer using processing code 660007. Returns the host's field 123 text
+        /// whatever the response code. With no reply it returns a fixed error message. It returns
+        /// null only if a Java exception occurs.
+        /// </summary>
+        public virtual string anularGiro(
+          string idGiro,
+          string traslado,
+          string observaciones,
+          UsuarioDTO dto)
+        {
+            string str = (string)null;
+            try
+            {
+                ISOMsg isoMsg1 = new ISOMsg();
+                isoMsg1.setMTI("0220");
+                ISOMsg isoMsg2 = isoMsg1;
+                ISOField isoField1 = new ISOField(3, "660007");
+                isoMsg2.set((ISOComponent)isoField1);
+                ISOMsg isoMsg3 = isoMsg1;
+                ISOField isoField2 = new ISOField(7, ISODate.getDateTime(new Date()));
+                isoMsg3.set((ISOComponent)isoField2);
+                ISOMsg isoMsg4 = isoMsg1;
+                // Here field 11 holds the trace unpadded, so 42 is sent as "42". Field 37 below
+                // still pads it to 12 digits.
+                ISOField isoField3 = new ISOField(11, Integer.toString(dto.getTrace()));
+                isoMsg4.set((ISOComponent)isoField3);
+                ISOMsg isoMsg5 = isoMsg1;
+                ISOField isoField4 = new ISOField(32, dto.getComercioId());
+                isoMsg5.set((ISOComponent)isoField4);
+                ISOMsg isoMsg6 = isoMsg1;
+                ISOField isoField5 = new ISOField(37, ISOUtil.zeropad(Integer.toString(dto.getTrace()), 12));
+                isoMsg6.set((ISOComponent)isoField5);
+                ISOMsg isoMsg7 = isoMsg1;
+                ISOField isoField6 = new ISOField(41, dto.getTerminalId());
+                isoMsg7.set((ISOComponent)isoField6);
+                ISOMsg isoMsg8 = isoMsg1;
+                ISOField isoField7 = new ISOField(42, dto.getPuntodeventaId());
+                isoMsg8.set((ISOComponent)isoField7);
+                ISOMsg isoMsg9 = isoMsg1;
+                ISOField isoField8 = new ISOField(43, dto.getClave());
+                isoMsg9.set((ISOComponent)isoField8);
+                ISOMsg isoMsg10 = isoMsg1;
+                // Traslado goes in field 61, the transfer id in 62 and the observations in 63.
+                ISOField isoField9 = new ISOField(61, traslado);
+                isoMsg10.set((ISOComponent)isoField9);
+                ISOMsg isoMsg11 = isoMsg1;
+                ISOField isoField10 = new ISOField(62, idGiro);
+                isoMsg11.set((ISOComponent)isoField10);
+                ISOMsg isoMsg12 = isoMsg1;
+                ISOField isoField11 = new ISOField(63, observaciones);
+                isoMsg12.set((ISOComponent)isoField11);
+                ISOMsg msg = isoMsg1;
+                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                // The return value does not show whether the cancellation was approved, because
+                // field 39 is never read. Callers get only the host's text.
+                str = responseMsg == null ? "HA OCURRIDO UN ERROR AL INTENTAR ANULAR EL GIRO" : responseMsg.getString(123);
+            }
+            catch (System.Exception ex)
+            {
+                Exception exception = ByteCodeHelper.MapException<Exception>(ex, ByteCodeHelper.MapFlags.None);
+                if (exception == null)
+                    throw;
+                exception.printStackTrace(logger.getPrintStream());
+            }
+            finally
+            {
+                if (this.channel != null)
+                {
+                    try
+                    {
+                        this.channel.disconnect();
+                    }
+                    catch (IOException ex)
+                    {
+                        IOException iOexception = ex;
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                    }
+                }
+            }
+
+            return str;
+        }
+
+        /// <summary>
+        /// Cancels a payment using processing code 660008. It is built like anularGiro but without
+        /// traslado or observations. It returns the field 123 text, or the same fixed message when
+        /// no reply arrives.
+        /// </summary>
+        public virtual string anularPagoGiro(
+          string idGiro,
+          UsuarioDTO dto)
+        {
+            string str = (string)null;
+            try
+            {
+                ISOMsg isoMsg1 = new ISOMsg();
+                isoMsg1.setMTI("0220");
+                ISOMsg isoMsg2 = isoMsg1;
+                ISOField isoField1 = new ISOField(3, "660008");
+                isoMsg2.set((ISOComponent)isoField1);
+                ISOMsg isoMsg3 = isoMsg1;
+                ISOField isoField2 = new ISOField(7, ISODate.getDateTime(new Date()));
+                isoMsg3.set((ISOComponent)isoField2);
+                ISOMsg isoMsg4 = isoMsg1;
+                ISOField isoField3 = new ISOField(11, Integer.toString(dto.getTrace()));
+                isoMsg4.set((ISOComponent)isoField3);
+                ISOMsg isoMsg5 = isoMsg1;
+                ISOField isoField4 = new ISOField(32, dto.getComercioId());
+                isoMsg5.set((ISOComponent)isoField4);
+                ISOMsg isoMsg6 = isoMsg1;
+                ISOField isoField5 = new ISOField(37, ISOUtil.zeropad(Integer.toString(dto.getTrace()), 12));
+                isoMsg6.set((ISOComponent)isoField5);
+                ISOMsg isoMsg7 = isoMsg1;
+                ISOField isoField6 = new ISOField(41, dto.getTerminalId());
+                isoMsg7.set((ISOComponent)isoField6);
+                ISOMsg isoMsg8 = isoMsg1;
+                ISOField isoField7 = new ISOField(42, dto.getPuntodeventaId());
+                isoMsg8.set((ISOComponent)isoField7);
+                ISOMsg isoMsg9 = isoMsg1;
+                ISOField isoField8 = new ISOField(43, dto.getClave());
+                isoMsg9.set((ISOComponent)isoField8);
+                ISOMsg isoMsg10 = isoMsg1;
+                ISOField isoField9 = new ISOField(62, idGiro);
+                isoMsg10.set((ISOComponent)isoField9);
+                ISOMsg msg = isoMsg1;
+                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                str = responseMsg == null ? "HA OCURRIDO UN ERROR AL INTENTAR ANULAR EL GIRO" : responseMsg.getString(123);
+            }
+            catch (System.Exception ex)
+            {
+                Exception exception = ByteCodeHelper.MapException<Exception>(ex, ByteCodeHelper.MapFlags.None);
+                if (exception == null)
+                    throw;
+                exception.printStackTrace(logger.getPrintStream());
+            }
+            finally
+            {
+                if (this.channel != null)
+                {
+                    try
+                    {
+                        this.channel.disconnect();
+                    }
+                    catch (IOException ex)
+                    {
+                        IOException iOexception = ex;
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                    }
+                }
+            }
+
+            return str;
+        }
+
+        /// <summary>
+        /// Looks up a customer by ID number using processing code 660009. Returns null if there is
+        /// no reply, if the code is not "00", or if a Java exception occurs.
+        /// </summary>
+        public virtual PersonaGiroDTO consultarCliente(string cedula)
+        {
+            PersonaGiroDTO personaGiroDto = (PersonaGiroDTO)null;
+            try
+            {
+                ISOMsg isoMsg1 = new ISOMsg();
+                isoMsg1.setMTI("0220");
+                ISOMsg isoMsg2 = isoMsg1;
+                ISOField isoField1 = new ISOField(3, "660009");
+                isoMsg2.set((ISOComponent)isoField1);
+                ISOMsg isoMsg3 = isoMsg1;
+                ISOField isoField2 = new ISOField(7, ISODate.getDateTime(new Date()));
+                isoMsg3.set((ISOComponent)isoField2);
+                ISOMsg isoMsg4 = isoMsg1;
+                // The trace is the constant "000900", and field 37 is that same constant padded to
+                // 12 digits, "000000000900". Every lookup sends the same pair.
+                ISOField isoField3 = new ISOField(11, "000900");
+                isoMsg4.set((ISOComponent)isoField3);
+                ISOMsg isoMsg5 = isoMsg1;
+                ISOField isoField4 = new ISOField(37, ISOUtil.zeropad("000900", 12));
+                isoMsg5.set((ISOComponent)isoField4);
+                ISOMsg isoMsg6 = isoMsg1;
+                // A null cedula throws here, before anything is sent.
+                ISOField isoField5 = new ISOField(63, cedula.Trim());
+                isoMsg6.set((ISOComponent)isoField5);
+                ISOMsg msg = isoMsg1;
+                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                if (responseMsg == null)
+                {
+                    personaGiroDto = (PersonaGiroDTO)null;
+                }
+                else
+                {
+                    if (responseMsg.getString(39).Equals("00"))
+                    {
+                        personaGiroDto = new PersonaGiroDTO();
+                        // Field 123 of the reply is split with separarComplex, not separar. Index
+                        // 0 is the document, 2 and 3 are joined as names, 4 and 5 as surnames, and
+                        // 6 is the mobile number. Index 1 is not read.
+                        string[] strArray = StringUtil.separarComplex(responseMsg.getString(123), ";");
+                        personaGiroDto.setNumDoc(strArray[0]);
+                        personaGiroDto.setNombres(strArray[2] + " " + strArray[3]);
+                        personaGiroDto.setApellidos(strArray[4] + " " + strArray[5]);
+                        personaGiroDto.setCelular(strArray[6]);
+                    }
+                }
+            }
+            catch (System.Exception ex)
+            {
+                Exception exception = ByteCodeHelper.MapException<Exception>(ex, ByteCodeHelper.MapFlags.None);
+                if (exception == null)
+                    throw;
+                exception.printStackTrace(logger.getPrintStream());
+            }
+            finally
+            {
+                if (this.channel != null)
+                {
+                    try
+                    {
+                        this.channel.disconnect();
+                    }
+                    catch (IOException ex)
+                    {
+                        IOException iOexception = ex;
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                    }
+                }
+            }
+
+            return personaGiroDto;
+        }
+
+        /// <summary>
+        /// Checks a terminal's cash drawer using processing code 660010. Once the request is sent
+        /// it returns a CajaDTO even without a reply. It returns null only if a Java exception
+        /// occurs before that DTO is created.
+        /// </summary>
+        public virtual CajaDTO consultarCaja(UsuarioDTO dto)
+        {
+            CajaDTO cajaDto = (CajaDTO)null;
+            try
+            {
+                ISOMsg isoMsg1 = new ISOMsg();
+                isoMsg1.setMTI("0220");
+                ISOMsg isoMsg2 = isoMsg1;
+                ISOField isoField1 = new ISOField(3, "660010");
+                isoMsg2.set((ISOComponent)isoField1);
+                ISOMsg isoMsg3 = isoMsg1;
+                ISOField isoField2 = new ISOField(7, ISODate.getDateTime(new Date()));
+                isoMsg3.set((ISOComponent)isoField2);
+                ISOMsg isoMsg4 = isoMsg1;
+                // Uses the same constant trace pair as consultarCliente.
+                ISOField isoField3 = new ISOField(11, "000900");
+                isoMsg4.set((ISOComponent)isoField3);
+                ISOMsg isoMsg5 = isoMsg1;
+                ISOField isoField4 = new ISOField(37, ISOUtil.zeropad("000900", 12));
+                isoMsg5.set((ISOComponent)isoField4);
+                ISOMsg isoMsg6 = isoMsg1;
+                ISOField isoField5 = new ISOField(41, dto.getTerminalId());
+                isoMsg6.set((ISOComponent)isoField5);
+                ISOMsg msg = isoMsg1;
+                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                // The DTO is created before the reply is checked, so callers test estado instead
+                // of testing for null.
+                cajaDto = new CajaDTO();
+                if (responseMsg != null)
+                {
+                    cajaDto.setEstado(responseMsg.getString(39));
+                    if (responseMsg.getString(39).Equals("00"))
+                    {
+                        // Field 63 of the reply is "efectivo:limite:armado". Armado is true only
+                        // when the third part is exactly "1".
+                        string[] strArray = StringUtil.separar(responseMsg.getString(63), ":");
+                        cajaDto.setEfectivo(strArray[0]);
+                        cajaDto.setLimite(strArray[1]);
+                        cajaDto.setArmado(strArray[2].Equals("1"));
+                    }
+                    else
+                    {
+                        cajaDto.setMensaje(responseMsg.getString(123));
+                    }
+                }
+                else
+                {
+                    // "99" is set locally to mark the case where no reply arrived. The host did
+                    // not send it.
+                    cajaDto.setEstado("99");
+                    cajaDto.setMensaje("NO SE PUDO CONSULTAR LA CAJA/ERROR DEL SERVIDOR");
+                }
+            }
+            catch (System.Exception ex)
+            {
+                Exception exception = ByteCodeHelper.MapException<Exception>(ex, ByteCodeHelper.MapFlags.None);
+                if (exception == null)
+                    throw;
+                exception.printStackTrace(logger.getPrintStream());
+            }
+            finally
+            {
+                if (this.channel != null)
+                {
+                    try
+                    {
+                        this.channel.disconnect();
+                    }
+                    catch (IOException ex)
+                    {
+                        IOException iOexception = ex;
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                    }
+                }
+            }
+
+            return cajaDto;
+        }
+
+        private Channel channel;
+        private GiroDTO giroDTO;
+        private static LogSocketListener logger;
+    }
+}

@@ -1,0 +1,11 @@
+Public Class VisorTiqueteDispersion
+
+    Private Sub VisorTiqueteDispersion_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Renders ReporteAceptacion.rdlc from DataSet1; without this the viewer stays blank.
+        Me.ReportViewer1.RefreshReport()
+    End Sub
+
+    Private Sub ReportViewer1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportViewer1.Load
+
+    End Sub
+End Class
