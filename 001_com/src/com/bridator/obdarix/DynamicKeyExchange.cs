@@ -101,7 +101,7 @@ namespace com.bridator.obdarix
 			userLogin = null;
 			hwId = null;
 			channel = null;
-			logger = LogSocketListener.getInstance();
+			logger = com.bridator.obdarix.util.LogSocketListener.getInstance();
 			this.host = host;
 			this.port = port;
 		}
@@ -139,7 +139,7 @@ namespace com.bridator.obdarix
 			return null;
 		}
 
-		private static LogSocketListener logger;
+		private static com.bridator.obdarix.util.LogSocketListener logger;
 
 		private KeyVALVIDOR key;
 
