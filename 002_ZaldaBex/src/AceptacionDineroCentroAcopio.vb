@@ -3,7 +3,7 @@ Imports com.bridator.obdarix.dto
 Imports System.Security.Cryptography
 Public Class AceptacionDineroCentroAcopio
     Private controldispersiondto As ControlDispersionDTO
-    Private controldispersion As ControlDispersion = New ControlDispersion(Principal.host, Principal.port)
+    Private controldispersion As com.bridator.obdarix.ControlDispersion = New com.bridator.obdarix.ControlDispersion(Principal.host, Principal.port)
 
     Private Sub btnAnular_Click(sender As Object, e As EventArgs) Handles btnAnular.Click
         Me.Close()

@@ -18,7 +18,7 @@ Public Class CambioClaveForm
                     Principal.dtoLogin.setTrace(Principal.trace)
                     Principal.traceUp()
 
-                    Dim dtoCambiarClave As com.bridator.obdarix.DTO.LoginDTO = Principal.dtoLogin
+                    Dim dtoCambiarClave As com.bridator.obdarix.dto.UsuarioDTO = Principal.dtoLogin
 
                     Dim cambioClave As Boolean = comprem.cambiarClave(dtoCambiarClave)
                     If cambioClave = True Then

@@ -168,7 +168,7 @@ Public Class Factura2
                                 Principal.dtoLogin.setClave(Me.claveText.Text.Trim())
 
                                 ' The amount is sent as the raw digit string the cashier typed.
-                                Dim resp As ResponseZenrolixDTO = bl.pagarWithIAC(Principal.dtoLogin, Me.recaudoInfo, Me.ref1Text.Text, Me.ref2Text.Text, Me.valorText.Text, "00000000", Principal.dtoLogin.getTrace())
+                                Dim resp As ResponseZenrolixDTO = bl.pagarWithIAC(Principal.dtoLogin, Me.recaudoInfo, Me.ref1Text.Text, Me.ref2Text.Text, Me.valorText.Text, "00000000", Principal.dtoLogin.getTrace(), Me.celularText.Text.Trim())
 
                                 If Not resp Is Nothing Then
 

@@ -802,4 +802,16 @@ Namespace ObdaRixService
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
     Public Delegate Sub guardarHuellaCompletedEventHandler(ByVal sender As Object, ByVal e As guardarHuellaCompletedEventArgs)
     
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub recargaUSSDCompletedEventHandler(ByVal sender As Object, ByVal e As recargaUSSDCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub rechargeUSSDCompletedEventHandler(ByVal sender As Object, ByVal e As rechargeUSSDCompletedEventArgs)
+    
+    '''<remarks/>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub saveFingerPrintCompletedEventHandler(ByVal sender As Object, ByVal e As saveFingerPrintCompletedEventArgs)
+    
 End Namespace
