@@ -111,7 +111,7 @@ Public Class LoginForm
                     Principal.port = Principal.loginDTO.port
 
                     regKey.SetValue("HOST", Principal.loginDTO.host, RegistryValueKind.String)
-                    regKey.SetValue("PORT", Principal.loginDTO.port, RegistryValueKind.String)
+                    regKey.SetValue("PORT", Principal.loginDTO.port.ToString, RegistryValueKind.String)
                     ' Must match versionActual in LoginForm_Load character for character, because
                     ' that equality marks the device as registered on the next start.
                     regKey.SetValue("VERSION", My.Application.Info.Version.Major & "." & My.Application.Info.Version.MajorRevision & "." & My.Application.Info.Version.Minor & "." & My.Application.Info.Version.MinorRevision, RegistryValueKind.String)

@@ -1,0 +1,77 @@
+// The replacement switch's state: kept in memory, seeded from its data file (switch-data.json).
+using System;
+using System.Collections.Generic;
+using System.IO;
+using System.Linq;
+using Newtonsoft.Json;
+
+namespace Switch
+{
+	public sealed class Terminal
+	{
+		public string Id;
+		public string Clave;
+		public bool DebeCambiarClave;
+		public string Nombre;
+		public string ComercioId;
+		public string PuntodeventaId;
+		public string InpeId;
+		public string Usuacuenta;
+		public string Facturacion;
+		public int DiferenciaConfirmarValor;
+		public long Saldo;
+		public List<string> Productos = new List<string>();
+		public string UrlLogin;
+		public string Serial;
+	}
+
+	public sealed class ProductType
+	{
+		public string Id;
+		public string Descripcion;
+	}
+
+	/// <summary>A sale or payment, kept for the reports.</summary>
+	public sealed class Transaction
+	{
+		public string Id;
+		public string TerminalId;
+		public string Tipo;
+		public DateTime Fecha;
+		public long Valor;
+		public Dictionary<string, string> Datos = new Dictionary<string, string>();
+	}
+
+	public sealed class State
+	{
+		public long NextId = 100001;
+		public List<Terminal> Terminals = new List<Terminal>();
+		public List<ProductType> ProductTypes = new List<ProductType>();
+		public List<Transaction> Transactions = new List<Transaction>();
+
+		/// <summary>The host and ISO port that terminals are told to use; set when the switch starts.</summary>
+		[JsonIgnore] public string Host;
+		[JsonIgnore] public int Port;
+
+		public static State Load(string path) => JsonConvert.DeserializeObject<State>(File.ReadAllText(path));
+
+		public Terminal Terminal(string id)
+		{
+			string trimmed = id?.Trim();
+			return Terminals.FirstOrDefault(t => t.Id == trimmed);
+		}
+
+		/// <summary>The key in field 43 arrives space-padded to 40 characters.</summary>
+		public static bool SameKey(Terminal terminal, string clave) => terminal != null && clave != null && terminal.Clave == clave.Trim();
+
+		public string NewId() => (NextId++).ToString();
+
+		public Transaction Record(Terminal terminal, string tipo, long valor, params (string, string)[] datos)
+		{
+			var tx = new Transaction { Id = NewId(), TerminalId = terminal.Id, Tipo = tipo, Fecha = DateTime.Now, Valor = valor };
+			foreach (var (k, v) in datos) tx.Datos[k] = v;
+			Transactions.Add(tx);
+			return tx;
+		}
+	}
+}
