@@ -90,7 +90,7 @@ Public Class LoteriaForm
                                         tiquete.Sorteo = billetin.getNumSorteo
                                         tiquete.FechaSorteo = billetin.getFecha
                                         tiquete.Valor = billetin.getValor
-                                        tiquete.Fraccion = billetin.getFraccion
+                                        tiquete.Fraccion = billetout.getFraccion
                                         tiquete.SerieAlfanumerica = billetout.getIdTransaccionGana
                                         MsgBox("Transaccion Exitosa, Id transaccion : " & billetout.getIdTransaccion)
 

@@ -128,6 +128,7 @@ namespace Microsoft.Reporting.WinForms
 			try
 			{
 				Text = string.Join(Environment.NewLine, LocalReport.Render());
+				page.Select(0, 0);
 			}
 			catch (Exception e) when (e is InvalidOperationException || e is System.Xml.XmlException)
 			{

@@ -12,6 +12,8 @@ namespace Switch
 		{
 			var handlers = new Dictionary<string, Func<ISOMsg, ISOMsg>>();
 			Comunes(state, handlers);
+			Pines(state, handlers);
+			Loterias(state, handlers);
 			return handlers;
 		}
 
@@ -29,6 +31,8 @@ namespace Switch
 		public static ISOMsg Refuse(string code, string text) => Reply(code, (63, text), (123, text));
 
 		public static string Amount(long value) => ISOUtil.zeropad(value.ToString(), 12);
+
+		private static readonly Random random = new Random();
 
 		private static Terminal Authenticated(State state, ISOMsg m, out ISOMsg refusal, int keyField = 43)
 		{
@@ -65,6 +69,14 @@ namespace Switch
 			{
 				Terminal t = state.Terminal(m.getString(41));
 				return t == null ? Refuse("14", "TERMINAL NO REGISTRADA") : Approve((4, Amount(t.Saldo)));
+			};
+			h["000026"] = m =>
+			{
+				Terminal t = state.Terminal(m.getString(41));
+				if (t == null) return Refuse("14", "TERMINAL NO REGISTRADA");
+				if (t.Facturacion != "1") return Refuse("05", "LA TERMINAL NO FACTURA");
+				Resolution r = state.Resolucion;
+				return Approve((63, r.Encabezado + "@" + r.Texto + "@" + (r.SiguienteFactura++)));
 			};
 			h["000030"] = m =>
 			{

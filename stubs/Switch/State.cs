@@ -31,6 +31,42 @@ namespace Switch
 		public string Descripcion;
 	}
 
+	public sealed class PinProduct
+	{
+		public string Codigo;
+		public string Descripcion;
+		public long Precio;
+	}
+
+	public sealed class PinProvider
+	{
+		public int Id;
+		public string Descripcion;
+		public List<PinProduct> Productos = new List<PinProduct>();
+	}
+
+	/// <summary>A lottery's next draw, the series it sells for each number, and the fractions of a series.</summary>
+	public sealed class Lottery
+	{
+		public string IdLoteria;
+		public string Descripcion;
+		public string NumeroLoteria;
+		public string NumeroSorteo;
+		public string FechaSorteo;
+		public long ValorFraccion;
+		public int Fracciones;
+		public List<string> Series = new List<string>();
+		public List<string> Vendidos = new List<string>();
+	}
+
+	/// <summary>The billing resolution printed on the tickets of terminals that bill; each ticket takes the next invoice number.</summary>
+	public sealed class Resolution
+	{
+		public string Encabezado;
+		public string Texto;
+		public long SiguienteFactura;
+	}
+
 	/// <summary>A sale or payment, kept for the reports.</summary>
 	public sealed class Transaction
 	{
@@ -47,6 +83,9 @@ namespace Switch
 		public long NextId = 100001;
 		public List<Terminal> Terminals = new List<Terminal>();
 		public List<ProductType> ProductTypes = new List<ProductType>();
+		public List<PinProvider> PinProviders = new List<PinProvider>();
+		public List<Lottery> Lotteries = new List<Lottery>();
+		public Resolution Resolucion = new Resolution();
 		public List<Transaction> Transactions = new List<Transaction>();
 
 		/// <summary>The host and ISO port that terminals are told to use; set when the switch starts.</summary>

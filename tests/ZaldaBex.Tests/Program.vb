@@ -31,4 +31,15 @@ Public Module Program
         Dim second = Start()
         Return Submit(second.Login, terminal, key)
     End Function
+    ''' <summary>Picks an item as a user does, which also commits the selection.</summary>
+    Public Sub Choose(combo As ComboBox, index As Integer)
+        combo.SelectedIndex = index
+        Dim commit = GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        commit.Invoke(combo, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The lines of the ticket on the open viewer.</summary>
+    Public Function TicketLines() As String()
+        Return MyProject.Forms.VisorTiquetes.ReportViewer1.Text.Split({Environment.NewLine}, StringSplitOptions.None)
+    End Function
 End Module
