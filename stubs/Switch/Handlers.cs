@@ -14,6 +14,7 @@ namespace Switch
 			Comunes(state, handlers);
 			Pines(state, handlers);
 			Loterias(state, handlers);
+			Recargas(state, handlers);
 			return handlers;
 		}
 
@@ -80,7 +81,7 @@ namespace Switch
 			};
 			h["000030"] = m =>
 			{
-				if (!m.hasField(63)) return Refuse("12", "TRANSACCION NO SOPORTADA");
+				if (!m.hasField(63)) return Operadores(state);
 				Terminal t = Authenticated(state, m, out ISOMsg refusal);
 				if (t == null) return refusal;
 				string nueva = m.getString(63).Trim();

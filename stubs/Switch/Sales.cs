@@ -88,5 +88,31 @@ namespace Switch
 
 		private static Lottery Lottery(State state, string id) =>
 			id == null ? null : state.Lotteries.FirstOrDefault(l => l.IdLoteria == ISOUtil.zeroUnPad(id.Trim()));
+	
+		/// <summary>The operators (000030 without a new key): a count, then "code:name" items.</summary>
+		private static ISOMsg Operadores(State state) =>
+			Approve((62, state.Operators.Count + "@" + string.Join("@", state.Operators.Select(o => o.Codigo + ":" + o.Descripcion))));
+
+		/// <summary>The top-up (000004). Field 123 carries the answer's text on success and on refusal.</summary>
+		private static void Recargas(State state, Dictionary<string, Func<ISOMsg, ISOMsg>> h)
+		{
+			h["000004"] = m =>
+			{
+				Operator o = state.Operators.FirstOrDefault(x => x.Codigo == m.getString(40).Trim());
+				if (o == null) return Refuse("07", "OPERADOR INVALIDO");
+				Terminal t = state.Terminal(m.getString(41));
+				if (t == null) return Refuse("14", "TERMINAL INVALIDA");
+				if (!State.SameKey(t, m.getString(43))) return Refuse("06", "CLAVE INVALIDA");
+				string numero = m.getString(123);
+				numero = numero.Length > 10 ? numero.Substring(numero.Length - 10) : numero;
+				if (numero.Length != 10 || !numero.All(char.IsDigit)) return Refuse("07", "NUMERO INVALIDO");
+				long valor = Pesos(m);
+				if (valor <= 0) return Refuse("07", "VALOR INVALIDO");
+				if (t.Saldo < valor) return Refuse("09", "NO TIENE SALDO");
+				t.Saldo -= valor;
+				Transaction tx = state.Record(t, "recarga", valor, ("celular", numero), ("operador", o.Descripcion));
+				return Approve((37, ISOUtil.zeropad(tx.Id, 12)), (123, "RECARGA EXITOSA"));
+			};
+		}
 	}
 }

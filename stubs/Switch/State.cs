@@ -38,6 +38,12 @@ namespace Switch
 		public long Precio;
 	}
 
+	public sealed class Operator
+	{
+		public string Codigo;
+		public string Descripcion;
+	}
+
 	public sealed class PinProvider
 	{
 		public int Id;
@@ -84,6 +90,7 @@ namespace Switch
 		public List<Terminal> Terminals = new List<Terminal>();
 		public List<ProductType> ProductTypes = new List<ProductType>();
 		public List<PinProvider> PinProviders = new List<PinProvider>();
+		public List<Operator> Operators = new List<Operator>();
 		public List<Lottery> Lotteries = new List<Lottery>();
 		public Resolution Resolucion = new Resolution();
 		public List<Transaction> Transactions = new List<Transaction>();

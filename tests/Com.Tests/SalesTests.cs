@@ -81,5 +81,23 @@ namespace Com.Tests
 			Assert.Equal("Pin No Disponible", new Loteria(sw.Host, sw.Port).saleLoteria(Ticket("002", "123456")).getMensaje());
 			Assert.Equal("Usuario Invalido", new Loteria(sw.Host, sw.Port).saleLoteria(Ticket("003", "000000")).getMensaje());
 		}
+	
+		[Fact]
+		public void ATopUpWithAWrongKeyIsRefusedWithItsText()
+		{
+			var r = new RecargaRequestDTO();
+			r.setCodigoOperador("400");
+			r.setNumero("3001234567");
+			r.setValor(10000);
+			r.setClave("000000");
+			r.setComercioId("501");
+			r.setPuntodeventaId("701");
+			r.setTerminalId("1001");
+			r.setTrace("9");
+			RecargaResponseDTO refused = new Recarga(sw.Host, sw.Port).sendRecharge(r);
+			Assert.Equal("06", refused.getEstado());
+			Assert.Equal("CLAVE INVALIDA", refused.getError());
+			Assert.Equal(500000, sw.State.Terminal("1001").Saldo);
+		}
 	}
 }

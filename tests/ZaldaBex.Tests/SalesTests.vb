@@ -84,4 +84,29 @@ Public Class SalesTests
         Assert.Equal("La compra ha sido rechazada por el servidor ERR: Usuario Invalido", messages.Last())
         Assert.Empty(sw.State.Transactions)
     End Sub
+
+    <Fact>
+    Public Sub ATopUpEndsWithItsTicket()
+        Program.LogIn(sw)
+        MyProject.Forms.Principal.recargaBtn.PerformClick()
+        Dim form = MyProject.Forms.Recarga
+
+        Assert.Equal({"CLARO", "MOVISTAR", "TIGO"}, form.operadorComboBox.Items.Cast(Of ZaldaBex.ItemCombo).Select(Function(i) i.Descripcion))
+        form.operadorComboBox.SelectedIndex = 1
+        form.numeroTextBox.Text = "300123456"
+        form.valorTextBox.Text = "10000"
+        form.claveTextBox.Text = "123456"
+        Assert.Equal({"Debe digitar el numero celular a recargar"}, MessageBoxes.Answer(Sub() form.Button1.PerformClick()))
+        form.numeroTextBox.Text = "3001234567"
+        Dim messages = MessageBoxes.Answer(Sub() form.Button1.PerformClick())
+
+        Dim sale = sw.State.Transactions.Single()
+        Dim id = sale.Id.PadLeft(12, "0"c)
+        Assert.Equal({"Recargará $ 10000 al celular 3001234567 de MOVISTAR, Esta seguro ? ", "Recarga Exitosa MOVISTAR Id Transaccion : " & id}, messages)
+        Assert.Equal("3001234567", sale.Datos("celular"))
+        Assert.Equal(490000, sw.State.Terminal(Program.TerminalId).Saldo)
+        Dim ticket = String.Join("|", Program.TicketLines())
+        Assert.Contains("RECARGA MOVISTAR|" & id & "|CELULAR:   3001234567", ticket)
+        Assert.Contains("VALOR:   $ 10000", ticket)
+    End Sub
 End Class
