@@ -15,6 +15,7 @@ namespace Switch
 			Pines(state, handlers);
 			Loterias(state, handlers);
 			Recargas(state, handlers);
+			Recaudos(state, handlers);
 			return handlers;
 		}
 

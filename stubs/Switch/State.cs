@@ -44,6 +44,24 @@ namespace Switch
 		public string Descripcion;
 	}
 
+	/// <summary>A bill agreement. Its barcode is "415" + IAC (13 digits) + "8020" + reference
+	/// (LongitudReferencia digits), then optionally "3900" + amount (10 digits) and "96" + due date (yyyyMMdd).</summary>
+	public sealed class Agreement
+	{
+		public string Consecutivo;
+		public string CodigoConvenio;
+		public string IAC;
+		public string Nombre;
+		public string CodigoEntidad;
+		public string CodigoOficina;
+		public string TipoCuentaDestino;
+		public string CuentaDestino;
+		public string TipoCuentaRecaudadora;
+		public string CuentaRecaudadora;
+		public string NombreRef1;
+		public int LongitudReferencia;
+	}
+
 	public sealed class PinProvider
 	{
 		public int Id;
@@ -91,6 +109,7 @@ namespace Switch
 		public List<ProductType> ProductTypes = new List<ProductType>();
 		public List<PinProvider> PinProviders = new List<PinProvider>();
 		public List<Operator> Operators = new List<Operator>();
+		public List<Agreement> Agreements = new List<Agreement>();
 		public List<Lottery> Lotteries = new List<Lottery>();
 		public Resolution Resolucion = new Resolution();
 		public List<Transaction> Transactions = new List<Transaction>();

@@ -1,9 +1,9 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Answers the message boxes that an action opens: each open MessageBox form is closed with the
-''' next answer given (OK once they run out), and its text is kept. Mono keeps the text in the
-''' form's msgbox_text field.
+''' Answers the message boxes and modal dialogs that an action opens: each is closed with the next
+''' answer given (OK once they run out), and its text is kept (a dialog's caption in brackets).
+''' Mono keeps a message box's text in the form's msgbox_text field.
 ''' </summary>
 Public Module MessageBoxes
     Public Function Answer(action As Action, ParamArray answers As DialogResult()) As List(Of String)
@@ -11,9 +11,9 @@ Public Module MessageBoxes
         Dim timer As New Timer With {.Interval = 20}
         AddHandler timer.Tick,
             Sub()
-                For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso f.Visible).ToList()
+                For Each box In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.Visible).ToList()
                     Dim field = box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                    texts.Add(CStr(field.GetValue(box)))
+                    texts.Add(If(field Is Nothing, "[" & box.Text & "]", CStr(field.GetValue(box))))
                     box.DialogResult = If(texts.Count <= answers.Length, answers(texts.Count - 1), DialogResult.OK)
                 Next
             End Sub

@@ -1,0 +1,102 @@
+Imports ZaldaBex.My
+
+<Collection("Forms")>
+Public Class BillTests
+    Implements IDisposable
+
+    Private ReadOnly sw As New SwitchFixture()
+
+    ' Energy agreement (IAC 7709998000012), reference 0012345678, 45,000 pesos due 2026-12-31.
+    Private Const Barcode As String = "41577099980000128020001234567839000000045000" & "9620261231"
+
+    Public Sub New()
+        TestEnvironment.Reset()
+        Program.LogIn(sw)
+        MyProject.Forms.Principal.facturasBtn.PerformClick()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        sw.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ABillCollectedByBarcodeEndsWithItsTicket()
+        MyProject.Forms.MenuRecaudo.pinesBtn.PerformClick()
+        Dim lectura = MyProject.Forms.RecaudoCodigoBarras
+        lectura.txtCodigoBarras.Text = Barcode
+        lectura.btnBuscar.PerformClick()
+        Dim confirmar = Application.OpenForms.OfType(Of ZaldaBex.ConfirmarRecaudoCodigoBarras)().Single()
+
+        Assert.Equal("EMPRESA DE ENERGIA", confirmar.convenioValorLbl.Text)
+        Assert.Equal("0012345678", confirmar.referencia1ValorLbl.Text)
+        Assert.Equal("31122026", confirmar.fechaValorLbl.Text)
+        confirmar.valorText.Text = "45000"
+        confirmar.celularText.Text = "3001234567"
+        confirmar.claveText.Text = Program.Clave
+        Dim messages = MessageBoxes.Answer(Sub() confirmar.confirmarBtn.PerformClick())
+
+        Dim pago = sw.State.Transactions.Single()
+        Assert.Equal({"[Confirmación de pago de facturas]", "Transaccion Exitosa"}, messages)
+        Assert.Equal(45000, pago.Valor)
+        Assert.Equal(455000, sw.State.Terminal(Program.TerminalId).Saldo)
+        Dim ticket = Program.TicketLines()
+        Assert.Contains("EMPRESA DE ENERGIA", ticket)
+        Assert.Contains("0012345678", ticket)
+        Assert.Contains("$ 45000.00", ticket)
+        Assert.Contains(pago.Datos("talon"), ticket)
+        Assert.False(lectura.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub AnUnknownBarcodeIsToldAndNothingOpens()
+        MyProject.Forms.MenuRecaudo.pinesBtn.PerformClick()
+        Dim lectura = MyProject.Forms.RecaudoCodigoBarras
+        lectura.txtCodigoBarras.Text = "41577099989999998020001234567"
+        Dim messages = MessageBoxes.Answer(Sub() lectura.btnBuscar.PerformClick())
+
+        Assert.Equal({"CONVENIO NO ENCONTRADO PARA EL CODIGO DE BARRAS"}, messages)
+        Assert.Empty(Application.OpenForms.OfType(Of ZaldaBex.ConfirmarRecaudoCodigoBarras)())
+    End Sub
+
+    <Fact>
+    Public Sub ABillCollectedByAgreementCodeEndsWithItsTicket()
+        MyProject.Forms.MenuRecaudo.loteriaBtn.PerformClick()
+        Dim form = MyProject.Forms.RecaudoAlterno
+        form.txt_buscar_codConvenio_NumCuenta.Text = "1234"
+        form.txt_confirmar_buscar_codConvenio_NumCuenta.Text = "1234"
+        form.Button4.PerformClick()
+
+        Assert.Equal("EMPRESA DE ENERGIA", form.lb_nombre_convenio.Text)
+        Assert.Equal("CUENTA CONTRATO", form.lb_ref1.Text)
+        form.txt_ref1.Text = "0012345678"
+        form.txt_conf_ref1.Text = "0012345678"
+        form.txt_valor.Text = "32000"
+        form.txt_conf_valor.Text = "32000"
+        form.txt_celular.Text = "3001234567"
+        form.txt_conf_celular.Text = "3001234567"
+        form.txt_clave.Text = Program.Clave
+        Dim messages = MessageBoxes.Answer(Sub() form.Button3.PerformClick())
+
+        Dim pago = sw.State.Transactions.Single()
+        Assert.Equal({"Transaccion Exitosa, Numero de Aprobacion # " & pago.Id.PadLeft(12, "0"c)}, messages)
+        Assert.Equal(32000, pago.Valor)
+        Assert.Equal("0012345678", pago.Datos("referencia1"))
+        Dim ticket = Program.TicketLines()
+        Assert.Contains("EMPRESA DE ENERGIA", ticket)
+        Assert.Contains("1234", ticket)
+        Assert.Contains("32000", ticket)
+    End Sub
+
+    <Fact>
+    Public Sub AnUnknownAgreementCodeIsToldAndTheFormStaysOpen()
+        MyProject.Forms.MenuRecaudo.loteriaBtn.PerformClick()
+        Dim form = MyProject.Forms.RecaudoAlterno
+        form.txt_buscar_codConvenio_NumCuenta.Text = "99999"
+        form.txt_confirmar_buscar_codConvenio_NumCuenta.Text = "99999"
+        Dim messages = MessageBoxes.Answer(Sub() form.Button4.PerformClick())
+
+        Assert.Equal({"NO EXISTE UN CONVENIO CON EL CODIGO O LA CUENTA 99999"}, messages)
+        Assert.False(form.envioOk)
+        Assert.True(form.Visible)
+    End Sub
+End Class
