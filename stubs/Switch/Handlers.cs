@@ -16,6 +16,7 @@ namespace Switch
 			Loterias(state, handlers);
 			Recargas(state, handlers);
 			Recaudos(state, handlers);
+			Efectivo(state, handlers);
 			return handlers;
 		}
 

@@ -62,6 +62,31 @@ namespace Switch
 		public int LongitudReferencia;
 	}
 
+	/// <summary>A distributor who lends or takes back cash: its user and 4-digit PIN.</summary>
+	public sealed class Distributor
+	{
+		public string Usuario;
+		public string Pin;
+	}
+
+	public sealed class CollectionCentre
+	{
+		public string Id;
+		public string Nombre;
+	}
+
+	/// <summary>A cash dispersion waiting for a terminal to accept or reject it.</summary>
+	public sealed class Dispersion
+	{
+		public string Id;
+		public string TerminalId;
+		public string Fecha;
+		public string Medio;
+		public long Valor;
+		public string Tipo;
+		public string Centro;
+	}
+
 	public sealed class PinProvider
 	{
 		public int Id;
@@ -110,6 +135,9 @@ namespace Switch
 		public List<PinProvider> PinProviders = new List<PinProvider>();
 		public List<Operator> Operators = new List<Operator>();
 		public List<Agreement> Agreements = new List<Agreement>();
+		public List<Distributor> Distributors = new List<Distributor>();
+		public List<CollectionCentre> CollectionCentres = new List<CollectionCentre>();
+		public List<Dispersion> Dispersions = new List<Dispersion>();
 		public List<Lottery> Lotteries = new List<Lottery>();
 		public Resolution Resolucion = new Resolution();
 		public List<Transaction> Transactions = new List<Transaction>();
@@ -128,6 +156,17 @@ namespace Switch
 
 		/// <summary>The key in field 43 arrives space-padded to 40 characters.</summary>
 		public static bool SameKey(Terminal terminal, string clave) => terminal != null && clave != null && terminal.Clave == clave.Trim();
+
+		/// <summary>Some screens send the key as the lowercase hex MD5 of its text.</summary>
+		public static bool SameKeyHash(Terminal terminal, string md5)
+		{
+			if (terminal == null || md5 == null) return false;
+			using (var hash = System.Security.Cryptography.MD5.Create())
+			{
+				byte[] bytes = hash.ComputeHash(System.Text.Encoding.UTF8.GetBytes(terminal.Clave));
+				return string.Concat(bytes.Select(b => b.ToString("x2"))) == md5.Trim();
+			}
+		}
 
 		public string NewId() => (NextId++).ToString();
 
