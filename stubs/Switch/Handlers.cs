@@ -17,6 +17,7 @@ namespace Switch
 			Recargas(state, handlers);
 			Recaudos(state, handlers);
 			Efectivo(state, handlers);
+			Daviplata(state, handlers);
 			return handlers;
 		}
 

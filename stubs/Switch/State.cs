@@ -87,6 +87,20 @@ namespace Switch
 		public string Centro;
 	}
 
+	/// <summary>A subsidy transfer waiting to be paid out to its beneficiary.</summary>
+	public sealed class Transfer
+	{
+		public string IdGiro;
+		public string Cedula;
+		public string FechaNacimiento;
+		public string CodigoFamilia;
+		public string Nombre;
+		public string Apellido;
+		public long Valor;
+		public string Celular;
+		public bool Pagado;
+	}
+
 	public sealed class PinProvider
 	{
 		public int Id;
@@ -138,6 +152,7 @@ namespace Switch
 		public List<Distributor> Distributors = new List<Distributor>();
 		public List<CollectionCentre> CollectionCentres = new List<CollectionCentre>();
 		public List<Dispersion> Dispersions = new List<Dispersion>();
+		public List<Transfer> Transfers = new List<Transfer>();
 		public List<Lottery> Lotteries = new List<Lottery>();
 		public Resolution Resolucion = new Resolution();
 		public List<Transaction> Transactions = new List<Transaction>();

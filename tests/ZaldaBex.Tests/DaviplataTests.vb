@@ -1,0 +1,91 @@
+Imports ZaldaBex.My
+
+<Collection("Forms")>
+Public Class DaviplataTests
+    Implements IDisposable
+
+    Private ReadOnly sw As New SwitchFixture()
+
+    Public Sub New()
+        TestEnvironment.Reset()
+        Program.LogIn(sw)
+        MyProject.Forms.Principal.BtnZenrolix.PerformClick()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        sw.Dispose()
+    End Sub
+
+    Private Function AskForTransfer(cedula As String, nacimiento As Date, familia As String) As List(Of String)
+        For Each f In Application.OpenForms.OfType(Of ZaldaBex.ConfirmacionPagoGiroZenrolix)().ToList()
+            f.Close()
+        Next
+        MyProject.Forms.MenuGirosPagos.btnPagoSubsidios.PerformClick()
+        MyProject.Forms.MenuZenrolix.btnPagoTienda.PerformClick()
+        Dim pagos = MyProject.Forms.PagosGirosZenrolix
+        pagos.txt_NumCedula.Text = cedula
+        pagos.DateTimePicker1.Value = nacimiento
+        pagos.txt_CodigoFamilia.Text = familia
+        pagos.txt_clave.Text = Program.Clave
+        pagos.Button4.PerformClick()
+        Dim confirmacion = Application.OpenForms.OfType(Of ZaldaBex.ConfirmacionPagoGiroZenrolix)().Single()
+        Return MessageBoxes.Answer(Sub() confirmacion.Button1.PerformClick())
+    End Function
+
+    <Fact>
+    Public Sub ASubsidyTransferIsPaidOnceWithItsTicket()
+        Assert.Empty(AskForTransfer("52123456", New Date(1985, 3, 15), "778899"))
+        Dim pagar = Application.OpenForms.OfType(Of ZaldaBex.PagarGiroDaviplata)().Single()
+
+        Assert.Equal("MARIA", pagar.lb_nombre.Text)
+        Assert.Equal("GOMEZ", pagar.lb_apellido.Text)
+        Assert.Equal("180000", pagar.lb_valor.Text)
+        Assert.Equal("3109876543", pagar.lb_numeroCelular.Text)
+        pagar.txt_clave.Text = Program.Clave
+        Dim messages = MessageBoxes.Answer(Sub() pagar.Button4.PerformClick())
+
+        Dim pago = sw.State.Transactions.Single()
+        Dim id = pago.Id.PadLeft(12, "0"c)
+        Assert.Equal({"PAGO REALIZADO EXITOSAMENTE, Id Transacción:  " & id & ", Valor: $180.000"}, messages)
+        Assert.True(sw.State.Transfers(0).Pagado)
+        Assert.Equal({"TRANSACCION: " & id}, Program.TicketLines().Take(1))
+        Assert.Contains("MARIA GOMEZ", Program.TicketLines())
+        Assert.Contains("DOCUMENTO: 52123456", Program.TicketLines())
+
+        For Each f In Application.OpenForms.OfType(Of ZaldaBex.PagosGirosZenrolix)().ToList()
+            f.Close()
+        Next
+        Assert.Equal({"EL GIRO YA FUE PAGADO"}, AskForTransfer("52123456", New Date(1985, 3, 15), "778899"))
+    End Sub
+
+    <Fact>
+    Public Sub AWrongBirthDateOrFamilyCodeIsRefused()
+        Assert.Equal({"FECHA DE NACIMIENTO NO CORRESPONDE"}, AskForTransfer("80654321", New Date(1979, 11, 3), "112233"))
+        Assert.Equal({"CODIGO DE FAMILIA NO CORRESPONDE"}, AskForTransfer("80654321", New Date(1979, 11, 2), "999999"))
+        Assert.Empty(Application.OpenForms.OfType(Of ZaldaBex.PagarGiroDaviplata)())
+    End Sub
+
+    <Fact>
+    Public Sub ADaviplataWalletIsLoaded()
+        MyProject.Forms.MenuGirosPagos.btnPagoSubsidios.PerformClick()
+        MyProject.Forms.MenuZenrolix.btnAbonoDaviplata.PerformClick()
+        Dim cashIn = MyProject.Forms.DaviplataCashIn
+        cashIn.daviplata.Text = "3151234567"
+        cashIn.valor.Text = "70000"
+        cashIn.tipoDocumento.SelectedIndex = 1
+        cashIn.documento.Text = "1020304050"
+        cashIn.celular.Text = "3007654321"
+        cashIn.Button1.Enabled = True
+        cashIn.Button1.PerformClick()
+        Dim confirmacion = Application.OpenForms.OfType(Of ZaldaBex.ConfirmacionAbonoDaviplata)().Single()
+
+        Assert.Equal("3151234567", confirmacion.lbl_numero_daviplata.Text)
+        confirmacion.clave.Text = Program.Clave
+        Dim messages = MessageBoxes.Answer(Sub() confirmacion.Button1.PerformClick())
+
+        Dim abono = sw.State.Transactions.Single()
+        Assert.Equal({"ABONO EXITOSO AL DAVIPLATA 3151234567 POR $ 70000 ID TRX " & abono.Id}, messages)
+        Assert.Equal(430000, sw.State.Terminal(Program.TerminalId).Saldo)
+        Assert.Equal("1020304050", abono.Datos("depositante"))
+    End Sub
+End Class
