@@ -18,6 +18,7 @@ namespace Switch
 			Recaudos(state, handlers);
 			Efectivo(state, handlers);
 			Daviplata(state, handlers);
+			Abonos(state, handlers);
 			return handlers;
 		}
 

@@ -101,6 +101,26 @@ namespace Switch
 		public bool Pagado;
 	}
 
+	/// <summary>A shop's pending invoice; its fifteen values in the order that RegistroAbono shows them.</summary>
+	public sealed class Invoice
+	{
+		public string ComercioId;
+		public string IdFactura;
+		public long Comisiones;
+		public long SaldoInicial;
+		public long SaldoTotal;
+		public long Abonos;
+		public long AjusteCredito;
+		public long AjusteDebito;
+		public long EntregaDinero;
+		public long DevolucionDinero;
+		public long Pagos;
+		public long OtrosCargos;
+		public long ValorCausado;
+		public long VentasHastaHoy;
+		public long TotalCorte;
+	}
+
 	public sealed class PinProvider
 	{
 		public int Id;
@@ -153,6 +173,7 @@ namespace Switch
 		public List<CollectionCentre> CollectionCentres = new List<CollectionCentre>();
 		public List<Dispersion> Dispersions = new List<Dispersion>();
 		public List<Transfer> Transfers = new List<Transfer>();
+		public List<Invoice> Invoices = new List<Invoice>();
 		public List<Lottery> Lotteries = new List<Lottery>();
 		public Resolution Resolucion = new Resolution();
 		public List<Transaction> Transactions = new List<Transaction>();
