@@ -19,6 +19,7 @@ namespace Switch
 			Efectivo(state, handlers);
 			Daviplata(state, handlers);
 			Abonos(state, handlers);
+			Reportes(state, handlers);
 			return handlers;
 		}
 

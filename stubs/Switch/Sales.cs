@@ -79,8 +79,7 @@ namespace Switch
 				t.Saldo -= valor;
 				l.Vendidos.Add(numero + "-" + serie);
 				string gana = "G" + random.Next(100000, 999999);
-				Transaction tx = state.Record(t, "loteria", valor, ("numero", numero), ("serie", serie), ("loteria", l.Descripcion),
-					("gana", gana), ("clave", m.getString(43).Trim()));
+				Transaction tx = state.Record(t, "loteria", valor, ("numero", numero), ("serie", serie), ("loteria", l.Descripcion), ("gana", gana));
 				return Approve((37, ISOUtil.zeropad(tx.Id, 12)),
 					(63, string.Join(":", gana, numero, l.NumeroSorteo, l.IdLoteria, serie, l.FechaSorteo, l.Fracciones)));
 			};
