@@ -2,21 +2,14 @@ Imports ZaldaBex.My
 
 <Collection("Forms")>
 Public Class BillTests
-    Implements IDisposable
-
-    Private ReadOnly sw As New SwitchFixture()
+    Inherits SwitchTest
 
     ' Energy agreement (IAC 7709998000012), reference 0012345678, 45,000 pesos due 2026-12-31.
     Private Const Barcode As String = "41577099980000128020001234567839000000045000" & "9620261231"
 
     Public Sub New()
-        TestEnvironment.Reset()
         Program.LogIn(sw)
         MyProject.Forms.Principal.facturasBtn.PerformClick()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        sw.Dispose()
     End Sub
 
     <Fact>

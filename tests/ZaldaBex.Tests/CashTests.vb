@@ -2,18 +2,11 @@ Imports ZaldaBex.My
 
 <Collection("Forms")>
 Public Class CashTests
-    Implements IDisposable
-
-    Private ReadOnly sw As New SwitchFixture()
+    Inherits SwitchTest
 
     Public Sub New()
-        TestEnvironment.Reset()
         Program.LogIn(sw)
         MyProject.Forms.Principal.Button13.PerformClick()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        sw.Dispose()
     End Sub
 
     Private ReadOnly Property Saldo As Long

@@ -2,18 +2,11 @@ Imports ZaldaBex.My
 
 <Collection("Forms")>
 Public Class DaviplataTests
-    Implements IDisposable
-
-    Private ReadOnly sw As New SwitchFixture()
+    Inherits SwitchTest
 
     Public Sub New()
-        TestEnvironment.Reset()
         Program.LogIn(sw)
         MyProject.Forms.Principal.BtnZenrolix.PerformClick()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        sw.Dispose()
     End Sub
 
     Private Function AskForTransfer(cedula As String, nacimiento As Date, familia As String) As List(Of String)

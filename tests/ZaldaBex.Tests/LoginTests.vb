@@ -2,17 +2,7 @@ Imports ZaldaBex.My
 
 <Collection("Forms")>
 Public Class LoginTests
-    Implements IDisposable
-
-    Private ReadOnly sw As New SwitchFixture()
-
-    Public Sub New()
-        TestEnvironment.Reset()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        sw.Dispose()
-    End Sub
+    Inherits SwitchTest
 
     <Fact>
     Public Sub ActivationWritesTheSwitchToTheRegistryThenLoginOpensPrincipalWithTheTerminalsProducts()

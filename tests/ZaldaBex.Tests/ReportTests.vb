@@ -2,17 +2,7 @@ Imports ZaldaBex.My
 
 <Collection("Forms")>
 Public Class ReportTests
-    Implements IDisposable
-
-    Private ReadOnly sw As New SwitchFixture()
-
-    Public Sub New()
-        TestEnvironment.Reset()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        sw.Dispose()
-    End Sub
+    Inherits SwitchTest
 
     Private Shared Function Choose(consultas As ZaldaBex.ConsultasForm, reporte As String) As List(Of String)
         consultas.reporteComboBox.SelectedItem = consultas.reporteComboBox.Items.Cast(Of ZaldaBex.ItemCombo).Single(Function(i) i.Descripcion = reporte)

@@ -25,3 +25,20 @@ Public NotInheritable Class SwitchFixture
         Server.Dispose()
     End Sub
 End Class
+
+''' <summary>
+''' A test of the program's jobs: a fresh environment (TestEnvironment.Reset) and its own switch.
+''' </summary>
+Public MustInherit Class SwitchTest
+    Implements IDisposable
+
+    Protected ReadOnly sw As New SwitchFixture()
+
+    Protected Sub New()
+        TestEnvironment.Reset()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        sw.Dispose()
+    End Sub
+End Class
