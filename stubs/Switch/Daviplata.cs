@@ -22,7 +22,7 @@ namespace Switch
 			// holds idGiro@puntoVenta@nombre@apellido@valor@celular@documento.
 			h["007778"] = m =>
 			{
-				Terminal t = state.Terminal(ISOUtil.zeroUnPad(m.getString(41).Trim()));
+				Terminal t = state.Terminal(m.getString(41));
 				if (t == null) return Refuse("14", "TERMINAL INVALIDA");
 				if (ISOUtil.zeroUnPad(m.getString(43).Trim()) != ISOUtil.zeroUnPad(t.Clave)) return Refuse("55", "CLAVE INVALIDA");
 				string[] persona = m.getString(35).Split('=');

@@ -23,7 +23,7 @@ namespace Switch
 			// A payment toward it (007785): whole pesos in field 4, the terminal zero-padded in field 41.
 			h["007785"] = m =>
 			{
-				Terminal t = state.Terminal(ISOUtil.zeroUnPad(m.getString(41).Trim()));
+				Terminal t = state.Terminal(m.getString(41));
 				if (t == null) return Refuse("14", "TERMINAL INVALIDA");
 				if (!State.SameKey(t, m.getString(43))) return Refuse("55", "CLAVE INVALIDA");
 				Invoice f = state.Invoices.FirstOrDefault(x => x.ComercioId == t.ComercioId && x.SaldoTotal > 0);

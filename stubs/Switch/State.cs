@@ -184,9 +184,10 @@ namespace Switch
 
 		public static State Load(string path) => JsonConvert.DeserializeObject<State>(File.ReadAllText(path));
 
+		/// <summary>Field 41 arrives space-padded, and some calls zero-pad it too.</summary>
 		public Terminal Terminal(string id)
 		{
-			string trimmed = id?.Trim();
+			string trimmed = id == null ? null : org.jpos.iso.ISOUtil.zeroUnPad(id.Trim());
 			return Terminals.FirstOrDefault(t => t.Id == trimmed);
 		}
 
