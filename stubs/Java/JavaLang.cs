@@ -80,12 +80,6 @@ namespace java.lang
 		public Exception(string message, global::System.Exception cause) : base(message, cause) { }
 	}
 
-	public class Error : Throwable
-	{
-		public Error() { }
-		public Error(string message) : base(message) { }
-	}
-
 	public class RuntimeException : Exception
 	{
 		public RuntimeException() { }

@@ -73,8 +73,6 @@ namespace org.jpos.iso
 
 		internal IEnumerable<ISOField> getFields() => fields.Values;
 
-		internal ISOField getField(int n) => fields.TryGetValue(n, out ISOField f) ? f : null;
-
 		public void setPackager(ISOPackager p) { packager = p; }
 
 		public byte[] pack()

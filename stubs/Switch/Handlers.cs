@@ -40,12 +40,12 @@ namespace Switch
 
 		private static readonly Random random = new Random();
 
-		private static Terminal Authenticated(State state, ISOMsg m, out ISOMsg refusal, int keyField = 43)
+		private static Terminal Authenticated(State state, ISOMsg m, out ISOMsg refusal)
 		{
 			Terminal t = state.Terminal(m.getString(41));
 			refusal = null;
 			if (t == null) refusal = Refuse("14", "TERMINAL NO REGISTRADA");
-			else if (!State.SameKey(t, m.getString(keyField))) refusal = Refuse("55", "CLAVE INVALIDA");
+			else if (!State.SameKey(t, m.getString(43))) refusal = Refuse("55", "CLAVE INVALIDA");
 			return refusal == null ? t : null;
 		}
 
