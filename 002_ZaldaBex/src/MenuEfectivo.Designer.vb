@@ -26,7 +26,6 @@ Partial Class MenuEfectivo
         Me.btnRegistroEfectivo = New System.Windows.Forms.Button()
         Me.btnAceptacion = New System.Windows.Forms.Button()
         Me.btnDevolucion = New System.Windows.Forms.Button()
-        Me.btnCentroAcopio = New System.Windows.Forms.Button()
         Me.btnDispersiones = New System.Windows.Forms.Button()
         Me.PictureBox1 = New System.Windows.Forms.PictureBox()
         Me.PictureBox3 = New System.Windows.Forms.PictureBox()
@@ -77,30 +76,15 @@ Partial Class MenuEfectivo
         Me.btnDevolucion.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.btnDevolucion.UseVisualStyleBackColor = False
         '
-        'btnCentroAcopio
-        '
-        Me.btnCentroAcopio.BackColor = System.Drawing.Color.Transparent
-        Me.btnCentroAcopio.BackgroundImage = My.Resources.Resources.ico_centros_acopio
-        Me.btnCentroAcopio.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.btnCentroAcopio.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.btnCentroAcopio.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnCentroAcopio.Location = New System.Drawing.Point(480, 60)
-        Me.btnCentroAcopio.Name = "btnCentroAcopio"
-        Me.btnCentroAcopio.Size = New System.Drawing.Size(135, 130)
-        Me.btnCentroAcopio.TabIndex = 3
-        Me.btnCentroAcopio.Text = "Centros de acopio"
-        Me.btnCentroAcopio.TextAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.btnCentroAcopio.UseVisualStyleBackColor = False
-        '
         'btnDispersiones
         '
         Me.btnDispersiones.BackColor = System.Drawing.Color.Transparent
         Me.btnDispersiones.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.btnDispersiones.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnDispersiones.Location = New System.Drawing.Point(630, 60)
+        Me.btnDispersiones.Location = New System.Drawing.Point(480, 60)
         Me.btnDispersiones.Name = "btnDispersiones"
         Me.btnDispersiones.Size = New System.Drawing.Size(135, 130)
-        Me.btnDispersiones.TabIndex = 4
+        Me.btnDispersiones.TabIndex = 3
         Me.btnDispersiones.Text = "Dispersiones pendientes"
         Me.btnDispersiones.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.btnDispersiones.UseVisualStyleBackColor = False
@@ -110,7 +94,7 @@ Partial Class MenuEfectivo
         Me.PictureBox1.BackgroundImage = My.Resources.Resources.barra_superior_e_inferior_682_x_20
         Me.PictureBox1.Location = New System.Drawing.Point(0, 217)
         Me.PictureBox1.Name = "PictureBox1"
-        Me.PictureBox1.Size = New System.Drawing.Size(780, 31)
+        Me.PictureBox1.Size = New System.Drawing.Size(630, 31)
         Me.PictureBox1.TabIndex = 6
         Me.PictureBox1.TabStop = False
         '
@@ -119,7 +103,7 @@ Partial Class MenuEfectivo
         Me.PictureBox3.BackgroundImage = My.Resources.Resources.barra_superior_e_inferior_682_x_20
         Me.PictureBox3.Location = New System.Drawing.Point(0, 2)
         Me.PictureBox3.Name = "PictureBox3"
-        Me.PictureBox3.Size = New System.Drawing.Size(780, 31)
+        Me.PictureBox3.Size = New System.Drawing.Size(630, 31)
         Me.PictureBox3.TabIndex = 7
         Me.PictureBox3.TabStop = False
         '
@@ -128,11 +112,10 @@ Partial Class MenuEfectivo
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(780, 249)
+        Me.ClientSize = New System.Drawing.Size(630, 249)
         Me.Controls.Add(Me.btnRegistroEfectivo)
         Me.Controls.Add(Me.btnAceptacion)
         Me.Controls.Add(Me.btnDevolucion)
-        Me.Controls.Add(Me.btnCentroAcopio)
         Me.Controls.Add(Me.btnDispersiones)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.PictureBox3)
@@ -153,7 +136,6 @@ Partial Class MenuEfectivo
     Friend WithEvents btnRegistroEfectivo As System.Windows.Forms.Button
     Friend WithEvents btnAceptacion As System.Windows.Forms.Button
     Friend WithEvents btnDevolucion As System.Windows.Forms.Button
-    Friend WithEvents btnCentroAcopio As System.Windows.Forms.Button
     Friend WithEvents btnDispersiones As System.Windows.Forms.Button
 
 End Class

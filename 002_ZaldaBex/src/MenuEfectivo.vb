@@ -15,10 +15,6 @@ Public Class MenuEfectivo
         DevolucionEfectivo.Show()
     End Sub
 
-    Private Sub btnCentroAcopio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCentroAcopio.Click
-        BusquedaCentroAcopio.Show()
-    End Sub
-
     Private Sub btnDispersiones_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDispersiones.Click
         ControlDispersion.Show()
     End Sub

@@ -90,6 +90,7 @@ Partial Class Principal
         Me.facturasBtn.BackColor = System.Drawing.Color.Transparent
         Me.facturasBtn.BackgroundImage = My.Resources.Resources.n_Facturas
         Me.facturasBtn.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.facturasBtn.Enabled = False
         Me.facturasBtn.FlatAppearance.BorderSize = 0
         Me.facturasBtn.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.facturasBtn.Location = New System.Drawing.Point(175, 31)

@@ -7,6 +7,7 @@ Public Class SeleccionAceptacion
             AceptacionDinero.Show()
             AceptacionDinero.txt_valor.Text = ""
         ElseIf rbCentroAcopio.Checked = True Then
+            BusquedaCentroAcopio.Show()
         Else
             Exit Sub
         End If

@@ -78,7 +78,10 @@ Public Class CashTests
 
     <Fact>
     Public Sub CashFromACollectionCentreEndsWithItsTicket()
-        MyProject.Forms.MenuEfectivo.btnCentroAcopio.PerformClick()
+        Dim seleccion = MyProject.Forms.SeleccionAceptacion
+        MyProject.Forms.MenuEfectivo.btnAceptacion.PerformClick()
+        seleccion.rbCentroAcopio.Checked = True
+        seleccion.btnEnviar.PerformClick()
         Dim busqueda = MyProject.Forms.BusquedaCentroAcopio
         Assert.Equal({"--- Seleccione un Centro de Acopio ---", "5 - CENTRO NORTE", "7 - CENTRO SUR"}, busqueda.cbNombreCentroAcopio.Items.Cast(Of ZaldaBex.ItemCombo).Select(Function(i) i.Descripcion))
         busqueda.txtIdCentroAcopio.Text = "7"

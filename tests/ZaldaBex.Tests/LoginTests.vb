@@ -49,6 +49,7 @@ Public Class LoginTests
         Assert.False(principal.recargaBtn.Enabled)
         Assert.True(principal.pinesBtn.Enabled)
         Assert.True(principal.loteriaBtn.Enabled)
+        Assert.False(principal.facturasBtn.Enabled)
         Assert.False(MyProject.Forms.MenuZenrolix.btnPagoTienda.Enabled)
         Assert.False(MyProject.Forms.MenuZenrolix.btnAbonoDaviplata.Enabled)
     End Sub
