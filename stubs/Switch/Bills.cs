@@ -55,7 +55,8 @@ namespace Switch
 				Agreement a = state.Agreements.FirstOrDefault(x => x.CodigoConvenio == code || x.CuentaDestino == code);
 				if (a == null) return Refuse("90", "NO EXISTE UN CONVENIO CON EL CODIGO O LA CUENTA " + code);
 				return Approve((63, string.Join("@", a.Consecutivo, a.CodigoEntidad, a.CodigoOficina, a.CodigoConvenio, a.IAC, a.Nombre,
-					a.TipoCuentaDestino, a.CuentaDestino, "1", a.NombreRef1, "0", "NA", "1", "1", "0", "0", "0", "0",
+					a.TipoCuentaDestino, a.CuentaDestino, a.ControlRef1, a.NombreRef1, a.ControlRef2, a.NombreRef2,
+					a.PermiteMayorValor, a.PermiteMenorValor, a.PermiteValorEnCeros, a.PermiteValorExacto, a.ValidaFechas, a.CantidadDiasVencimiento,
 					a.CuentaRecaudadora, a.TipoCuentaRecaudadora, DateTime.Today.ToString("yyyy-MM-dd"))));
 			};
 			h["383838"] = h["383840"] = m =>

@@ -9,12 +9,10 @@ namespace Switch
 {
 	public static partial class Handlers
 	{
-		private static readonly string[] birthDateFormats = { "yyyy-MM-dd", "M/d/yyyy", "d/M/yyyy", "MM/dd/yyyy", "dd/MM/yyyy" };
-
-		/// <summary>The terminal sends the date in its own short-date format, so any reading of it that gives the birth date matches.</summary>
+		/// <summary>The terminal sends the date with ToShortDateString on this same machine, so it is read with the current culture's short date pattern only.</summary>
 		private static bool SameDate(string stored, string sent) =>
-			birthDateFormats.Any(f => DateTime.TryParseExact(sent, f, CultureInfo.InvariantCulture, DateTimeStyles.None, out DateTime d)
-				&& d.ToString("yyyy-MM-dd") == stored);
+			DateTime.TryParseExact(sent, CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern, CultureInfo.CurrentCulture, DateTimeStyles.None, out DateTime d)
+				&& d.ToString("yyyy-MM-dd") == stored;
 
 		private static void Daviplata(State state, Dictionary<string, Func<ISOMsg, ISOMsg>> h)
 		{

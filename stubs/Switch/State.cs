@@ -58,8 +58,18 @@ namespace Switch
 		public string CuentaDestino;
 		public string TipoCuentaRecaudadora;
 		public string CuentaRecaudadora;
-		public string NombreRef1;
 		public int LongitudReferencia;
+		// What the code lookup (007793) returns: a ControlRef of "0" means the agreement takes no such reference.
+		public string ControlRef1;
+		public string NombreRef1;
+		public string ControlRef2;
+		public string NombreRef2;
+		public string PermiteMayorValor;
+		public string PermiteMenorValor;
+		public string PermiteValorEnCeros;
+		public string PermiteValorExacto;
+		public string ValidaFechas;
+		public string CantidadDiasVencimiento;
 	}
 
 	/// <summary>A distributor who lends or takes back cash: its user and 4-digit PIN.</summary>

@@ -55,14 +55,17 @@ Public Class BillTests
     Public Sub ABillCollectedByAgreementCodeEndsWithItsTicket()
         MyProject.Forms.MenuRecaudo.loteriaBtn.PerformClick()
         Dim form = MyProject.Forms.RecaudoAlterno
-        form.txt_buscar_codConvenio_NumCuenta.Text = "1234"
-        form.txt_confirmar_buscar_codConvenio_NumCuenta.Text = "1234"
+        form.txt_buscar_codConvenio_NumCuenta.Text = "7709998000029"
+        form.txt_confirmar_buscar_codConvenio_NumCuenta.Text = "7709998000029"
         form.Button4.PerformClick()
 
-        Assert.Equal("EMPRESA DE ENERGIA", form.lb_nombre_convenio.Text)
-        Assert.Equal("CUENTA CONTRATO", form.lb_ref1.Text)
-        form.txt_ref1.Text = "0012345678"
-        form.txt_conf_ref1.Text = "0012345678"
+        Assert.Equal("ACUEDUCTO MUNICIPAL", form.lb_nombre_convenio.Text)
+        Assert.Equal({"MATRICULA", "PERIODO"}, {form.lb_ref1.Text, form.lb_ref2.Text})
+        Assert.True(form.txt_ref2.Enabled)
+        form.txt_ref1.Text = "12345678"
+        form.txt_conf_ref1.Text = "12345678"
+        form.txt_ref2.Text = "202612"
+        form.txt_conf_ref2.Text = "202612"
         form.txt_valor.Text = "32000"
         form.txt_conf_valor.Text = "32000"
         form.txt_celular.Text = "3001234567"
@@ -73,10 +76,10 @@ Public Class BillTests
         Dim pago = sw.State.Transactions.Single()
         Assert.Equal({"Transaccion Exitosa, Numero de Aprobacion # " & pago.Id.PadLeft(12, "0"c)}, messages)
         Assert.Equal(32000, pago.Valor)
-        Assert.Equal("0012345678", pago.Datos("referencia1"))
+        Assert.Equal({"12345678", "202612"}, {pago.Datos("referencia1"), pago.Datos("referencia2")})
         Dim ticket = Program.TicketLines()
-        Assert.Contains("EMPRESA DE ENERGIA", ticket)
-        Assert.Contains("1234", ticket)
+        Assert.Contains("ACUEDUCTO MUNICIPAL", ticket)
+        Assert.Contains("7709998000029", ticket)
         Assert.Contains("32000", ticket)
     End Sub
 

@@ -53,7 +53,7 @@ Public Class DaviplataTests
 
     <Fact>
     Public Sub AWrongBirthDateOrFamilyCodeIsRefused()
-        Assert.Equal({"FECHA DE NACIMIENTO NO CORRESPONDE"}, AskForTransfer("80654321", New Date(1979, 11, 3), "112233"))
+        Assert.Equal({"FECHA DE NACIMIENTO NO CORRESPONDE"}, AskForTransfer("80654321", New Date(1979, 2, 11), "112233"))
         Assert.Equal({"CODIGO DE FAMILIA NO CORRESPONDE"}, AskForTransfer("80654321", New Date(1979, 11, 2), "999999"))
         Assert.Empty(Application.OpenForms.OfType(Of ZaldaBex.PagarGiroDaviplata)())
     End Sub
