@@ -18,9 +18,12 @@ Public Class ConsultasForm
         If Not productos Is Nothing Then
             For i = 0 To reportes.GetLength(0) - 1
                 Dim codigo As String = reportes(i, 0)
-                If productos.Any(Function(p) p.getId.Equals(codigo)) Then
-                    items.Add(New ItemCombo(codigo, reportes(i, 1)))
-                End If
+                For Each producto As TipoProductoDTO In productos
+                    If producto.getId.Equals(codigo) Then
+                        items.Add(New ItemCombo(codigo, reportes(i, 1)))
+                        Exit For
+                    End If
+                Next
             Next
         End If
         reporteComboBox.DisplayMember = "Descripcion"
@@ -69,27 +72,99 @@ Public Class ConsultasForm
             Case "3"
                 Dim pines = New com.bridator.obdarix.Pines(Principal.host, Principal.port).reporte(u)
                 If pines Is Nothing Then Return Nothing
-                Return pines.Where(Function(p) p IsNot Nothing).Select(Function(p) New Reporte With {.idTransaccion = p.getIdTransaccion, .operador = p.getIdProducto, .valor = p.getValor, .fecha = p.getFechaExpiracion, .estado = p.getEstado}).ToList()
+                Dim filas As New List(Of Reporte)
+                For Each p As com.bridator.obdarix.dto.PinDTO In pines
+                    If p IsNot Nothing Then
+                        Dim fila As New Reporte
+                        fila.idTransaccion = p.getIdTransaccion
+                        fila.operador = p.getIdProducto
+                        fila.valor = p.getValor
+                        fila.fecha = p.getFechaExpiracion
+                        fila.estado = p.getEstado
+                        filas.Add(fila)
+                    End If
+                Next
+                Return filas
             Case "4"
                 Dim billetes = New com.bridator.obdarix.Loteria(Principal.host, Principal.port).reporte(u)
                 If billetes Is Nothing Then Return Nothing
-                Return billetes.Where(Function(b) b IsNot Nothing).Select(Function(b) New LoteriaDTO With {.IdTransaccion = b.getIdTransaccion, .Loteria = b.getNombre, .Numero = b.getNumero, .Valor = b.getValor, .Estado = b.getEstado}).ToList()
+                Dim filas As New List(Of LoteriaDTO)
+                For Each b As BilleteDTO In billetes
+                    If b IsNot Nothing Then
+                        Dim fila As New LoteriaDTO
+                        fila.IdTransaccion = b.getIdTransaccion
+                        fila.Loteria = b.getNombre
+                        fila.Numero = b.getNumero
+                        fila.Valor = b.getValor
+                        fila.Estado = b.getEstado
+                        filas.Add(fila)
+                    End If
+                Next
+                Return filas
             Case "1"
                 Dim recargas = New com.bridator.obdarix.Recarga(Principal.host, Principal.port).reporte(u, numeroTextBox.Text.Trim)
                 If recargas Is Nothing Then Return Nothing
-                Return recargas.Where(Function(r) r IsNot Nothing).Select(Function(r) New Reporte With {.idTransaccion = r.getTransaccion, .numero = r.getCelular, .operador = r.getOperador, .valor = r.getValor, .fecha = r.getFechaDesde, .estado = r.getRespuesta}).ToList()
+                Dim filas As New List(Of Reporte)
+                For Each r As com.bridator.obdarix.dto.RecargaDTO In recargas
+                    If r IsNot Nothing Then
+                        Dim fila As New Reporte
+                        fila.idTransaccion = r.getTransaccion
+                        fila.numero = r.getCelular
+                        fila.operador = r.getOperador
+                        fila.valor = r.getValor
+                        fila.fecha = r.getFechaDesde
+                        fila.estado = r.getRespuesta
+                        filas.Add(fila)
+                    End If
+                Next
+                Return filas
             Case "15"
                 Dim facturas = New com.bridator.obdarix.RecaudoZenrolix(Principal.host, Principal.port).reporte(u)
                 If facturas Is Nothing Then Return Nothing
-                Return facturas.Where(Function(f) f IsNot Nothing).Select(Function(f) New FacturaDTO With {.idTransaccion = f.getTalon, .Convenio = f.getConvenio, .Referencia1 = f.getReferencia1, .Referencia2 = f.getReferencia2, .Fecha = f.getFecha, .Valor = f.getValor, .Estado = f.getEstado}).ToList()
+                Dim filas As New List(Of FacturaDTO)
+                For Each f As com.bridator.obdarix.dto.FacturaDTO In facturas
+                    If f IsNot Nothing Then
+                        Dim fila As New FacturaDTO
+                        fila.idTransaccion = f.getTalon
+                        fila.Convenio = f.getConvenio
+                        fila.Referencia1 = f.getReferencia1
+                        fila.Referencia2 = f.getReferencia2
+                        fila.Fecha = f.getFecha
+                        fila.Valor = f.getValor
+                        fila.Estado = f.getEstado
+                        filas.Add(fila)
+                    End If
+                Next
+                Return filas
             Case "19"
                 Dim abonos = New com.bridator.obdarix.DaviplataAbono(Principal.host, Principal.port).consultarUltimasTransacciones(u)
                 If abonos Is Nothing OrElse abonos.Length = 0 OrElse Not "00".Equals(abonos(0).getIderror) Then Return Nothing
-                Return abonos.Select(Function(a) New DaviplataDTO With {.idTransaccion = a.getIdTransaccion, .descripcionProducto = a.getDescripcionProducto, .valor = a.getValor, .celular = a.getCelular, .estado = a.getEstado, .fecha = a.getFecha}).ToList()
+                Dim filas As New List(Of DaviplataDTO)
+                For Each a In abonos
+                    Dim fila As New DaviplataDTO
+                    fila.idTransaccion = a.getIdTransaccion
+                    fila.descripcionProducto = a.getDescripcionProducto
+                    fila.valor = a.getValor
+                    fila.celular = a.getCelular
+                    fila.estado = a.getEstado
+                    fila.fecha = a.getFecha
+                    filas.Add(fila)
+                Next
+                Return filas
             Case "11"
                 Dim giros = New com.bridator.obdarix.ConsultarGirosDaviplata(Principal.host, Principal.port).consultarUltimasTransacciones(u)
                 If giros Is Nothing OrElse giros.Length = 0 OrElse Not "00".Equals(giros(0).getIderror) Then Return Nothing
-                Return giros.Select(Function(g) New GirosDaviplataDTO With {.idTransaccion = g.getIdTransaccion, .descripcionProducto = g.getDescripcionProducto, .valor = g.getValor, .celular = g.getCelular, .fecha = g.getFecha}).ToList()
+                Dim filas As New List(Of GirosDaviplataDTO)
+                For Each g In giros
+                    Dim fila As New GirosDaviplataDTO
+                    fila.idTransaccion = g.getIdTransaccion
+                    fila.descripcionProducto = g.getDescripcionProducto
+                    fila.valor = g.getValor
+                    fila.celular = g.getCelular
+                    fila.fecha = g.getFecha
+                    filas.Add(fila)
+                Next
+                Return filas
         End Select
         Return Nothing
     End Function

@@ -5,7 +5,7 @@ using System.IO;
 
 namespace System.Management
 {
-	public class ManagementObject : IDisposable
+	public class ManagementObject
 	{
 		private readonly string path;
 
@@ -34,8 +34,6 @@ namespace System.Management
 			}
 			return ((uint)Environment.MachineName.GetHashCode()).ToString("X8");
 		}
-
-		public void Dispose() { }
 	}
 
 	public class ManagementObjectSearcher : IDisposable

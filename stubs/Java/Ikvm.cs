@@ -17,15 +17,13 @@ namespace IKVM.Attributes
 	[AttributeUsage(AttributeTargets.All)]
 	public sealed class ImplementsAttribute : Attribute
 	{
-		public ImplementsAttribute(string[] interfaces) { Interfaces = interfaces; }
-		public string[] Interfaces { get; }
+		public ImplementsAttribute(string[] interfaces) { }
 	}
 
 	[AttributeUsage(AttributeTargets.All)]
 	public sealed class ThrowsAttribute : Attribute
 	{
-		public ThrowsAttribute(string[] classes) { Classes = classes; }
-		public string[] Classes { get; }
+		public ThrowsAttribute(string[] classes) { }
 	}
 
 	[AttributeUsage(AttributeTargets.All)]

@@ -21,11 +21,6 @@ namespace java.lang
 		public static Class instancehelper_getClass(object obj) => Class.of(obj.GetType());
 	}
 
-	public interface Runnable
-	{
-		void run();
-	}
-
 	public interface Appendable { }
 
 	public sealed class Class : Object

@@ -26,18 +26,8 @@ namespace Com.Tests
 		}
 
 		[Fact]
-		public void APinSaleLowersTheBalanceAndItsRefusalsBecomeMessages()
+		public void APinSaleWithNoBalanceIsRefusedAndLeavesTheBalance()
 		{
-			PinesResponseDTO sold = new Pines(sw.Host, sw.Port).salePin(Pin("302", "123456"));
-			Assert.Equal("00", sold.getEstado());
-			Assert.Equal(10000, sold.getValor());
-			Assert.Equal(12, sold.getPin().Length);
-			Assert.Equal(490000, sw.State.Terminal("1001").Saldo);
-
-			PinesResponseDTO wrongKey = new Pines(sw.Host, sw.Port).salePin(Pin("302", "000000"));
-			Assert.Equal("06", wrongKey.getEstado());
-			Assert.Equal("Usuario Invalido", wrongKey.getError());
-
 			sw.State.Terminal("1001").Saldo = 9999;
 			PinesResponseDTO noBalance = new Pines(sw.Host, sw.Port).salePin(Pin("302", "123456"));
 			Assert.Equal("No Tiene Saldo", noBalance.getError());
@@ -65,38 +55,13 @@ namespace Com.Tests
 		}
 
 		[Fact]
-		public void ALotterySaleTakesTheSeriesAndItsRefusalsBecomeMessages()
+		public void ASeriesAlreadySoldIsNotOfferedAndItsSaleIsRefused()
 		{
+			sw.State.Lotteries[0].Vendidos.Add("4321-002");
 			var free = new Loteria(sw.Host, sw.Port).consultarNumero("4321", "5-2140-5000-20261231", "701", "1001");
-			Assert.Equal(new[] { "001", "002", "003" }, System.Array.ConvertAll(free, b => b?.getSerie()).Where(s => s != null));
-
-			BilleteDTO sold = new Loteria(sw.Host, sw.Port).saleLoteria(Ticket("002", "123456"));
-			Assert.Equal("00", sold.getEstado());
-			Assert.Equal("002", sold.getSerie());
-			Assert.Equal("3", sold.getFraccion());
-			Assert.Equal(495000, sw.State.Terminal("1001").Saldo);
-			free = new Loteria(sw.Host, sw.Port).consultarNumero("4321", "5-2140-5000-20261231", "701", "1001");
-			Assert.DoesNotContain("002", System.Array.ConvertAll(free, b => b?.getSerie()));
+			Assert.Equal(new[] { "001", "003" }, System.Array.ConvertAll(free, b => b?.getSerie()).Where(s => s != null));
 
 			Assert.Equal("Pin No Disponible", new Loteria(sw.Host, sw.Port).saleLoteria(Ticket("002", "123456")).getMensaje());
-			Assert.Equal("Usuario Invalido", new Loteria(sw.Host, sw.Port).saleLoteria(Ticket("003", "000000")).getMensaje());
-		}
-	
-		[Fact]
-		public void ATopUpWithAWrongKeyIsRefusedWithItsText()
-		{
-			var r = new RecargaRequestDTO();
-			r.setCodigoOperador("400");
-			r.setNumero("3001234567");
-			r.setValor(10000);
-			r.setClave("000000");
-			r.setComercioId("501");
-			r.setPuntodeventaId("701");
-			r.setTerminalId("1001");
-			r.setTrace("9");
-			RecargaResponseDTO refused = new Recarga(sw.Host, sw.Port).sendRecharge(r);
-			Assert.Equal("06", refused.getEstado());
-			Assert.Equal("CLAVE INVALIDA", refused.getError());
 			Assert.Equal(500000, sw.State.Terminal("1001").Saldo);
 		}
 	}

@@ -58,17 +58,28 @@ Public Class DaviplataTests
         Assert.Empty(Application.OpenForms.OfType(Of ZaldaBex.PagarGiroDaviplata)())
     End Sub
 
+    ''' <summary>Types into a field and presses Tab there: the form's own ProcessTabKey checks the field and opens the next one.</summary>
+    Private Shared Sub TypeAndTab(field As Control, text As String)
+        field.Text = text
+        field.Focus()
+        Dim form = field.FindForm()
+        form.GetType().GetMethod("ProcessTabKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, {True})
+    End Sub
+
     <Fact>
     Public Sub ADaviplataWalletIsLoaded()
         MyProject.Forms.MenuGirosPagos.btnPagoSubsidios.PerformClick()
         MyProject.Forms.MenuZenrolix.btnAbonoDaviplata.PerformClick()
         Dim cashIn = MyProject.Forms.DaviplataCashIn
-        cashIn.daviplata.Text = "3151234567"
-        cashIn.valor.Text = "70000"
+        TypeAndTab(cashIn.daviplata, "3151234567")
+        TypeAndTab(cashIn.valor, "70000")
         cashIn.tipoDocumento.SelectedIndex = 1
-        cashIn.documento.Text = "1020304050"
-        cashIn.celular.Text = "3007654321"
-        cashIn.Button1.Enabled = True
+        TypeAndTab(cashIn.documento, "1020304050")
+        TypeAndTab(cashIn.celular, "3007654321")
+        TypeAndTab(cashIn.daviplata_conf, "3151234567")
+        TypeAndTab(cashIn.valor_conf, "70000")
+        TypeAndTab(cashIn.documento_conf, "1020304050")
+        TypeAndTab(cashIn.celular_conf, "3007654321")
         cashIn.Button1.PerformClick()
         Dim confirmacion = Application.OpenForms.OfType(Of ZaldaBex.ConfirmacionAbonoDaviplata)().Single()
 

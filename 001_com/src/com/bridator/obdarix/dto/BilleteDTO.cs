@@ -150,11 +150,6 @@ namespace com.bridator.obdarix.dto
             this.clave = clave;
         }
 
-        public virtual string getPassword()
-        {
-            return password;
-        }
-
         public virtual void setPassword(string password)
         {
             this.password = password;

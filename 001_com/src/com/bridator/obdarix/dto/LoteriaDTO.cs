@@ -36,11 +36,6 @@ namespace com.bridator.obdarix.dto
             this.descripcion = descripcion;
         }
 
-        public virtual string getNumeroLoteria()
-        {
-            return numeroLoteria;
-        }
-
         public virtual void setNumeroLoteria(string numeroLoteria)
         {
             this.numeroLoteria = numeroLoteria;

@@ -48,11 +48,6 @@ namespace com.bridator.obdarix.dto
             this.idTransaccion = idTransaccion;
         }
 
-        public virtual string getIdProducto()
-        {
-            return idProducto;
-        }
-
         public virtual void setIdProducto(string idProducto)
         {
             this.idProducto = idProducto;

@@ -17,11 +17,6 @@ namespace com.bridator.obdarix.dto
         {
         }
 
-        public virtual string getIdUsuario()
-        {
-            return idUsuario;
-        }
-
         public virtual void setIdUsuario(string idUsuario)
         {
             this.idUsuario = idUsuario;
