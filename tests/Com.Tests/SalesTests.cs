@@ -11,10 +11,9 @@ namespace Com.Tests
 
 		public void Dispose() => sw.Dispose();
 
-		private PinesRequestDTO Pin(string codigo, string clave) => Fill(new PinesRequestDTO(), codigo, clave);
-
-		private static PinesRequestDTO Fill(PinesRequestDTO r, string codigo, string clave)
+		private static PinesRequestDTO Pin(string codigo, string clave)
 		{
+			var r = new PinesRequestDTO();
 			r.setCodigoProducto(codigo);
 			r.setClave(clave);
 			r.setCelular("3001234567");
