@@ -181,11 +181,16 @@ namespace com.bridator.obdarix
                     string[] data = com.bridator.obdarix.util.StringUtil.separar(response.getString(62), ":");
                     if (data != null && data.Length > 0)
                     {
-                        // These logs index data[1] and data[2], so a reply with fewer than three
-                        // records throws and the whole list comes back null.
+                        // These logs show at most the first three records, only those present.
                         logger.log("data1: " + data[0]);
-                        logger.log("data2: " + data[1]);
-                        logger.log("data3: " + data[2]);
+                        if (data.Length > 1)
+                        {
+                            logger.log("data2: " + data[1]);
+                        }
+                        if (data.Length > 2)
+                        {
+                            logger.log("data3: " + data[2]);
+                        }
                         result = new com.bridator.obdarix.dto.RecargaDTO[data.Length];
                         for (int i = 0; i < data.Length; i++)
                         {
