@@ -265,6 +265,10 @@ namespace java.lang
 		}
 
 		public static long parseLong(string s, int radix) => parse(s, radix);
+
+		public static long parseLong(string s) => parse(s, 10);
+
+		public static string toString(long l) => l.ToString(CultureInfo.InvariantCulture);
 	}
 
 	public sealed class Double : Object

@@ -66,18 +66,17 @@ Public Class DaviplataTests
         form.GetType().GetMethod("ProcessTabKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, {True})
     End Sub
 
-    <Fact>
-    Public Sub ADaviplataWalletIsLoaded()
+    Private Function Deposit(valor As String) As List(Of String)
         MyProject.Forms.MenuGirosPagos.btnPagoSubsidios.PerformClick()
         MyProject.Forms.MenuZenrolix.btnAbonoDaviplata.PerformClick()
         Dim cashIn = MyProject.Forms.DaviplataCashIn
         TypeAndTab(cashIn.daviplata, "3151234567")
-        TypeAndTab(cashIn.valor, "70000")
+        TypeAndTab(cashIn.valor, valor)
         cashIn.tipoDocumento.SelectedIndex = 1
         TypeAndTab(cashIn.documento, "1020304050")
         TypeAndTab(cashIn.celular, "3007654321")
         TypeAndTab(cashIn.daviplata_conf, "3151234567")
-        TypeAndTab(cashIn.valor_conf, "70000")
+        TypeAndTab(cashIn.valor_conf, valor)
         TypeAndTab(cashIn.documento_conf, "1020304050")
         TypeAndTab(cashIn.celular_conf, "3007654321")
         cashIn.Button1.PerformClick()
@@ -85,11 +84,25 @@ Public Class DaviplataTests
 
         Assert.Equal("3151234567", confirmacion.lbl_numero_daviplata.Text)
         confirmacion.clave.Text = Program.Clave
-        Dim messages = MessageBoxes.Answer(Sub() confirmacion.Button1.PerformClick())
+        Return MessageBoxes.Answer(Sub() confirmacion.Button1.PerformClick())
+    End Function
+
+    <Fact>
+    Public Sub ADaviplataWalletIsLoaded()
+        Dim messages = Deposit("70000")
 
         Dim abono = sw.State.Transactions.Single()
         Assert.Equal({"ABONO EXITOSO AL DAVIPLATA 3151234567 POR $ 70000 ID TRX " & abono.Id}, messages)
         Assert.Equal(430000, sw.State.Terminal(Program.TerminalId).Saldo)
         Assert.Equal("1020304050", abono.Datos("depositante"))
+    End Sub
+
+    <Fact>
+    Public Sub ADepositWhoseHundredthsPassTheIntRangeIsSentWhole()
+        sw.State.Terminal(Program.TerminalId).Saldo = 50000000
+        Dim messages = Deposit("42949673")
+
+        Dim abono = sw.State.Transactions.Single()
+        Assert.Equal({"ABONO EXITOSO AL DAVIPLATA 3151234567 POR $ 42949673 ID TRX " & abono.Id}, messages)
     End Sub
 End Class

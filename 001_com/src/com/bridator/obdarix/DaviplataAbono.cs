@@ -54,14 +54,14 @@ namespace com.bridator.obdarix
 			{
 				// Amount is given in whole units and sent in hundredths, so "1500" becomes 150000
 				// and field 4 becomes "000000150000". A non-numeric or null value lands in the
-				// "91" branch, and a value above 21474836 overflows the int.
-				int valor = Integer.parseInt(requestAbonoEfectivo.getValor().Trim()) * 100;
+				// "91" branch. The product is a long, so a large value does not wrap.
+				long valor = Long.parseLong(requestAbonoEfectivo.getValor().Trim()) * 100;
 				ISOMsg request = new ISOMsg();
 				request.setMTI("0220");
 				// Account number is left-padded with zeros to 19 digits.
 				request.set(new ISOField(2, ISOUtil.zeropad(requestAbonoEfectivo.getNumeroCuenta().Trim(), 19)));
 				request.set(new ISOField(3, ISOUtil.zeropad("17770", 6)));
-				request.set(new ISOField(4, ISOUtil.zeropad(Integer.toString(valor), 12)));
+				request.set(new ISOField(4, ISOUtil.zeropad(Long.toString(valor), 12)));
 				request.set(new ISOField(7, ISODate.getDateTime(new java.util.Date())));
 				request.set(new ISOField(25, requestAbonoEfectivo.getTipoProducto()));
 				request.set(new ISOField(32, requestAbonoEfectivo.getComercioId().Trim()));
