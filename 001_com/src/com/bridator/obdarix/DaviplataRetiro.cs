@@ -48,20 +48,20 @@ namespace com.bridator.obdarix
 			RetiroEfectivoDaviPlataDTO respuesta = new RetiroEfectivoDaviPlataDTO();
 
 			// The amount is whole units scaled by 100, for example "50000" becomes 5000000 and is
-			// padded to "000005000000" for field 4. Values above 21474836 overflow int, and a
-			// non-numeric or null amount ends in the catch.
-			int valorCentavos;
+			// padded to "000005000000" for field 4. The product is a long, so a large value does
+			// not wrap, and a non-numeric or null amount ends in the catch.
+			long valorCentavos;
 			ISOMsg request;
 			ISOMsg response;
 			try
 			{
-				valorCentavos = java.lang.Integer.parseInt(java.lang.String.instancehelper_trim(requestRetiroEfectivo.getValorRetirar())) * 100;
+				valorCentavos = java.lang.Long.parseLong(java.lang.String.instancehelper_trim(requestRetiroEfectivo.getValorRetirar())) * 100;
 				request = new ISOMsg();
 				request.setMTI("0220");
 				// The one-time code is zero-padded to 19 digits and carried in field 2.
 				request.set(new ISOField(2, ISOUtil.zeropad(java.lang.String.instancehelper_trim(requestRetiroEfectivo.getOtp()), 19)));
 				request.set(new ISOField(3, ISOUtil.zeropad("7777", 6)));
-				request.set(new ISOField(4, ISOUtil.zeropad(java.lang.Integer.toString(valorCentavos), 12)));
+				request.set(new ISOField(4, ISOUtil.zeropad(java.lang.Long.toString(valorCentavos), 12)));
 				request.set(new ISOField(7, ISODate.getDateTime(new java.util.Date())));
 				request.set(new ISOField(32, java.lang.String.instancehelper_trim(requestRetiroEfectivo.getComercio())));
 				request.set(new ISOField(41, java.lang.String.instancehelper_trim(requestRetiroEfectivo.getTerminal())));
@@ -102,6 +102,8 @@ namespace com.bridator.obdarix
 					throw;
 				}
 				java.lang.Throwable.instancehelper_printStackTrace(javaException, logger.getPrintStream());
+				respuesta.setError("99");
+				respuesta.setMensaje("ERROR REALIZANDO RETIRO DAVIPLATA");
 			}
 			finally
 			{
