@@ -18,6 +18,7 @@ namespace com.bridator.obdarix
 		{
 			this.channel = null;
 			this.channel = channel;
+			logger = LogSocketListener.getInstance();
 		}
 
 		[Throws(new string[]
