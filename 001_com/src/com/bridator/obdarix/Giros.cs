@@ -19,12 +19,13 @@ namespace com.bridator.obdarix
     {
         /// <summary>
         /// Takes a channel built elsewhere. It does not call connect; whoever creates the channel
-        /// decides its connection state. The static logger is not assigned here, so it holds
-        /// whatever the host/port constructor last set.
+        /// decides its connection state. It also assigns the static logger, which every instance
+        /// shares.
         /// </summary>
         public Giros(Channel channel)
         {
             this.channel = (Channel)null;
+            logger = LogSocketListener.getInstance();
             this.channel = channel;
         }
 
