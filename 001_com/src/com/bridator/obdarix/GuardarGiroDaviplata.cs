@@ -100,14 +100,16 @@ namespace com.bridator.obdarix{
 			}
 			catch (System.Exception ex)
 			{
-				// Only Java-mappable exceptions are logged and swallowed; anything else is
-				// rethrown after finally runs.
+				// Only Java-mappable exceptions are logged and returned as error "90" with the
+				// exception text; anything else is rethrown after finally runs.
 				java.lang.Exception mapped = ByteCodeHelper.MapException<java.lang.Exception>(ex, ByteCodeHelper.MapFlags.None);
 				if (mapped == null)
 				{
 					throw;
 				}
 				mapped.printStackTrace(GuardarGiroDaviplata.logger.getPrintStream());
+				giroDTO.setError("90");
+				giroDTO.setMensaje(mapped.toString());
 			}
 			finally
 			{
