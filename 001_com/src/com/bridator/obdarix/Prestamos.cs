@@ -25,12 +25,13 @@ namespace com.bridator.obdarix
 		private static LogSocketListener logger = null;
 
 		/// <summary>
-		/// Leaves the static logger untouched, so an exception in a later call fails on the logger
-		/// unless the host and port constructor has already run in this process.
+		/// Initialises the static logger, as the host and port constructor does, so later calls
+		/// can log their exceptions.
 		/// </summary>
 		public Prestamos(Channel channel)
 		{
 			this.channel = null;
+			logger = LogSocketListener.getInstance();
 			this.channel = channel;
 		}
 
