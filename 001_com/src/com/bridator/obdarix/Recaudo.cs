@@ -59,9 +59,9 @@ public class Recaudo : Object
 				{
 					// Field 4 holds the amount in hundredths; integer division drops the last two
 					// digits, so "000000150099" becomes 1500. A field that is not a whole number,
-					// or that does not fit in an int, throws here and is handled by the catch
+					// or that does not fit in a long, throws here and is handled by the catch
 					// below.
-					int num = Integer.parseInt(isomsg2.getString(4)) / 100;
+					int num = (int)(Long.parseLong(isomsg2.getString(4)) / 100);
 					informacionRecaudoDTO.setCodigoServicio(request.getCodigoServicio());
 					informacionRecaudoDTO.setReferencia(request.getReferencia());
 					informacionRecaudoDTO.setValor(num);
@@ -120,9 +120,9 @@ public class Recaudo : Object
 			isomsg.setMTI("0220");
 			isomsg.set(new ISOField(3, "770002"));
 			// The amount is sent in hundredths and padded to 12 digits: 1500 becomes
-			// "000000150000". The multiplication is done in int, so values above about 21 million
-			// overflow before padding.
-			isomsg.set(new ISOField(4, ISOUtil.zeropad(Integer.toString(request.getValor() * 100), 12)));
+			// "000000150000". The multiplication is done in long, so it does not overflow before
+			// padding.
+			isomsg.set(new ISOField(4, ISOUtil.zeropad(Long.toString((long)request.getValor() * 100), 12)));
 			isomsg.set(new ISOField(7, ISODate.getDateTime(new Date())));
 			// The terminal's trace number fills both field 11 (6 digits) and field 37 (12 digits),
 			// so the two fields always agree.
