@@ -729,11 +729,11 @@ namespace com.bridator.obdarix
                 string newvalor;
                 // Converts the amount to cents without decimal separator. "12.50" becomes "1250",
                 // and "150" becomes "15000". Only the first "." is removed, and the digits after
-                // it are taken as given, so "12.5" becomes "125". The result is then left-padded
+                // it are right-padded to two, so "12.5" becomes "1250". The result is then left-padded
                 // to 12 digits, so "1250" is sent as "000000001250".
                 if (valor.IndexOf('.') > 0)
                 {
-                    newvalor = valor.Substring(0, valor.IndexOf('.')) + valor.Substring(valor.IndexOf('.') + 1);
+                    newvalor = valor.Substring(0, valor.IndexOf('.')) + ISOUtil.zeropadRight(valor.Substring(valor.IndexOf('.') + 1), 2);
                 }
                 else
                 {
@@ -851,9 +851,9 @@ namespace com.bridator.obdarix
             string fechaPago = "00000000";
             try
             {
-                // "12.50" becomes "1250", which is sent as "000000001250". A value without "."
-                // throws here, so the method returns null.
-                string newvalor = valor.Substring(0, valor.IndexOf('.')) + valor.Substring(valor.IndexOf('.') + 1);
+                // "12.50" and "12.5" become "1250", which is sent as "000000001250". A value
+                // without "." throws here, so the method returns null.
+                string newvalor = valor.Substring(0, valor.IndexOf('.')) + ISOUtil.zeropadRight(valor.Substring(valor.IndexOf('.') + 1), 2);
                 if (fecha.Trim().Length > 0)
                     fechaPago = sdfParse.format(sdfBusqueda.parse(fecha));
                 ISOMsg mensajePago = new ISOMsg();
