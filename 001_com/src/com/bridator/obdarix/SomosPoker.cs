@@ -287,6 +287,7 @@ namespace com.bridator.obdarix
 			}
 			catch (global::java.lang.Exception e)
 			{
+				response = null;
 				e.printStackTrace(logger.getPrintStream());
 			}
 			finally
