@@ -11,13 +11,14 @@ namespace com.bridator.obdarix
 		}
 		private com.bridator.iso.Channel channel;
 		/// <summary>
-		/// Static, so it is shared by all instances. It is assigned only by the host/port
-		/// constructor, and the catch blocks that print to it rely on that.
+		/// Static, so it is shared by all instances. Both constructors assign it, and the catch
+		/// blocks print to it.
 		/// </summary>
 		private static com.bridator.obdarix.util.LogSocketListener logger = null;
 		public Subsidios(com.bridator.iso.Channel channel) : base()
 		{
 			InitBlock();
+			logger = com.bridator.obdarix.util.LogSocketListener.getInstance();
 			this.channel = channel;
 		}
 		[IKVM.Attributes.Throws(new System.String[]{ "java.io.FileNotFoundException" })]
