@@ -106,6 +106,9 @@ namespace org.jpos.iso
 
 		public static string zeropadRight(string s, int len) => s.Length >= len ? s : s.PadRight(len, '0');
 
+		/// <summary>Removes the trailing pad characters.</summary>
+		public static string unPadRight(string s, char c) => s.TrimEnd(c);
+
 		/// <summary>Removes leading zeros, keeping one when the text is only zeros.</summary>
 		public static string zeroUnPad(string s)
 		{

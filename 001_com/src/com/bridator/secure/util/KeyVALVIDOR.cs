@@ -124,7 +124,7 @@ namespace com.bridator.secure.util
 				byte[] bytes = org.apache.commons.codec.binary.Base64.decodeBase64(java.lang.String.instancehelper_getBytes(value));  
                 byte[] output = cipher.doFinal(bytes);  
                 string result2 = java.lang.String.newhelper(output, "UTF8");
-				string result = org.jpos.iso.ISOUtil.zeroUnPad(result2);
+				string result = org.jpos.iso.ISOUtil.unPadRight(result2, ' ');
 				return result;
 			}
 			catch (System.Exception exception)
