@@ -24,7 +24,7 @@ namespace com.bridator.obdarix
         /// </summary>
         public Giros(Channel channel)
         {
-            this.channel = (Channel)null;
+            this.channel = null;
             logger = LogSocketListener.getInstance();
             this.channel = channel;
         }
@@ -35,11 +35,11 @@ namespace com.bridator.obdarix
         /// </summary>
         public Giros(string host, int port)
         {
-            channel = (Channel)null;
+            channel = null;
             // The logger is static, so this assignment replaces the one seen by all instances.
             logger = LogSocketListener.getInstance();
             channel = new Channel(host, port);
-            logger.log("" + (object)this.getClass() + " " + "Conectando ");
+            logger.log("" + this.getClass() + " " + "Conectando ");
             channel.connect();
         }
 
@@ -50,21 +50,16 @@ namespace com.bridator.obdarix
         /// </summary>
         public virtual OficinaGiroDTO[] getOficinas()
         {
-            OficinaGiroDTO[] oficinaGiroDtoArray = (OficinaGiroDTO[])null;
+            OficinaGiroDTO[] oficinaGiroDtoArray = null;
             try
             {
-                ISOMsg isoMsg1 = new ISOMsg();
-                isoMsg1.setMTI("0220");
-                ISOMsg isoMsg2 = isoMsg1;
-                ISOField isoField = new ISOField(3, "660001");
-                isoMsg2.set((ISOComponent)isoField);
-                ISOMsg isoMsg3 = isoMsg1;
-                isoField = new ISOField(7, ISODate.getDateTime(new Date()));
-                isoMsg3.set((ISOComponent)isoField);
-                ISOMsg msg = isoMsg1;
+                ISOMsg requestMsg = new ISOMsg();
+                requestMsg.setMTI("0220");
+                requestMsg.set(new ISOField(3, "660001"));
+                requestMsg.set(new ISOField(7, ISODate.getDateTime(new Date())));
                 // Blocks until the host answers. A null reply is treated the same as a rejected
                 // request.
-                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                ISOMsg responseMsg = this.channel.sendAndReceive(requestMsg);
                 // In ISO 8583, response code "00" in field 39 means approved. Any other code
                 // leaves the result null.
                 if (responseMsg != null && responseMsg.getString(39).Equals("00"))
@@ -108,10 +103,9 @@ namespace com.bridator.obdarix
                     }
                     catch (IOException ex)
                     {
-                        IOException iOexception = ex;
                         // A failure to disconnect is only logged, so it never hides the method's
                         // result.
-                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, null, ex);
                     }
                 }
             }
@@ -126,20 +120,15 @@ namespace com.bridator.obdarix
         /// </summary>
         public virtual OficinaGiroDTO[] getOficinasDestino(string codigoOficina)
         {
-            OficinaGiroDTO[] oficinaGiroDtoArray = (OficinaGiroDTO[])null;
+            OficinaGiroDTO[] oficinaGiroDtoArray = null;
             try
             {
-                ISOMsg isoMsg1 = new ISOMsg();
-                isoMsg1.setMTI("0220");
-                ISOMsg isoMsg2 = isoMsg1;
-                ISOField isoField = new ISOField(3, "660002");
-                isoMsg2.set((ISOComponent)isoField);
-                ISOMsg isoMsg3 = isoMsg1;
+                ISOMsg requestMsg = new ISOMsg();
+                requestMsg.setMTI("0220");
+                requestMsg.set(new ISOField(3, "660002"));
                 // A null codigoOficina throws here, before anything is sent.
-                isoField = new ISOField(42, codigoOficina.Trim());
-                isoMsg3.set((ISOComponent)isoField);
-                ISOMsg msg = isoMsg1;
-                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                requestMsg.set(new ISOField(42, codigoOficina.Trim()));
+                ISOMsg responseMsg = this.channel.sendAndReceive(requestMsg);
                 if (responseMsg != null && responseMsg.getString(39).Equals("00"))
                 {
                     string[] strArray = StringUtil.separar(responseMsg.getString(63), "|");
@@ -171,8 +160,7 @@ namespace com.bridator.obdarix
                     }
                     catch (IOException ex)
                     {
-                        IOException iOexception = ex;
-                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, null, ex);
                     }
                 }
             }
@@ -192,24 +180,17 @@ namespace com.bridator.obdarix
         {
             // Holds the charges flag as 1 or 0 so it can go in the request string.
             int num = cargos ? 1 : 0;
-            CotizacionDTO cotizacionDto = (CotizacionDTO)null;
+            CotizacionDTO cotizacionDto = null;
             try
             {
-                ISOMsg isoMsg1 = new ISOMsg();
-                isoMsg1.setMTI("0220");
-                ISOMsg isoMsg2 = isoMsg1;
-                ISOField isoField = new ISOField(3, "660003");
-                isoMsg2.set((ISOComponent)isoField);
-                ISOMsg isoMsg3 = isoMsg1;
-                isoField = new ISOField(7, ISODate.getDateTime(new Date()));
-                isoMsg3.set((ISOComponent)isoField);
-                ISOMsg isoMsg4 = isoMsg1;
+                ISOMsg requestMsg = new ISOMsg();
+                requestMsg.setMTI("0220");
+                requestMsg.set(new ISOField(3, "660003"));
+                requestMsg.set(new ISOField(7, ISODate.getDateTime(new Date())));
                 // Field 63 format is "rem:dest:valor:flag". For example, offices 001 and 002, a
                 // value of 50000 and charges set give "001:002:50000:1".
-                isoField = new ISOField(63, idOficinaRem + ":" + idOficinaDest + ":" + (object)valor + ":" + (num == 0 ? (object)"0" : (object)"1"));
-                isoMsg4.set((ISOComponent)isoField);
-                ISOMsg msg = isoMsg1;
-                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                requestMsg.set(new ISOField(63, idOficinaRem + ":" + idOficinaDest + ":" + valor + ":" + (num == 0 ? "0" : "1")));
+                ISOMsg responseMsg = this.channel.sendAndReceive(requestMsg);
                 if (responseMsg != null && responseMsg.getString(39).Equals("00"))
                 {
                     // The reply has five "|"-separated numbers in the order valor giro, flete,
@@ -241,8 +222,7 @@ namespace com.bridator.obdarix
                     }
                     catch (IOException ex)
                     {
-                        IOException iOexception = ex;
-                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, null, ex);
                     }
                 }
             }
@@ -259,63 +239,38 @@ namespace com.bridator.obdarix
           GiroDTO giroDTO,
           UsuarioDTO usuarioDTO)
         {
-            ResponseGiroDTO responseGiroDto = (ResponseGiroDTO)null;
+            ResponseGiroDTO responseGiroDto = null;
             try
             {
-                ISOMsg isoMsg1 = new ISOMsg();
-                isoMsg1.setMTI("0220");
-                ISOMsg isoMsg2 = isoMsg1;
-                ISOField isoField1 = new ISOField(3, "660004");
-                isoMsg2.set((ISOComponent)isoField1);
+                ISOMsg requestMsg = new ISOMsg();
+                requestMsg.setMTI("0220");
+                requestMsg.set(new ISOField(3, "660004"));
                 // Amounts are sent in hundredths, padded with zeros to 12 digits. For example, a
                 // value of 1500 gives 150000, which is sent as "000000150000". The getter's result
                 // is cast to int before the multiplication. The product is an int, so it must stay
                 // within int range.
-                int num1 = (int)giroDTO.getValor() * 100;
-                ISOMsg isoMsg3 = isoMsg1;
-                ISOField isoField2 = new ISOField(4, ISOUtil.zeropad(Integer.toString(num1), 12));
-                isoMsg3.set((ISOComponent)isoField2);
+                int valor = (int)giroDTO.getValor() * 100;
+                requestMsg.set(new ISOField(4, ISOUtil.zeropad(Integer.toString(valor), 12)));
                 // Flete goes in field 5 with the same cents and zero-padding rule as the value.
-                int num2 = (int)giroDTO.getFlete() * 100;
-                ISOMsg isoMsg4 = isoMsg1;
-                ISOField isoField3 = new ISOField(5, ISOUtil.zeropad(Integer.toString(num2), 12));
-                isoMsg4.set((ISOComponent)isoField3);
+                int flete = (int)giroDTO.getFlete() * 100;
+                requestMsg.set(new ISOField(5, ISOUtil.zeropad(Integer.toString(flete), 12)));
                 // Otros goes in field 6 with the same rule.
-                int num3 = (int)giroDTO.getOtros() * 100;
-                ISOMsg isoMsg5 = isoMsg1;
-                ISOField isoField4 = new ISOField(6, ISOUtil.zeropad(Integer.toString(num3), 12));
-                isoMsg5.set((ISOComponent)isoField4);
-                ISOMsg isoMsg6 = isoMsg1;
-                ISOField isoField5 = new ISOField(7, ISODate.getDateTime(new Date()));
-                isoMsg6.set((ISOComponent)isoField5);
-                ISOMsg isoMsg7 = isoMsg1;
+                int otros = (int)giroDTO.getOtros() * 100;
+                requestMsg.set(new ISOField(6, ISOUtil.zeropad(Integer.toString(otros), 12)));
+                requestMsg.set(new ISOField(7, ISODate.getDateTime(new Date())));
                 // Field 32 carries the merchant id, 41 the terminal, 42 the point of sale and 43
                 // the user's clave. Payment and cancellation send the same four fields.
-                ISOField isoField6 = new ISOField(32, usuarioDTO.getComercioId());
-                isoMsg7.set((ISOComponent)isoField6);
-                ISOMsg isoMsg8 = isoMsg1;
-                ISOField isoField7 = new ISOField(41, usuarioDTO.getTerminalId());
-                isoMsg8.set((ISOComponent)isoField7);
-                ISOMsg isoMsg9 = isoMsg1;
-                ISOField isoField8 = new ISOField(42, usuarioDTO.getPuntodeventaId());
-                isoMsg9.set((ISOComponent)isoField8);
-                ISOMsg isoMsg10 = isoMsg1;
-                ISOField isoField9 = new ISOField(43, usuarioDTO.getClave());
-                isoMsg10.set((ISOComponent)isoField9);
-                ISOMsg isoMsg11 = isoMsg1;
+                requestMsg.set(new ISOField(32, usuarioDTO.getComercioId()));
+                requestMsg.set(new ISOField(41, usuarioDTO.getTerminalId()));
+                requestMsg.set(new ISOField(42, usuarioDTO.getPuntodeventaId()));
+                requestMsg.set(new ISOField(43, usuarioDTO.getClave()));
                 // Sender and recipient are serialized through their ToString methods into fields
                 // 61 and 62. The transfer itself goes into field 63, so the host depends on the
                 // format those methods produce.
-                ISOField isoField10 = new ISOField(61, giroDTO.getRemitente().ToString());
-                isoMsg11.set((ISOComponent)isoField10);
-                ISOMsg isoMsg12 = isoMsg1;
-                ISOField isoField11 = new ISOField(62, giroDTO.getDestinatario().ToString());
-                isoMsg12.set((ISOComponent)isoField11);
-                ISOMsg isoMsg13 = isoMsg1;
-                ISOField isoField12 = new ISOField(63, giroDTO.ToString());
-                isoMsg13.set((ISOComponent)isoField12);
-                ISOMsg msg = isoMsg1;
-                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                requestMsg.set(new ISOField(61, giroDTO.getRemitente().ToString()));
+                requestMsg.set(new ISOField(62, giroDTO.getDestinatario().ToString()));
+                requestMsg.set(new ISOField(63, giroDTO.ToString()));
+                ISOMsg responseMsg = this.channel.sendAndReceive(requestMsg);
                 if (responseMsg != null)
                 {
                     responseGiroDto = new ResponseGiroDTO();
@@ -354,8 +309,7 @@ namespace com.bridator.obdarix
                     }
                     catch (IOException ex)
                     {
-                        IOException iOexception = ex;
-                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, null, ex);
                     }
                 }
             }
@@ -371,32 +325,21 @@ namespace com.bridator.obdarix
           string documento,
           string pin)
         {
-            ResponseGiroDTO responseGiroDto = (ResponseGiroDTO)null;
+            ResponseGiroDTO responseGiroDto = null;
             try
             {
-                ISOMsg isoMsg1 = new ISOMsg();
-                isoMsg1.setMTI("0220");
-                ISOMsg isoMsg2 = isoMsg1;
-                ISOField isoField1 = new ISOField(3, "660005");
-                isoMsg2.set((ISOComponent)isoField1);
-                ISOMsg isoMsg3 = isoMsg1;
-                ISOField isoField2 = new ISOField(7, ISODate.getDateTime(new Date()));
-                isoMsg3.set((ISOComponent)isoField2);
-                ISOMsg isoMsg4 = isoMsg1;
+                ISOMsg requestMsg = new ISOMsg();
+                requestMsg.setMTI("0220");
+                requestMsg.set(new ISOField(3, "660005"));
+                requestMsg.set(new ISOField(7, ISODate.getDateTime(new Date())));
                 // The trace number is the fixed string "1" here, unlike payment and cancellation,
                 // which take it from the user.
-                ISOField isoField3 = new ISOField(11, "1");
-                isoMsg4.set((ISOComponent)isoField3);
-                ISOMsg isoMsg5 = isoMsg1;
+                requestMsg.set(new ISOField(11, "1"));
                 // The pin goes in field 63 and the document in field 123. Other operations use
                 // these fields differently.
-                ISOField isoField4 = new ISOField(63, pin);
-                isoMsg5.set((ISOComponent)isoField4);
-                ISOMsg isoMsg6 = isoMsg1;
-                ISOField isoField5 = new ISOField(123, documento);
-                isoMsg6.set((ISOComponent)isoField5);
-                ISOMsg msg = isoMsg1;
-                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                requestMsg.set(new ISOField(63, pin));
+                requestMsg.set(new ISOField(123, documento));
+                ISOMsg responseMsg = this.channel.sendAndReceive(requestMsg);
                 if (responseMsg != null && responseMsg.getString(39).Equals("00"))
                 {
                     // Field 63 of the reply is ";"-separated. Index 0 is put in error, 1 is the
@@ -436,8 +379,7 @@ namespace com.bridator.obdarix
                     }
                     catch (IOException ex)
                     {
-                        IOException iOexception = ex;
-                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, null, ex);
                     }
                 }
             }
@@ -454,47 +396,26 @@ namespace com.bridator.obdarix
           string idGiro,
           string pin)
         {
-            ResponseGiroDTO responseGiroDto = (ResponseGiroDTO)null;
+            ResponseGiroDTO responseGiroDto = null;
             try
             {
-                ISOMsg isoMsg1 = new ISOMsg();
-                isoMsg1.setMTI("0220");
-                ISOMsg isoMsg2 = isoMsg1;
-                ISOField isoField1 = new ISOField(3, "660006");
-                isoMsg2.set((ISOComponent)isoField1);
-                ISOMsg isoMsg3 = isoMsg1;
-                ISOField isoField2 = new ISOField(7, ISODate.getDateTime(new Date()));
-                isoMsg3.set((ISOComponent)isoField2);
-                ISOMsg isoMsg4 = isoMsg1;
+                ISOMsg requestMsg = new ISOMsg();
+                requestMsg.setMTI("0220");
+                requestMsg.set(new ISOField(3, "660006"));
+                requestMsg.set(new ISOField(7, ISODate.getDateTime(new Date())));
                 // The user's trace number appears twice: padded to 6 digits for field 11 and to 12
                 // digits for field 37. For example, 42 becomes "000042" and "000000000042".
-                ISOField isoField3 = new ISOField(11, ISOUtil.zeropad(Integer.toString(usuarioDTO.getTrace()), 6));
-                isoMsg4.set((ISOComponent)isoField3);
-                ISOMsg isoMsg5 = isoMsg1;
-                ISOField isoField4 = new ISOField(37, ISOUtil.zeropad(Integer.toString(usuarioDTO.getTrace()), 12));
-                isoMsg5.set((ISOComponent)isoField4);
-                ISOMsg isoMsg6 = isoMsg1;
-                ISOField isoField5 = new ISOField(32, usuarioDTO.getComercioId());
-                isoMsg6.set((ISOComponent)isoField5);
-                ISOMsg isoMsg7 = isoMsg1;
-                ISOField isoField6 = new ISOField(41, usuarioDTO.getTerminalId());
-                isoMsg7.set((ISOComponent)isoField6);
-                ISOMsg isoMsg8 = isoMsg1;
-                ISOField isoField7 = new ISOField(42, usuarioDTO.getPuntodeventaId());
-                isoMsg8.set((ISOComponent)isoField7);
-                ISOMsg isoMsg9 = isoMsg1;
-                ISOField isoField8 = new ISOField(43, usuarioDTO.getClave());
-                isoMsg9.set((ISOComponent)isoField8);
-                ISOMsg isoMsg10 = isoMsg1;
+                requestMsg.set(new ISOField(11, ISOUtil.zeropad(Integer.toString(usuarioDTO.getTrace()), 6)));
+                requestMsg.set(new ISOField(37, ISOUtil.zeropad(Integer.toString(usuarioDTO.getTrace()), 12)));
+                requestMsg.set(new ISOField(32, usuarioDTO.getComercioId()));
+                requestMsg.set(new ISOField(41, usuarioDTO.getTerminalId()));
+                requestMsg.set(new ISOField(42, usuarioDTO.getPuntodeventaId()));
+                requestMsg.set(new ISOField(43, usuarioDTO.getClave()));
                 // The pin goes in field 62 and the transfer id in field 63. Cancellation puts the
                 // transfer id in field 62 instead.
-                ISOField isoField9 = new ISOField(62, pin);
-                isoMsg10.set((ISOComponent)isoField9);
-                ISOMsg isoMsg11 = isoMsg1;
-                ISOField isoField10 = new ISOField(63, idGiro);
-                isoMsg11.set((ISOComponent)isoField10);
-                ISOMsg msg = isoMsg1;
-                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                requestMsg.set(new ISOField(62, pin));
+                requestMsg.set(new ISOField(63, idGiro));
+                ISOMsg responseMsg = this.channel.sendAndReceive(requestMsg);
                 if (responseMsg != null)
                 {
                     responseGiroDto = new ResponseGiroDTO();
@@ -520,8 +441,7 @@ namespace com.bridator.obdarix
                     }
                     catch (IOException ex)
                     {
-                        IOException iOexception = ex;
-                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, null, ex);
                     }
                 }
             }
@@ -540,49 +460,26 @@ namespace com.bridator.obdarix
           string observaciones,
           UsuarioDTO dto)
         {
-            string str = (string)null;
+            string str = null;
             try
             {
-                ISOMsg isoMsg1 = new ISOMsg();
-                isoMsg1.setMTI("0220");
-                ISOMsg isoMsg2 = isoMsg1;
-                ISOField isoField1 = new ISOField(3, "660007");
-                isoMsg2.set((ISOComponent)isoField1);
-                ISOMsg isoMsg3 = isoMsg1;
-                ISOField isoField2 = new ISOField(7, ISODate.getDateTime(new Date()));
-                isoMsg3.set((ISOComponent)isoField2);
-                ISOMsg isoMsg4 = isoMsg1;
+                ISOMsg requestMsg = new ISOMsg();
+                requestMsg.setMTI("0220");
+                requestMsg.set(new ISOField(3, "660007"));
+                requestMsg.set(new ISOField(7, ISODate.getDateTime(new Date())));
                 // Here field 11 holds the trace unpadded, so 42 is sent as "42". Field 37 below
                 // still pads it to 12 digits.
-                ISOField isoField3 = new ISOField(11, Integer.toString(dto.getTrace()));
-                isoMsg4.set((ISOComponent)isoField3);
-                ISOMsg isoMsg5 = isoMsg1;
-                ISOField isoField4 = new ISOField(32, dto.getComercioId());
-                isoMsg5.set((ISOComponent)isoField4);
-                ISOMsg isoMsg6 = isoMsg1;
-                ISOField isoField5 = new ISOField(37, ISOUtil.zeropad(Integer.toString(dto.getTrace()), 12));
-                isoMsg6.set((ISOComponent)isoField5);
-                ISOMsg isoMsg7 = isoMsg1;
-                ISOField isoField6 = new ISOField(41, dto.getTerminalId());
-                isoMsg7.set((ISOComponent)isoField6);
-                ISOMsg isoMsg8 = isoMsg1;
-                ISOField isoField7 = new ISOField(42, dto.getPuntodeventaId());
-                isoMsg8.set((ISOComponent)isoField7);
-                ISOMsg isoMsg9 = isoMsg1;
-                ISOField isoField8 = new ISOField(43, dto.getClave());
-                isoMsg9.set((ISOComponent)isoField8);
-                ISOMsg isoMsg10 = isoMsg1;
+                requestMsg.set(new ISOField(11, Integer.toString(dto.getTrace())));
+                requestMsg.set(new ISOField(32, dto.getComercioId()));
+                requestMsg.set(new ISOField(37, ISOUtil.zeropad(Integer.toString(dto.getTrace()), 12)));
+                requestMsg.set(new ISOField(41, dto.getTerminalId()));
+                requestMsg.set(new ISOField(42, dto.getPuntodeventaId()));
+                requestMsg.set(new ISOField(43, dto.getClave()));
                 // Traslado goes in field 61, the transfer id in 62 and the observations in 63.
-                ISOField isoField9 = new ISOField(61, traslado);
-                isoMsg10.set((ISOComponent)isoField9);
-                ISOMsg isoMsg11 = isoMsg1;
-                ISOField isoField10 = new ISOField(62, idGiro);
-                isoMsg11.set((ISOComponent)isoField10);
-                ISOMsg isoMsg12 = isoMsg1;
-                ISOField isoField11 = new ISOField(63, observaciones);
-                isoMsg12.set((ISOComponent)isoField11);
-                ISOMsg msg = isoMsg1;
-                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                requestMsg.set(new ISOField(61, traslado));
+                requestMsg.set(new ISOField(62, idGiro));
+                requestMsg.set(new ISOField(63, observaciones));
+                ISOMsg responseMsg = this.channel.sendAndReceive(requestMsg);
                 // The return value does not show whether the cancellation was approved, because
                 // field 39 is never read. Callers get only the host's text.
                 str = responseMsg == null ? "HA OCURRIDO UN ERROR AL INTENTAR ANULAR EL GIRO" : responseMsg.getString(123);
@@ -604,8 +501,7 @@ namespace com.bridator.obdarix
                     }
                     catch (IOException ex)
                     {
-                        IOException iOexception = ex;
-                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, null, ex);
                     }
                 }
             }
@@ -622,40 +518,21 @@ namespace com.bridator.obdarix
           string idGiro,
           UsuarioDTO dto)
         {
-            string str = (string)null;
+            string str = null;
             try
             {
-                ISOMsg isoMsg1 = new ISOMsg();
-                isoMsg1.setMTI("0220");
-                ISOMsg isoMsg2 = isoMsg1;
-                ISOField isoField1 = new ISOField(3, "660008");
-                isoMsg2.set((ISOComponent)isoField1);
-                ISOMsg isoMsg3 = isoMsg1;
-                ISOField isoField2 = new ISOField(7, ISODate.getDateTime(new Date()));
-                isoMsg3.set((ISOComponent)isoField2);
-                ISOMsg isoMsg4 = isoMsg1;
-                ISOField isoField3 = new ISOField(11, Integer.toString(dto.getTrace()));
-                isoMsg4.set((ISOComponent)isoField3);
-                ISOMsg isoMsg5 = isoMsg1;
-                ISOField isoField4 = new ISOField(32, dto.getComercioId());
-                isoMsg5.set((ISOComponent)isoField4);
-                ISOMsg isoMsg6 = isoMsg1;
-                ISOField isoField5 = new ISOField(37, ISOUtil.zeropad(Integer.toString(dto.getTrace()), 12));
-                isoMsg6.set((ISOComponent)isoField5);
-                ISOMsg isoMsg7 = isoMsg1;
-                ISOField isoField6 = new ISOField(41, dto.getTerminalId());
-                isoMsg7.set((ISOComponent)isoField6);
-                ISOMsg isoMsg8 = isoMsg1;
-                ISOField isoField7 = new ISOField(42, dto.getPuntodeventaId());
-                isoMsg8.set((ISOComponent)isoField7);
-                ISOMsg isoMsg9 = isoMsg1;
-                ISOField isoField8 = new ISOField(43, dto.getClave());
-                isoMsg9.set((ISOComponent)isoField8);
-                ISOMsg isoMsg10 = isoMsg1;
-                ISOField isoField9 = new ISOField(62, idGiro);
-                isoMsg10.set((ISOComponent)isoField9);
-                ISOMsg msg = isoMsg1;
-                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                ISOMsg requestMsg = new ISOMsg();
+                requestMsg.setMTI("0220");
+                requestMsg.set(new ISOField(3, "660008"));
+                requestMsg.set(new ISOField(7, ISODate.getDateTime(new Date())));
+                requestMsg.set(new ISOField(11, Integer.toString(dto.getTrace())));
+                requestMsg.set(new ISOField(32, dto.getComercioId()));
+                requestMsg.set(new ISOField(37, ISOUtil.zeropad(Integer.toString(dto.getTrace()), 12)));
+                requestMsg.set(new ISOField(41, dto.getTerminalId()));
+                requestMsg.set(new ISOField(42, dto.getPuntodeventaId()));
+                requestMsg.set(new ISOField(43, dto.getClave()));
+                requestMsg.set(new ISOField(62, idGiro));
+                ISOMsg responseMsg = this.channel.sendAndReceive(requestMsg);
                 str = responseMsg == null ? "HA OCURRIDO UN ERROR AL INTENTAR ANULAR EL GIRO" : responseMsg.getString(123);
             }
             catch (System.Exception ex)
@@ -675,8 +552,7 @@ namespace com.bridator.obdarix
                     }
                     catch (IOException ex)
                     {
-                        IOException iOexception = ex;
-                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, null, ex);
                     }
                 }
             }
@@ -690,34 +566,23 @@ namespace com.bridator.obdarix
         /// </summary>
         public virtual PersonaGiroDTO consultarCliente(string cedula)
         {
-            PersonaGiroDTO personaGiroDto = (PersonaGiroDTO)null;
+            PersonaGiroDTO personaGiroDto = null;
             try
             {
-                ISOMsg isoMsg1 = new ISOMsg();
-                isoMsg1.setMTI("0220");
-                ISOMsg isoMsg2 = isoMsg1;
-                ISOField isoField1 = new ISOField(3, "660009");
-                isoMsg2.set((ISOComponent)isoField1);
-                ISOMsg isoMsg3 = isoMsg1;
-                ISOField isoField2 = new ISOField(7, ISODate.getDateTime(new Date()));
-                isoMsg3.set((ISOComponent)isoField2);
-                ISOMsg isoMsg4 = isoMsg1;
+                ISOMsg requestMsg = new ISOMsg();
+                requestMsg.setMTI("0220");
+                requestMsg.set(new ISOField(3, "660009"));
+                requestMsg.set(new ISOField(7, ISODate.getDateTime(new Date())));
                 // The trace is the constant "000900", and field 37 is that same constant padded to
                 // 12 digits, "000000000900". Every lookup sends the same pair.
-                ISOField isoField3 = new ISOField(11, "000900");
-                isoMsg4.set((ISOComponent)isoField3);
-                ISOMsg isoMsg5 = isoMsg1;
-                ISOField isoField4 = new ISOField(37, ISOUtil.zeropad("000900", 12));
-                isoMsg5.set((ISOComponent)isoField4);
-                ISOMsg isoMsg6 = isoMsg1;
+                requestMsg.set(new ISOField(11, "000900"));
+                requestMsg.set(new ISOField(37, ISOUtil.zeropad("000900", 12)));
                 // A null cedula throws here, before anything is sent.
-                ISOField isoField5 = new ISOField(63, cedula.Trim());
-                isoMsg6.set((ISOComponent)isoField5);
-                ISOMsg msg = isoMsg1;
-                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                requestMsg.set(new ISOField(63, cedula.Trim()));
+                ISOMsg responseMsg = this.channel.sendAndReceive(requestMsg);
                 if (responseMsg == null)
                 {
-                    personaGiroDto = (PersonaGiroDTO)null;
+                    personaGiroDto = null;
                 }
                 else
                 {
@@ -752,8 +617,7 @@ namespace com.bridator.obdarix
                     }
                     catch (IOException ex)
                     {
-                        IOException iOexception = ex;
-                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, null, ex);
                     }
                 }
             }
@@ -768,29 +632,18 @@ namespace com.bridator.obdarix
         /// </summary>
         public virtual CajaDTO consultarCaja(UsuarioDTO dto)
         {
-            CajaDTO cajaDto = (CajaDTO)null;
+            CajaDTO cajaDto = null;
             try
             {
-                ISOMsg isoMsg1 = new ISOMsg();
-                isoMsg1.setMTI("0220");
-                ISOMsg isoMsg2 = isoMsg1;
-                ISOField isoField1 = new ISOField(3, "660010");
-                isoMsg2.set((ISOComponent)isoField1);
-                ISOMsg isoMsg3 = isoMsg1;
-                ISOField isoField2 = new ISOField(7, ISODate.getDateTime(new Date()));
-                isoMsg3.set((ISOComponent)isoField2);
-                ISOMsg isoMsg4 = isoMsg1;
+                ISOMsg requestMsg = new ISOMsg();
+                requestMsg.setMTI("0220");
+                requestMsg.set(new ISOField(3, "660010"));
+                requestMsg.set(new ISOField(7, ISODate.getDateTime(new Date())));
                 // Uses the same constant trace pair as consultarCliente.
-                ISOField isoField3 = new ISOField(11, "000900");
-                isoMsg4.set((ISOComponent)isoField3);
-                ISOMsg isoMsg5 = isoMsg1;
-                ISOField isoField4 = new ISOField(37, ISOUtil.zeropad("000900", 12));
-                isoMsg5.set((ISOComponent)isoField4);
-                ISOMsg isoMsg6 = isoMsg1;
-                ISOField isoField5 = new ISOField(41, dto.getTerminalId());
-                isoMsg6.set((ISOComponent)isoField5);
-                ISOMsg msg = isoMsg1;
-                ISOMsg responseMsg = this.channel.sendAndReceive(msg);
+                requestMsg.set(new ISOField(11, "000900"));
+                requestMsg.set(new ISOField(37, ISOUtil.zeropad("000900", 12)));
+                requestMsg.set(new ISOField(41, dto.getTerminalId()));
+                ISOMsg responseMsg = this.channel.sendAndReceive(requestMsg);
                 // The DTO is created before the reply is checked, so callers test estado instead
                 // of testing for null.
                 cajaDto = new CajaDTO();
@@ -836,8 +689,7 @@ namespace com.bridator.obdarix
                     }
                     catch (IOException ex)
                     {
-                        IOException iOexception = ex;
-                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, (string)null, (Exception)iOexception);
+                        Logger.getLogger(Class.forName("com.bridator.obdarix.Giros").getName()).log(Level.SEVERE, null, ex);
                     }
                 }
             }
