@@ -37,7 +37,7 @@ namespace com.bridator.obdarix
 		{
 			com.bridator.obdarix.dto.ControlDispersionDTO controlDispersionDTO = new com.bridator.obdarix.dto.ControlDispersionDTO();
 			org.jpos.iso.ISOMsg isoMsg;
-			org.jpos.iso.ISOMsg isoMsg1;
+			org.jpos.iso.ISOMsg isoResponse;
 			try
 			{
 				isoMsg = new org.jpos.iso.ISOMsg();
@@ -49,23 +49,23 @@ namespace com.bridator.obdarix
 				isoMsg.set(new org.jpos.iso.ISOField(41, idPrograma));
 				isoMsg.set(new org.jpos.iso.ISOField(42, idTerminal));
 				isoMsg.set(new org.jpos.iso.ISOField(43, clave));
-				isoMsg1 = channel.sendAndReceive(isoMsg);
+				isoResponse = channel.sendAndReceive(isoMsg);
 				// A null reply means no answer arrived on the channel and is reported as a
 				// connection failure.
-				if (isoMsg1 == null)
+				if (isoResponse == null)
 				{
 					controlDispersionDTO.setResponse("99");
 					controlDispersionDTO.setError("NO se establecio conexion con el servidor");
 				}
-				else if (!isoMsg1.getString(39).Equals("00"))
+				else if (!isoResponse.getString(39).Equals("00"))
 				{
 					controlDispersionDTO.setResponse("99");
-					controlDispersionDTO.setError(isoMsg1.getString(63));
+					controlDispersionDTO.setError(isoResponse.getString(63));
 				}
 				else
 				{
 					controlDispersionDTO.setResponse("00");
-					controlDispersionDTO.setError(isoMsg1.getString(63));
+					controlDispersionDTO.setError(isoResponse.getString(63));
 				}
 			}
 			catch (Exception exception)
@@ -106,7 +106,7 @@ namespace com.bridator.obdarix
 		{
 			com.bridator.obdarix.dto.ControlDispersionDTO controlDispersionDTO = new com.bridator.obdarix.dto.ControlDispersionDTO();
 			org.jpos.iso.ISOMsg isoMsg;
-			org.jpos.iso.ISOMsg isoMsg1;
+			org.jpos.iso.ISOMsg isoResponse;
 			try
 			{
 				isoMsg = new org.jpos.iso.ISOMsg();
@@ -114,22 +114,22 @@ namespace com.bridator.obdarix
 				isoMsg.set(new org.jpos.iso.ISOField(3, "880010"));
 				isoMsg.set(new org.jpos.iso.ISOField(7, org.jpos.iso.ISODate.getDateTime(new java.util.Date())));
 				isoMsg.set(new org.jpos.iso.ISOField(41, idTerminal));
-				isoMsg1 = channel.sendAndReceive(isoMsg);
-				java.lang.System.@out.println((object)isoMsg1);
-				if (isoMsg1 == null)
+				isoResponse = channel.sendAndReceive(isoMsg);
+				java.lang.System.@out.println((object)isoResponse);
+				if (isoResponse == null)
 				{
 					controlDispersionDTO.setResponse("99");
 					controlDispersionDTO.setError("NO se establecio conexion con el servidor");
 				}
-				else if (!isoMsg1.getString(39).Equals("00"))
+				else if (!isoResponse.getString(39).Equals("00"))
 				{
 					controlDispersionDTO.setResponse("99");
-					controlDispersionDTO.setError(isoMsg1.getString(63));
+					controlDispersionDTO.setError(isoResponse.getString(63));
 				}
 				else
 				{
 					controlDispersionDTO.setResponse("00");
-					controlDispersionDTO.setDataresponse(isoMsg1.getString(124));
+					controlDispersionDTO.setDataresponse(isoResponse.getString(124));
 				}
 			}
 			catch (Exception exception)
@@ -172,21 +172,21 @@ namespace com.bridator.obdarix
 				isoMsg.set(new org.jpos.iso.ISOField(7, org.jpos.iso.ISODate.getDateTime(new java.util.Date())));
 				isoMsg.set(new org.jpos.iso.ISOField(41, idTerminal));
 				isoMsg.set(new org.jpos.iso.ISOField(46, clave));
-				org.jpos.iso.ISOMsg isoMsg1 = channel.sendAndReceive(isoMsg);
-				if (isoMsg1 == null)
+				org.jpos.iso.ISOMsg isoResponse = channel.sendAndReceive(isoMsg);
+				if (isoResponse == null)
 				{
 					controlDispersionDTO.setResponse("99");
 					controlDispersionDTO.setError("NO se establecio conexion con el servidor");
 				}
-				else if (!isoMsg1.getString(39).Equals("00"))
+				else if (!isoResponse.getString(39).Equals("00"))
 				{
 					controlDispersionDTO.setResponse("99");
-					controlDispersionDTO.setError(isoMsg1.getString(63));
+					controlDispersionDTO.setError(isoResponse.getString(63));
 				}
 				else
 				{
 					controlDispersionDTO.setResponse("00");
-					controlDispersionDTO.setError(isoMsg1.getString(63));
+					controlDispersionDTO.setError(isoResponse.getString(63));
 				}
 			}
 			catch (Exception exception)
@@ -207,7 +207,7 @@ namespace com.bridator.obdarix
 		{
 			com.bridator.obdarix.dto.ControlDispersionDTO controlDispersionDTO = new com.bridator.obdarix.dto.ControlDispersionDTO();
 			org.jpos.iso.ISOMsg isoMsg;
-			org.jpos.iso.ISOMsg isoMsg1;
+			org.jpos.iso.ISOMsg isoResponse;
 			try
 			{
 				isoMsg = new org.jpos.iso.ISOMsg();
@@ -217,22 +217,22 @@ namespace com.bridator.obdarix
 				isoMsg.set(new org.jpos.iso.ISOField(7, org.jpos.iso.ISODate.getDateTime(new java.util.Date())));
 				isoMsg.set(new org.jpos.iso.ISOField(41, idTerminal));
 				isoMsg.set(new org.jpos.iso.ISOField(46, clave));
-				isoMsg1 = channel.sendAndReceive(isoMsg);
-				java.lang.System.@out.println((object)isoMsg1);
-				if (isoMsg1 == null)
+				isoResponse = channel.sendAndReceive(isoMsg);
+				java.lang.System.@out.println((object)isoResponse);
+				if (isoResponse == null)
 				{
 					controlDispersionDTO.setResponse("99");
 					controlDispersionDTO.setError("NO se establecio conexion con el servidor");
 				}
-				else if (!isoMsg1.getString(39).Equals("00"))
+				else if (!isoResponse.getString(39).Equals("00"))
 				{
 					controlDispersionDTO.setResponse("99");
-					controlDispersionDTO.setError(isoMsg1.getString(63));
+					controlDispersionDTO.setError(isoResponse.getString(63));
 				}
 				else
 				{
 					controlDispersionDTO.setResponse("00");
-					controlDispersionDTO.setDataresponse(isoMsg1.getString(63));
+					controlDispersionDTO.setDataresponse(isoResponse.getString(63));
 				}
 			}
 			catch (Exception exception)
@@ -271,22 +271,22 @@ namespace com.bridator.obdarix
 				org.jpos.iso.ISOMsg isoMsg = new org.jpos.iso.ISOMsg();
 				isoMsg.setMTI("0220");
 				isoMsg.set(new org.jpos.iso.ISOField(3, "880014"));
-				org.jpos.iso.ISOMsg isoMsg1 = channel.sendAndReceive(isoMsg);
-				java.lang.System.@out.println((object)isoMsg1);
-				if (isoMsg1 == null)
+				org.jpos.iso.ISOMsg isoResponse = channel.sendAndReceive(isoMsg);
+				java.lang.System.@out.println((object)isoResponse);
+				if (isoResponse == null)
 				{
 					controlDispersionDTO.setResponse("99");
 					controlDispersionDTO.setError("NO se establecio conexion con el servidor");
 				}
-				else if (!isoMsg1.getString(39).Equals("00"))
+				else if (!isoResponse.getString(39).Equals("00"))
 				{
 					controlDispersionDTO.setResponse("99");
-					controlDispersionDTO.setDataresponse(isoMsg1.getString(63));
+					controlDispersionDTO.setDataresponse(isoResponse.getString(63));
 				}
 				else
 				{
 					controlDispersionDTO.setResponse("0");
-					controlDispersionDTO.setDataresponse(isoMsg1.getString(63));
+					controlDispersionDTO.setDataresponse(isoResponse.getString(63));
 				}
 			}
 			catch (Exception exception)
@@ -307,29 +307,29 @@ namespace com.bridator.obdarix
 		{
 			com.bridator.obdarix.dto.ControlDispersionDTO controlDispersionDTO = new com.bridator.obdarix.dto.ControlDispersionDTO();
 			org.jpos.iso.ISOMsg isoMsg;
-			org.jpos.iso.ISOMsg isoMsg1;
+			org.jpos.iso.ISOMsg isoResponse;
 			try
 			{
 				isoMsg = new org.jpos.iso.ISOMsg();
 				isoMsg.setMTI("0220");
 				isoMsg.set(new org.jpos.iso.ISOField(3, "880015"));
 				isoMsg.set(new org.jpos.iso.ISOField(32, idCentroAcopio));
-				isoMsg1 = channel.sendAndReceive(isoMsg);
-				java.lang.System.@out.println((object)isoMsg1);
-				if (isoMsg1 == null)
+				isoResponse = channel.sendAndReceive(isoMsg);
+				java.lang.System.@out.println((object)isoResponse);
+				if (isoResponse == null)
 				{
 					controlDispersionDTO.setResponse("99");
 					controlDispersionDTO.setError("NO se establecio conexion con el servidor");
 				}
-				else if (!isoMsg1.getString(39).Equals("00"))
+				else if (!isoResponse.getString(39).Equals("00"))
 				{
 					controlDispersionDTO.setResponse("99");
-					controlDispersionDTO.setIdCentroAcopio(isoMsg1.getString(63));
+					controlDispersionDTO.setIdCentroAcopio(isoResponse.getString(63));
 				}
 				else
 				{
 					controlDispersionDTO.setResponse("0");
-					controlDispersionDTO.setDataresponse(isoMsg1.getString(63));
+					controlDispersionDTO.setDataresponse(isoResponse.getString(63));
 				}
 			}
 			catch (Exception exception)
@@ -364,7 +364,7 @@ namespace com.bridator.obdarix
 		{
 			com.bridator.obdarix.dto.ControlDispersionDTO controlDispersionDTO = new com.bridator.obdarix.dto.ControlDispersionDTO();
 			org.jpos.iso.ISOMsg isoMsg;
-			org.jpos.iso.ISOMsg isoMsg1;
+			org.jpos.iso.ISOMsg isoResponse;
 			try
 			{
 				isoMsg = new org.jpos.iso.ISOMsg();
@@ -374,28 +374,28 @@ namespace com.bridator.obdarix
 				isoMsg.set(new org.jpos.iso.ISOField(32, idTerminal));
 				isoMsg.set(new org.jpos.iso.ISOField(33, idCentroAcopio));
 				isoMsg.set(new org.jpos.iso.ISOField(47, clave));
-				isoMsg1 = channel.sendAndReceive(isoMsg);
-				java.lang.System.@out.println((object)isoMsg1);
-				if (isoMsg1 == null)
+				isoResponse = channel.sendAndReceive(isoMsg);
+				java.lang.System.@out.println((object)isoResponse);
+				if (isoResponse == null)
 				{
 					controlDispersionDTO.setResponse("99");
 					controlDispersionDTO.setDataresponse("NO se establecio conexion con el servidor");
 				}
-				else if (!isoMsg1.getString(39).Equals("00"))
+				else if (!isoResponse.getString(39).Equals("00"))
 				{
 					controlDispersionDTO.setResponse("99");
-					controlDispersionDTO.setDataresponse(isoMsg1.getString(63));
+					controlDispersionDTO.setDataresponse(isoResponse.getString(63));
 				}
 				else
 				{
 					controlDispersionDTO.setResponse("00");
-					controlDispersionDTO.setDataresponse(isoMsg1.getString(63));
+					controlDispersionDTO.setDataresponse(isoResponse.getString(63));
 					// Field 62 of the reply holds two space-separated parts. Part [1] becomes the
 					// date and part [0] the time, so a reply "A B" gives hora A and fecha B. If
 					// field 62 is absent or has no space, these lines throw before the DTO is
 					// finished.
-					controlDispersionDTO.setFecha(isoMsg1.getString(62).Split(' ')[1]);
-					controlDispersionDTO.setHora(isoMsg1.getString(62).Split(' ')[0]);
+					controlDispersionDTO.setFecha(isoResponse.getString(62).Split(' ')[1]);
+					controlDispersionDTO.setHora(isoResponse.getString(62).Split(' ')[0]);
 				}
 			}
 			catch (Exception exception)

@@ -51,28 +51,28 @@ namespace com.bridator.obdarix
 				iSOMsg.set(new ISOField(3, "000030"));
 				iSOMsg.set(new ISOField(7, ISODate.getDateTime(new Date())));
 				iSOMsg.set(new ISOField(42, puntodeventaId));
-				ISOMsg iSOMsg2 = channel.sendAndReceive(iSOMsg);
+				ISOMsg response = channel.sendAndReceive(iSOMsg);
 				logger.log(getClass().getName() + " RECIBIO ");
 				// On a null reply or any code other than "00", the method returns null rather than
 				// an empty array.
-				if (iSOMsg2 != null && java.lang.String.instancehelper_equals(iSOMsg2.getString(39), "00"))
+				if (response != null && java.lang.String.instancehelper_equals(response.getString(39), "00"))
 				{
-					string[] array2 = StringUtil.separar(iSOMsg2.getString(62), "@");
-					logger.log(getClass().getName() + " RECIBIO " + array2[0]);
+					string[] registros = StringUtil.separar(response.getString(62), "@");
+					logger.log(getClass().getName() + " RECIBIO " + registros[0]);
 					// The first "@"-separated token of field 62 is the product count. The array is
 					// sized from that token rather than from the token count, so a response
 					// listing more products than it declares throws on the extra index, and one
 					// listing fewer leaves trailing null entries.
-					array = new ProductoDTO[Integer.parseInt(array2[0])];
-					int num = 0;
-					for (int i = 1; i < array2.Length; i++)
+					array = new ProductoDTO[Integer.parseInt(registros[0])];
+					int j = 0;
+					for (int i = 1; i < registros.Length; i++)
 					{
-						string[] array3 = StringUtil.separar(array2[i], ":");
+						string[] campos = StringUtil.separar(registros[i], ":");
 						ProductoDTO productoDTO = new ProductoDTO();
-						productoDTO.setCodigo(array3[0]);
-						productoDTO.setDescripcion(array3[1]);
-						array[num] = productoDTO;
-						num++;
+						productoDTO.setCodigo(campos[0]);
+						productoDTO.setDescripcion(campos[1]);
+						array[j] = productoDTO;
+						j++;
 						logger.log(getClass().getName() + " RECIBIO " + (object)productoDTO);
 					}
 					logger.log(getClass().getName() + " RECIBIO ");
@@ -114,11 +114,11 @@ namespace com.bridator.obdarix
 				// Field 4 is sent in hundredths: the whole-unit value is multiplied by 100 and
 				// zero-padded to 12 digits, so a value of 5000 goes out as "000000500000". The int
 				// product overflows for values above about 21 million.
-				int num = request.getValor() * 100;
+				int valor = request.getValor() * 100;
 				ISOMsg iSOMsg = new ISOMsg();
 				iSOMsg.setMTI("0220");
 				iSOMsg.set(new ISOField(3, "000004"));
-				iSOMsg.set(new ISOField(4, ISOUtil.zeropad(Integer.toString(num), 12)));
+				iSOMsg.set(new ISOField(4, ISOUtil.zeropad(Integer.toString(valor), 12)));
 				iSOMsg.set(new ISOField(7, ISODate.getDateTime(new Date())));
 				iSOMsg.set(new ISOField(32, request.getComercioId()));
 				iSOMsg.set(new ISOField(37, request.getTrace()));
@@ -136,15 +136,15 @@ namespace com.bridator.obdarix
 				{
 					iSOMsg.set(new ISOField(123, request.getNumero()));
 				}
-				ISOMsg iSOMsg2 = channel.sendAndReceive(iSOMsg);
-				if (iSOMsg2 != null)
+				ISOMsg response = channel.sendAndReceive(iSOMsg);
+				if (response != null)
 				{
 					recargaResponseDTO = new RecargaResponseDTO();
-					recargaResponseDTO.setEstado(iSOMsg2.getString(39));
-					recargaResponseDTO.setIdTransaccion(iSOMsg2.getString(37));
+					recargaResponseDTO.setEstado(response.getString(39));
+					recargaResponseDTO.setIdTransaccion(response.getString(37));
 					// Field 123 of the response is stored as the error text whatever field 39
 					// says, so it may be set on success too.
-					recargaResponseDTO.setError(iSOMsg2.getString(123));
+					recargaResponseDTO.setError(response.getString(123));
 				}
 				else
 				{
@@ -198,12 +198,12 @@ namespace com.bridator.obdarix
 			RecargaResponseDTO recargaResponseDTO = null;
 			try
 			{
-				int num = request.getValor() * 100;
-				logger.log("valor recarga: " + num);
+				int valor = request.getValor() * 100;
+				logger.log("valor recarga: " + valor);
 				ISOMsg iSOMsg = new ISOMsg();
 				iSOMsg.setMTI("0220");
 				iSOMsg.set(new ISOField(3, "000004"));
-				iSOMsg.set(new ISOField(4, ISOUtil.zeropad(Integer.toString(num), 12)));
+				iSOMsg.set(new ISOField(4, ISOUtil.zeropad(Integer.toString(valor), 12)));
 				iSOMsg.set(new ISOField(7, ISODate.getDateTime(new Date())));
 				iSOMsg.set(new ISOField(32, request.getComercioId()));
 				iSOMsg.set(new ISOField(37, request.getTrace()));
@@ -219,13 +219,13 @@ namespace com.bridator.obdarix
 				{
 					iSOMsg.set(new ISOField(123, request.getNumero()));
 				}
-				ISOMsg iSOMsg2 = channel.sendAndReceive(iSOMsg);
-				if (iSOMsg2 != null)
+				ISOMsg response = channel.sendAndReceive(iSOMsg);
+				if (response != null)
 				{
 					recargaResponseDTO = new RecargaResponseDTO();
-					recargaResponseDTO.setEstado(iSOMsg2.getString(39));
-					recargaResponseDTO.setIdTransaccion(iSOMsg2.getString(37));
-					recargaResponseDTO.setError(iSOMsg2.getString(123));
+					recargaResponseDTO.setEstado(response.getString(39));
+					recargaResponseDTO.setIdTransaccion(response.getString(37));
+					recargaResponseDTO.setError(response.getString(123));
 				}
 				else
 				{
@@ -281,27 +281,27 @@ namespace com.bridator.obdarix
 				// field 123.
 				recargaDTO.setFechaDesde(((DateFormat)simpleDateFormat).format(new Date()));
 				iSOMsg.set(new ISOField(123, gson.toJson((object)recargaDTO)));
-				ISOMsg iSOMsg2 = channel.sendAndReceive(iSOMsg);
-				if (iSOMsg2 != null && java.lang.String.instancehelper_equals(iSOMsg2.getString(39), "00"))
+				ISOMsg response = channel.sendAndReceive(iSOMsg);
+				if (response != null && java.lang.String.instancehelper_equals(response.getString(39), "00"))
 				{
-					string[] array2 = StringUtil.separar(iSOMsg2.getString(62), "@");
+					string[] registros = StringUtil.separar(response.getString(62), "@");
 					// Unlike getOperadores, the report has no leading count token. Every "@" token
 					// is one record.
-					array = new RecargaDTO[array2.Length];
-					for (int i = 0; i < array2.Length; i++)
+					array = new RecargaDTO[registros.Length];
+					for (int i = 0; i < registros.Length; i++)
 					{
 						recargaDTO = new RecargaDTO();
 						// Each record needs at least 8 ":"-separated parts. Parts 1 to 3 are
 						// rejoined as "part1 part2:part3", because the time itself contains a
 						// colon.
-						string[] array3 = StringUtil.separar(array2[i], ":");
-						java.lang.System.@out.println(array3.Length);
-						recargaDTO.setCelular(array3[0]);
-						recargaDTO.setFechaDesde(array3[1] + " " + array3[2] + ":" + array3[3]);
-						recargaDTO.setOperador(array3[4]);
-						recargaDTO.setRespuesta(array3[5]);
-						recargaDTO.setTransaccion(array3[6]);
-						recargaDTO.setValor(array3[7]);
+						string[] campos = StringUtil.separar(registros[i], ":");
+						java.lang.System.@out.println(campos.Length);
+						recargaDTO.setCelular(campos[0]);
+						recargaDTO.setFechaDesde(campos[1] + " " + campos[2] + ":" + campos[3]);
+						recargaDTO.setOperador(campos[4]);
+						recargaDTO.setRespuesta(campos[5]);
+						recargaDTO.setTransaccion(campos[6]);
+						recargaDTO.setValor(campos[7]);
 						array[i] = recargaDTO;
 					}
 				}

@@ -40,7 +40,7 @@ public class Recaudo : Object
 	{
 		InformacionRecaudoDTO informacionRecaudoDTO = new InformacionRecaudoDTO();
 		ISOMsg isomsg;
-		ISOMsg isomsg2;
+		ISOMsg response;
 		try
 		{
 			isomsg = new ISOMsg();
@@ -51,27 +51,27 @@ public class Recaudo : Object
 			// again when paying.
 			isomsg.set(new ISOField(62, request.getCodigoServicio()));
 			isomsg.set(new ISOField(63, request.getReferencia()));
-			isomsg2 = channel.sendAndReceive(isomsg);
-			if (isomsg2 != null)
+			response = channel.sendAndReceive(isomsg);
+			if (response != null)
 			{
-				informacionRecaudoDTO.setEstado(isomsg2.getString(39));
-				if (isomsg2.getString(39).Equals("00"))
+				informacionRecaudoDTO.setEstado(response.getString(39));
+				if (response.getString(39).Equals("00"))
 				{
 					// Field 4 holds the amount in hundredths; integer division drops the last two
 					// digits, so "000000150099" becomes 1500. A field that is not a whole number,
 					// or that does not fit in a long, throws here and is handled by the catch
 					// below.
-					int num = (int)(Long.parseLong(isomsg2.getString(4)) / 100);
+					int valor = (int)(Long.parseLong(response.getString(4)) / 100);
 					informacionRecaudoDTO.setCodigoServicio(request.getCodigoServicio());
 					informacionRecaudoDTO.setReferencia(request.getReferencia());
-					informacionRecaudoDTO.setValor(num);
-					informacionRecaudoDTO.setServicio(isomsg2.getString(63));
+					informacionRecaudoDTO.setValor(valor);
+					informacionRecaudoDTO.setServicio(response.getString(63));
 				}
 				else
 				{
 					// On a non-"00" status, field 63 holds the error text instead of the service
 					// name.
-					informacionRecaudoDTO.setError(isomsg2.getString(63));
+					informacionRecaudoDTO.setError(response.getString(63));
 				}
 			}
 			else
@@ -113,7 +113,7 @@ public class Recaudo : Object
 	{
 		RecaudoResponseDTO recaudoResponseDTO = new RecaudoResponseDTO();
 		ISOMsg isomsg;
-		ISOMsg isomsg2;
+		ISOMsg response;
 		try
 		{
 			isomsg = new ISOMsg();
@@ -134,18 +134,18 @@ public class Recaudo : Object
 			isomsg.set(new ISOField(43, usuarioDTO.getClave()));
 			isomsg.set(new ISOField(62, request.getCodigoServicio()));
 			isomsg.set(new ISOField(63, request.getReferencia()));
-			isomsg2 = channel.sendAndReceive(isomsg);
-			if (isomsg2 != null)
+			response = channel.sendAndReceive(isomsg);
+			if (response != null)
 			{
-				recaudoResponseDTO.setEstado(isomsg2.getString(39));
-				if (isomsg2.getString(39).Equals("00"))
+				recaudoResponseDTO.setEstado(response.getString(39));
+				if (response.getString(39).Equals("00"))
 				{
 					// Field 37 of the reply becomes the transaction id only on status "00".
-					recaudoResponseDTO.setIdTransaccion(isomsg2.getString(37));
+					recaudoResponseDTO.setIdTransaccion(response.getString(37));
 				}
 				else
 				{
-					recaudoResponseDTO.setError(isomsg2.getString(63));
+					recaudoResponseDTO.setError(response.getString(63));
 				}
 			}
 			else
@@ -185,7 +185,7 @@ public class Recaudo : Object
 	{
 		ServicioDTO[] array = null;
 		ISOMsg isomsg;
-		ISOMsg isomsg2;
+		ISOMsg response;
 		try
 		{
 			isomsg = new ISOMsg();
@@ -193,24 +193,24 @@ public class Recaudo : Object
 			// The zero padding is a no-op, since the code already has six digits.
 			isomsg.set(new ISOField(3, ISOUtil.zeropad("770003", 6)));
 			isomsg.set(new ISOField(32, comercioId));
-			isomsg2 = channel.sendAndReceive(isomsg);
-			if (isomsg2 != null)
+			response = channel.sendAndReceive(isomsg);
+			if (response != null)
 			{
 				ServicioDTO servicioDTO = new ServicioDTO();
 				// Slot 0 is always a placeholder entry with code "0"; whatever the reply holds
 				// before the first "@" is discarded.
 				servicioDTO.setCodigo("0");
 				servicioDTO.setDescripcion("--------");
-				string[] array2 = StringUtil.separar(isomsg2.getString(63), "@");
-				array = new ServicioDTO[array2.Length];
+				string[] registros = StringUtil.separar(response.getString(63), "@");
+				array = new ServicioDTO[registros.Length];
 				array[0] = servicioDTO;
-				for (int i = 1; i < array2.Length; i++)
+				for (int i = 1; i < registros.Length; i++)
 				{
 					servicioDTO = new ServicioDTO();
 					// Each remaining segment is "codigo:descripcion"; a segment without ":" throws
 					// and the method then returns the array partly filled.
-					servicioDTO.setCodigo(StringUtil.separar(array2[i], ":")[0]);
-					servicioDTO.setDescripcion(StringUtil.separar(array2[i], ":")[1]);
+					servicioDTO.setCodigo(StringUtil.separar(registros[i], ":")[0]);
+					servicioDTO.setDescripcion(StringUtil.separar(registros[i], ":")[1]);
 					array[i] = servicioDTO;
 				}
 			}

@@ -180,32 +180,32 @@ namespace com.bridator.obdarix
 					// Only code "00" carries voucher data in fields 62 and 63.
 					if (isoResponse.getString(39).Equals("00"))
 					{
-						string[] reference1 = com.bridator.obdarix.util.StringUtil.separar(isoResponse.getString(62), "|");
-						string[] reference2 = com.bridator.obdarix.util.StringUtil.separar(isoResponse.getString(63), "|");
+						string[] voucher = com.bridator.obdarix.util.StringUtil.separar(isoResponse.getString(62), "|");
+						string[] pinClave = com.bridator.obdarix.util.StringUtil.separar(isoResponse.getString(63), "|");
 						response.setIdTransaccion(org.jpos.iso.ISOUtil.zeroUnPad(isoResponse.getString(37)));
 						// Converts back from hundredths with integer division, so 500000 gives
 						// 5000.
 						response.setValor(java.lang.Integer.parseInt(isoResponse.getString(4)) / 100);
 						// Field 62 must hold at least nine pipe-separated parts, indexes 0 to 8.
 						// Fewer parts throw and are caught below.
-						response.setConcepto(reference1[7]);
-						response.setEncabezado(reference1[0]);
+						response.setConcepto(voucher[7]);
+						response.setEncabezado(voucher[0]);
 						// Keeps only the text before the first space of parts 3 and 4, so
 						// "2024-01-31 10:00" would give "2024-01-31".
-						string[] reference3 = global::java.lang.String.instancehelper_split(reference1[4], " ");
-						string[] reference4 = global::java.lang.String.instancehelper_split(reference1[3], " ");
-						response.setFechaCreacion(reference4[0]);
-						response.setFechaVigencia(reference3[0]);
-						response.setIva(reference1[6]);
-						response.setNumeroConcepto(reference1[8]);
-						response.setPiePagina(reference1[1]);
-						response.setPrefijo(reference1[5]);
+						string[] vigencia = global::java.lang.String.instancehelper_split(voucher[4], " ");
+						string[] creacion = global::java.lang.String.instancehelper_split(voucher[3], " ");
+						response.setFechaCreacion(creacion[0]);
+						response.setFechaVigencia(vigencia[0]);
+						response.setIva(voucher[6]);
+						response.setNumeroConcepto(voucher[8]);
+						response.setPiePagina(voucher[1]);
+						response.setPrefijo(voucher[5]);
 						// Field 63 holds the PIN number first and the clave second.
-						response.setNumeroPin(reference2[0]);
+						response.setNumeroPin(pinClave[0]);
 						// The phone number is copied from the request, not taken from the
 						// response.
 						response.setCelular(request.getCelular());
-						response.setClave(reference2[1]);
+						response.setClave(pinClave[1]);
 					}
 				}
 			}
@@ -259,21 +259,21 @@ namespace com.bridator.obdarix
 				{
 					// Field 62 holds records separated by "@", with each record's fields separated
 					// by "|".
-					string[] reference1 = com.bridator.obdarix.util.StringUtil.separar(isoResponse.getString(62), "@");
-					response = new com.bridator.obdarix.dto.SomosPokerDTO[reference1.Length];
-					for (int reference2 = 0; reference2 < reference1.Length; reference2++)
+					string[] registros = com.bridator.obdarix.util.StringUtil.separar(isoResponse.getString(62), "@");
+					response = new com.bridator.obdarix.dto.SomosPokerDTO[registros.Length];
+					for (int i = 0; i < registros.Length; i++)
 					{
-						string[] reference3 = com.bridator.obdarix.util.StringUtil.separar(reference1[reference2], "|");
+						string[] campos = com.bridator.obdarix.util.StringUtil.separar(registros[i], "|");
 						com.bridator.obdarix.dto.SomosPokerDTO item = new com.bridator.obdarix.dto.SomosPokerDTO();
-						item.setIdTransaccion(reference3[0]);
-						item.setNumeroPin(reference3[1]);
-						item.setNumeroFactura(reference3[2]);
+						item.setIdTransaccion(campos[0]);
+						item.setNumeroPin(campos[1]);
+						item.setNumeroFactura(campos[2]);
 						// Unlike salePin, the amount here is used as received, without dividing by
 						// 100.
-						item.setValor(java.lang.Integer.parseInt(reference3[3]));
-						item.setFechaVenta(reference3[4]);
+						item.setValor(java.lang.Integer.parseInt(campos[3]));
+						item.setFechaVenta(campos[4]);
 						// A status of "1" means effective. Any other value counts as rejected.
-						if (reference3[5].Equals("1"))
+						if (campos[5].Equals("1"))
 						{
 							item.setEstado("EFECTIVA");
 						}
@@ -281,7 +281,7 @@ namespace com.bridator.obdarix
 						{
 							item.setEstado("RECHAZADA");
 						}
-						response[reference2] = item;
+						response[i] = item;
 					}
 				}
 			}

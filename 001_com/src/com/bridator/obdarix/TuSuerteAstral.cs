@@ -246,15 +246,15 @@ namespace com.bridator.obdarix
 
                     for (int i = 0; i < array.Length; i++)
                     {
-                        string[] array2 = StringUtil.separar(array[i], "|");
+                        string[] campos = StringUtil.separar(array[i], "|");
                         TuSuerteDTO item = new TuSuerteDTO();
-                        item.setIdTransaccion(array2[0]);
-                        item.setValor(java.lang.Integer.parseInt(array2[2]));
+                        item.setIdTransaccion(campos[0]);
+                        item.setValor(java.lang.Integer.parseInt(campos[2]));
                         // Status "1" means EFECTIVA; any other value, including empty, is reported
                         // as RECHAZADA.
-                        item.setEstado((!java.lang.String.instancehelper_equals(array2[4], "1")) ? "RECHAZADA" : "EFECTIVA");
-                        item.setDescripcion(array2[1]);
-                        item.setFechaVenta(array2[3]);
+                        item.setEstado((!java.lang.String.instancehelper_equals(campos[4], "1")) ? "RECHAZADA" : "EFECTIVA");
+                        item.setDescripcion(campos[1]);
+                        item.setFechaVenta(campos[3]);
                         result[i] = item;
                     }
                 }

@@ -121,28 +121,23 @@ namespace com.bridator.obdarix.dto
 		public virtual void setMayorValor(bool mayorValor)
 		{
 			// No validation or consistency check against the other amount flags.
-			bool flag = mayorValor;
-			this.mayorValor = flag;
+			this.mayorValor = mayorValor;
 		}
 		public virtual void setMenorValor(bool menorValor)
 		{
-			bool flag = menorValor;
-			this.menorValor = flag;
+			this.menorValor = menorValor;
 		}
 		public virtual void setValorCeros(bool valorCeros)
 		{
-			bool flag = valorCeros;
-			this.valorCeros = flag;
+			this.valorCeros = valorCeros;
 		}
 		public virtual void setValorExacto(bool valorExacto)
 		{
-			bool flag = valorExacto;
-			this.valorExacto = flag;
+			this.valorExacto = valorExacto;
 		}
 		public virtual void setValidaFecha(bool validaFecha)
 		{
-			bool flag = validaFecha;
-			this.validaFecha = flag;
+			this.validaFecha = validaFecha;
 		}
 		public virtual void setCantidadDiasVencimiento(int cantidadDiasVencimiento)
 		{
