@@ -15,13 +15,13 @@ namespace com.bridator.bigdata.protocol
 	/// Runs a jPOS ISOServer on a background thread; requests are decoded with BDataPackager over a
 	/// PADChannel and passed to the listener given at construction.
 	/// </summary>
-	public class VALVIDORServer_1 : global::java.lang.Object
+	public class VALVIDORServer : global::java.lang.Object
 	{
 		[System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.NoInlining)]
 		[LineNumberTable(new byte[] {
 			159, 178, 232, 57, 103, 103, 103, 107, 103, 167
 		})]
-		public VALVIDORServer_1()
+		public VALVIDORServer()
 		{
 			this.proceso = null;
 			this.estado = false;
@@ -36,7 +36,7 @@ namespace com.bridator.bigdata.protocol
 			159, 181, 232, 54, 103, 103, 103, 107, 103, 231,
 			70, 103, 103
 		})]
-		public VALVIDORServer_1(int port, org.jpos.iso.ISORequestListener listener)
+		public VALVIDORServer(int port, org.jpos.iso.ISORequestListener listener)
 		{
 			this.proceso = null;
 			this.estado = false;
