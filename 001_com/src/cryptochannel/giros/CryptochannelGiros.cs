@@ -19,7 +19,7 @@ namespace cryptochannel.giros {
             }
             catch (global::System.Exception t) {
                 global::java.lang.Exception e = global::IKVM.Runtime.ByteCodeHelper.MapException< global::java.lang.Exception>(t, global::IKVM.Runtime.ByteCodeHelper.MapFlags.None);
-                if ((object)e == null) {
+                if (e == null) {
                     throw;
                 }
                 global::java.lang.Exception e1 = e;

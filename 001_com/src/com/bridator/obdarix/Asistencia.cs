@@ -85,7 +85,7 @@ namespace com.bridator.obdarix
                 catch (java.io.IOException ex)
                 {
                     // A failed disconnect is logged and does not change the returned result.
-                    java.util.logging.Logger.getLogger(typeof(Pines).FullName).log(java.util.logging.Level.SEVERE, (string)null, ex);
+                    java.util.logging.Logger.getLogger(typeof(Pines).FullName).log(java.util.logging.Level.SEVERE, null, ex);
                 }
             }
             return result;
@@ -151,7 +151,7 @@ namespace com.bridator.obdarix
                 }
                 catch (java.io.IOException ex)
                 {
-                    java.util.logging.Logger.getLogger(typeof(Pines).FullName).log(java.util.logging.Level.SEVERE, (string)null, ex);
+                    java.util.logging.Logger.getLogger(typeof(Pines).FullName).log(java.util.logging.Level.SEVERE, null, ex);
                 }
             }
             return result;
@@ -222,7 +222,7 @@ namespace com.bridator.obdarix
                     }
                     catch (java.io.IOException ex)
                     {
-                        java.util.logging.Logger.getLogger(typeof(Recarga).FullName).log(java.util.logging.Level.SEVERE, (string)null, ex);
+                        java.util.logging.Logger.getLogger(typeof(Recarga).FullName).log(java.util.logging.Level.SEVERE, null, ex);
                     }
                 }
             }

@@ -115,7 +115,7 @@ namespace com.bridator.obdarix
 				isoMsg.set(new org.jpos.iso.ISOField(7, org.jpos.iso.ISODate.getDateTime(new java.util.Date())));
 				isoMsg.set(new org.jpos.iso.ISOField(41, idTerminal));
 				isoResponse = channel.sendAndReceive(isoMsg);
-				java.lang.System.@out.println((object)isoResponse);
+				java.lang.System.@out.println(isoResponse);
 				if (isoResponse == null)
 				{
 					controlDispersionDTO.setResponse("99");
@@ -218,7 +218,7 @@ namespace com.bridator.obdarix
 				isoMsg.set(new org.jpos.iso.ISOField(41, idTerminal));
 				isoMsg.set(new org.jpos.iso.ISOField(46, clave));
 				isoResponse = channel.sendAndReceive(isoMsg);
-				java.lang.System.@out.println((object)isoResponse);
+				java.lang.System.@out.println(isoResponse);
 				if (isoResponse == null)
 				{
 					controlDispersionDTO.setResponse("99");
@@ -272,7 +272,7 @@ namespace com.bridator.obdarix
 				isoMsg.setMTI("0220");
 				isoMsg.set(new org.jpos.iso.ISOField(3, "880014"));
 				org.jpos.iso.ISOMsg isoResponse = channel.sendAndReceive(isoMsg);
-				java.lang.System.@out.println((object)isoResponse);
+				java.lang.System.@out.println(isoResponse);
 				if (isoResponse == null)
 				{
 					controlDispersionDTO.setResponse("99");
@@ -315,7 +315,7 @@ namespace com.bridator.obdarix
 				isoMsg.set(new org.jpos.iso.ISOField(3, "880015"));
 				isoMsg.set(new org.jpos.iso.ISOField(32, idCentroAcopio));
 				isoResponse = channel.sendAndReceive(isoMsg);
-				java.lang.System.@out.println((object)isoResponse);
+				java.lang.System.@out.println(isoResponse);
 				if (isoResponse == null)
 				{
 					controlDispersionDTO.setResponse("99");
@@ -375,7 +375,7 @@ namespace com.bridator.obdarix
 				isoMsg.set(new org.jpos.iso.ISOField(33, idCentroAcopio));
 				isoMsg.set(new org.jpos.iso.ISOField(47, clave));
 				isoResponse = channel.sendAndReceive(isoMsg);
-				java.lang.System.@out.println((object)isoResponse);
+				java.lang.System.@out.println(isoResponse);
 				if (isoResponse == null)
 				{
 					controlDispersionDTO.setResponse("99");

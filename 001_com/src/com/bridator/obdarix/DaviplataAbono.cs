@@ -35,11 +35,11 @@ namespace com.bridator.obdarix
 			channel = null;
 			logger = com.bridator.obdarix.util.LogSocketListener.getInstance();
 			channel = new Channel(host, port);
-			logger.log(new StringBuilder().append((object)this.getClass()).append("Conectando").toString());
+			logger.log(new StringBuilder().append(this.getClass()).append("Conectando").toString());
 			// Connecting happens inside the constructor, so a failed connection surfaces to
 			// whoever creates the object rather than as a status code.
 			channel.connect();
-			logger.log(new StringBuilder().append((object)this.getClass()).append("Conectado").toString());
+			logger.log(new StringBuilder().append(this.getClass()).append("Conectado").toString());
 		}
 
 		/// <summary>
@@ -121,7 +121,7 @@ namespace com.bridator.obdarix
 					}
 					catch (IOException ex)
 					{
-						Logger.getLogger(ClassLiteral<DaviplataAbono>.Value.getName()).log(Level.SEVERE, (string)null, ex);
+						Logger.getLogger(ClassLiteral<DaviplataAbono>.Value.getName()).log(Level.SEVERE, null, ex);
 					}
 				}
 			}
@@ -232,7 +232,7 @@ namespace com.bridator.obdarix
 					{
 						// Logs under another class's logger name, so disconnect failures here show
 						// up in that class's log category.
-						Logger.getLogger(ClassLiteral<RecaudoZenrolix>.Value.getName()).log(Level.SEVERE, (string)null, ex);
+						Logger.getLogger(ClassLiteral<RecaudoZenrolix>.Value.getName()).log(Level.SEVERE, null, ex);
 					}
 				}
 			}

@@ -146,12 +146,12 @@ namespace com.bridator.obdarix
 			{
 				ISOMsg message = new ISOMsg();
 				message.setMTI("0220");
-				message.set((ISOComponent) new ISOField(3, "000080"));
-				message.set((ISOComponent) new ISOField(4, "0"));
+				message.set(new ISOField(3, "000080"));
+				message.set(new ISOField(4, "0"));
 				java.util.Date date = new java.util.Date();
-				message.set((ISOComponent) new ISOField(7, ISODate.getDateTime(date)));
-				message.set((ISOComponent) new ISOField(11, ISOUtil.zeropad("1",6)));
-				message.set((ISOComponent) new ISOField(41, terminalId));
+				message.set(new ISOField(7, ISODate.getDateTime(date)));
+				message.set(new ISOField(11, ISOUtil.zeropad("1",6)));
+				message.set(new ISOField(41, terminalId));
 				ISOMsg responseMessage = channel.sendAndReceive(message);
 				if (responseMessage != null && string.Equals(responseMessage.getString(39), "00"))
 				{
@@ -209,19 +209,19 @@ namespace com.bridator.obdarix
 			{
 				ISOMsg message = new ISOMsg();
 				message.setMTI("0220");
-				message.set((ISOComponent) new ISOField(3, "000081"));
+				message.set(new ISOField(3, "000081"));
 				java.util.Date date = new java.util.Date();
-				message.set((ISOComponent) new ISOField(7, ISODate.getDateTime(date)));
-				message.set((ISOComponent) new ISOField(11, ISOUtil.zeropad("1",6)));
+				message.set(new ISOField(7, ISODate.getDateTime(date)));
+				message.set(new ISOField(11, ISOUtil.zeropad("1",6)));
 				// idLoteria must contain "-". The part before it is zero-padded to 3 digits for
 				// field 40 and the part after it is sent as-is in field 59; for example, "5-2140"
 				// gives "005" and "2140".
-				message.set((ISOComponent) new ISOField(40, ISOUtil.zeropad(StringUtil.separar(idLoteria, "-")[0], 3)));
-				message.set((ISOComponent) new ISOField(42, puntodeventaId));
-				message.set((ISOComponent) new ISOField(41, terminalId));
-				message.set((ISOComponent) new ISOField(58, "10"));
-				message.set((ISOComponent) new ISOField(59, StringUtil.separar(idLoteria, "-")[1]));
-				message.set((ISOComponent) new ISOField(63, numero));
+				message.set(new ISOField(40, ISOUtil.zeropad(StringUtil.separar(idLoteria, "-")[0], 3)));
+				message.set(new ISOField(42, puntodeventaId));
+				message.set(new ISOField(41, terminalId));
+				message.set(new ISOField(58, "10"));
+				message.set(new ISOField(59, StringUtil.separar(idLoteria, "-")[1]));
+				message.set(new ISOField(63, numero));
 				ISOMsg responseMessage = channel.sendAndReceive(message);
 				if (responseMessage != null && string.Equals(responseMessage.getString(39), "00"))
 				{
@@ -275,34 +275,34 @@ namespace com.bridator.obdarix
 				int valor = request.getValor() * 100;
 				ISOMsg message = new ISOMsg();
 				message.setMTI("0220");
-				message.set((ISOComponent) new ISOField(3, "000082"));
-				message.set((ISOComponent) new ISOField(4, ISOUtil.zeropad(java.lang.Integer.toString(valor), 12)));
+				message.set(new ISOField(3, "000082"));
+				message.set(new ISOField(4, ISOUtil.zeropad(java.lang.Integer.toString(valor), 12)));
 				java.util.Date date = new java.util.Date();
 				// Unlike the other requests, field 7 here is built with getDate rather than
 				// getDateTime.
-				message.set((ISOComponent) new ISOField(7, ISODate.getDate(date)));
+				message.set(new ISOField(7, ISODate.getDate(date)));
 				// The same trace goes out zero-padded to 6 digits in field 11 and unpadded in
 				// field 37.
-				message.set((ISOComponent) new ISOField(11, ISOUtil.zeropad(request.getTrace(), 6)));
+				message.set(new ISOField(11, ISOUtil.zeropad(request.getTrace(), 6)));
 				// Series and mobile are optional and are left out of the message when null.
 				if (request.getSerie() != null)
 				{
-					message.set((ISOComponent) new ISOField(62, request.getSerie()));
+					message.set(new ISOField(62, request.getSerie()));
 				}
-				message.set((ISOComponent) new ISOField(63, request.getNumero()));
-				message.set((ISOComponent) new ISOField(32, request.getComercioId()));
-				message.set((ISOComponent) new ISOField(37, request.getTrace()));
-				message.set((ISOComponent) new ISOField(41, request.getTerminalId()));
-				message.set((ISOComponent) new ISOField(42, request.getPuntodeventaId()));
-				message.set((ISOComponent) new ISOField(43, request.getClave()));
-				message.set((ISOComponent) new ISOField(59, request.getNombre()));
-				message.set((ISOComponent) new ISOField(68, request.getIdLoteria().Trim()));
-				message.set((ISOComponent) new ISOField(82, request.getNumSorteo()));
-				message.set((ISOComponent) new ISOField(88, request.getCedula()));
-				message.set((ISOComponent) new ISOField(61, request.getFecha()));
+				message.set(new ISOField(63, request.getNumero()));
+				message.set(new ISOField(32, request.getComercioId()));
+				message.set(new ISOField(37, request.getTrace()));
+				message.set(new ISOField(41, request.getTerminalId()));
+				message.set(new ISOField(42, request.getPuntodeventaId()));
+				message.set(new ISOField(43, request.getClave()));
+				message.set(new ISOField(59, request.getNombre()));
+				message.set(new ISOField(68, request.getIdLoteria().Trim()));
+				message.set(new ISOField(82, request.getNumSorteo()));
+				message.set(new ISOField(88, request.getCedula()));
+				message.set(new ISOField(61, request.getFecha()));
 				if (request.getCelular() != null)
 				{
-					message.set((ISOComponent) new ISOField(123, request.getCelular()));
+					message.set(new ISOField(123, request.getCelular()));
 				}
 				ISOMsg responseMessage = channel.sendAndReceive(message);
 				// A reply with any code yields a ticket whose state holds field 39. Only code "00"
@@ -366,11 +366,11 @@ namespace com.bridator.obdarix
 			{
 				ISOMsg message = new ISOMsg();
 				message.setMTI("0220");
-				message.set((ISOComponent) new ISOField(3, "000900"));
+				message.set(new ISOField(3, "000900"));
 				java.util.Date date = new java.util.Date();
-				message.set((ISOComponent) new ISOField(7, ISODate.getDateTime(date)));
-				message.set((ISOComponent) new ISOField(11, ISOUtil.zeropad("1",6)));
-				message.set((ISOComponent) new ISOField(32, dto.getInpeId()));
+				message.set(new ISOField(7, ISODate.getDateTime(date)));
+				message.set(new ISOField(11, ISOUtil.zeropad("1",6)));
+				message.set(new ISOField(32, dto.getInpeId()));
 				ISOMsg responseMessage = channel.sendAndReceive(message);
 				if (responseMessage != null && string.Equals(responseMessage.getString(39), "00"))
 				{

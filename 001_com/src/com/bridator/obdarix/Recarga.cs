@@ -73,7 +73,7 @@ namespace com.bridator.obdarix
 						productoDTO.setDescripcion(campos[1]);
 						array[j] = productoDTO;
 						j++;
-						logger.log(getClass().getName() + " RECIBIO " + (object)productoDTO);
+						logger.log(getClass().getName() + " RECIBIO " + productoDTO);
 					}
 					logger.log(getClass().getName() + " RECIBIO ");
 				}
@@ -100,7 +100,7 @@ namespace com.bridator.obdarix
 					{
 						throw;
 					}
-					Logger.getLogger(ClassLiteral<Pines>.Value.getName()).log(Level.SEVERE, (string)null, ex6);
+					Logger.getLogger(ClassLiteral<Pines>.Value.getName()).log(Level.SEVERE, null, ex6);
 				}
 			}
 			return array;
@@ -183,7 +183,7 @@ namespace com.bridator.obdarix
 					{
 						throw;
 					}
-					Logger.getLogger(ClassLiteral<Pines>.Value.getName()).log(Level.SEVERE, (string)null, ex6);
+					Logger.getLogger(ClassLiteral<Pines>.Value.getName()).log(Level.SEVERE, null, ex6);
 				}
 			}
 			return recargaResponseDTO;
@@ -256,7 +256,7 @@ namespace com.bridator.obdarix
 					{
 						throw;
 					}
-					Logger.getLogger(ClassLiteral<Pines>.Value.getName()).log(Level.SEVERE, (string)null, ex6);
+					Logger.getLogger(ClassLiteral<Pines>.Value.getName()).log(Level.SEVERE, null, ex6);
 				}
 			}
 			return recargaResponseDTO;
@@ -280,7 +280,7 @@ namespace com.bridator.obdarix
 				// form, and the request carries no end date. The filter itself travels as JSON in
 				// field 123.
 				recargaDTO.setFechaDesde(((DateFormat)simpleDateFormat).format(new Date()));
-				iSOMsg.set(new ISOField(123, gson.toJson((object)recargaDTO)));
+				iSOMsg.set(new ISOField(123, gson.toJson(recargaDTO)));
 				ISOMsg response = channel.sendAndReceive(iSOMsg);
 				if (response != null && java.lang.String.instancehelper_equals(response.getString(39), "00"))
 				{
@@ -332,7 +332,7 @@ namespace com.bridator.obdarix
 						{
 							throw;
 						}
-						Logger.getLogger(ClassLiteral<Recarga>.Value.getName()).log(Level.SEVERE, (string)null, ex6);
+						Logger.getLogger(ClassLiteral<Recarga>.Value.getName()).log(Level.SEVERE, null, ex6);
 					}
 				}
 			}

@@ -27,9 +27,9 @@ namespace com.bridator.obdarix
             channel = null;
             logger = LogSocketListener.getInstance();
             channel = new Channel(host, port);
-            logger.log(string.Concat((object)getClass(), " Conectando "));
+            logger.log(string.Concat(getClass(), " Conectando "));
             channel.connect();
-            logger.log(string.Concat((object)getClass(), " Conectado "));
+            logger.log(string.Concat(getClass(), " Conectado "));
         }
 
         /// <summary>
@@ -158,14 +158,14 @@ namespace com.bridator.obdarix
                     {
                         recaudoZenrolixDTO.setIdError("1");
                         recaudoZenrolixDTO.setMensaje(isoResponse.getString(63));
-                        logger.log(string.Concat((object)getClass(), isoResponse.getString(63)));
+                        logger.log(string.Concat(getClass(), isoResponse.getString(63)));
                     }
                 }
                 else
                 {
                     recaudoZenrolixDTO.setIdError("2");
                     recaudoZenrolixDTO.setMensaje("ERROR REALIZANDO LA CONSULTA DE CONVENIO");
-                    logger.log(string.Concat((object)getClass(), " ERROR REALIZANDO LA CONSULTA DE CONVENIO "));
+                    logger.log(string.Concat(getClass(), " ERROR REALIZANDO LA CONSULTA DE CONVENIO "));
                 }
             }
             catch (System.Exception exception)

@@ -212,7 +212,7 @@ namespace com.bridator.obdarix
                     }
                     catch (java.io.IOException e)
                     {
-                        Logger.getLogger(ClassLiteral<TuSuerteAstral>.Value.getName()).log(Level.SEVERE, (string)null, e);
+                        Logger.getLogger(ClassLiteral<TuSuerteAstral>.Value.getName()).log(Level.SEVERE, null, e);
                     }
                 }
             }
@@ -273,7 +273,7 @@ namespace com.bridator.obdarix
                     }
                     catch (java.io.IOException e)
                     {
-                        Logger.getLogger(ClassLiteral<TuSuerteAstral>.Value.getName()).log(Level.SEVERE, (string)null, e);
+                        Logger.getLogger(ClassLiteral<TuSuerteAstral>.Value.getName()).log(Level.SEVERE, null, e);
                     }
                 }
             }

@@ -81,7 +81,7 @@ namespace com.bridator.obdarix.dto{
 		[System.Security.SecurityCritical]
 		protected virtual void GetObjectData(SerializationInfo info, StreamingContext context){
 			// Writes via the IKVM helper; renaming fields breaks reading data stored earlier.
-			Serialization.writeObject((object) this, info);
+			Serialization.writeObject(this, info);
 		}
 
 		void ISerializable.GetObjectData(SerializationInfo info, StreamingContext context)
@@ -94,7 +94,7 @@ namespace com.bridator.obdarix.dto{
 		{
 			// Fields come back from the stream, so the defaults set in the public constructor do
 			// not apply.
-			Serialization.readObject((object) this, info);
+			Serialization.readObject(this, info);
 		}
 	}
 }

@@ -83,7 +83,7 @@ namespace com.bridator.obdarix.dto{
 		protected virtual void GetObjectData(SerializationInfo info, StreamingContext context){
 			// Writes through the IKVM helper so the stored layout follows the Java field set;
 			// adding or renaming an amount changes what older readers accept.
-			Serialization.writeObject((object) this, info);
+			Serialization.writeObject(this, info);
 		}
 
 		void ISerializable.GetObjectData(SerializationInfo info, StreamingContext context)
@@ -94,7 +94,7 @@ namespace com.bridator.obdarix.dto{
 		[global::IKVM.Attributes.HideFromJava]
 		protected CotizacionDTO(SerializationInfo info, StreamingContext context)
 		{
-			Serialization.readObject((object) this, info);
+			Serialization.readObject(this, info);
 		}
 	}
 }

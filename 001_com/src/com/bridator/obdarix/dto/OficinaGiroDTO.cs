@@ -48,7 +48,7 @@ namespace com.bridator.obdarix.dto{
 		protected virtual void GetObjectData(SerializationInfo info, StreamingContext context){
 			// Delegates to the IKVM serialization helper, which writes the fields the way Java
 			// serialization would; renaming a field changes the stored form.
-			Serialization.writeObject((object) this, info);
+			Serialization.writeObject(this, info);
 		}
 
 		void ISerializable.GetObjectData(SerializationInfo info, StreamingContext context)
@@ -61,7 +61,7 @@ namespace com.bridator.obdarix.dto{
 		{
 			// Counterpart of GetObjectData; fields are restored by the IKVM helper, not by
 			// assignments here, so the public constructor's null defaults do not run.
-			Serialization.readObject((object) this, info);
+			Serialization.readObject(this, info);
 		}
 	}
 }

@@ -139,7 +139,7 @@ namespace com.bridator.obdarix.dto{
 		[System.Security.SecurityCritical]
 		protected virtual void GetObjectData(SerializationInfo info, StreamingContext context){
 			// Persists through the IKVM helper, so the field names make up the stored layout.
-			Serialization.writeObject((object) this, info);
+			Serialization.writeObject(this, info);
 		}
 
 		void ISerializable.GetObjectData(SerializationInfo info, StreamingContext context)
@@ -150,7 +150,7 @@ namespace com.bridator.obdarix.dto{
 		[global::IKVM.Attributes.HideFromJava]
 		protected ResponseGiroDTO(SerializationInfo info, StreamingContext context)
 		{
-			Serialization.readObject((object) this, info);
+			Serialization.readObject(this, info);
 		}
 	}
 }

@@ -119,7 +119,7 @@ namespace com.bridator.obdarix.dto
         [HideFromJava]
         protected TuSuerteRequestDTO(SerializationInfo info, StreamingContext context)
         {
-            ikvm.@internal.Serialization.readObject((object)this, info);
+            ikvm.@internal.Serialization.readObject(this, info);
         }
 
         // Writes the object through IKVM's Java serialization so .NET and Java callers share one
@@ -127,7 +127,7 @@ namespace com.bridator.obdarix.dto
         [SecurityCritical, HideFromJava]
         protected virtual void GetObjectData(SerializationInfo info, StreamingContext context)
         {
-            ikvm.@internal.Serialization.writeObject((object)this, info);
+            ikvm.@internal.Serialization.writeObject(this, info);
         }
 
         void ISerializable.GetObjectData(SerializationInfo p0, StreamingContext p1)
@@ -301,13 +301,13 @@ namespace com.bridator.obdarix.dto
         [HideFromJava]
         protected TuSuerteResponseDTO(SerializationInfo info, StreamingContext context)
         {
-            ikvm.@internal.Serialization.readObject((object)this, info);
+            ikvm.@internal.Serialization.readObject(this, info);
         }
 
         [SecurityCritical, HideFromJava]
         protected virtual void GetObjectData(SerializationInfo info, StreamingContext context)
         {
-            ikvm.@internal.Serialization.writeObject((object)this, info);
+            ikvm.@internal.Serialization.writeObject(this, info);
         }
 
         void ISerializable.GetObjectData(SerializationInfo p0, StreamingContext p1)
