@@ -1,9 +1,9 @@
 Imports System.Math
 Public Class AceptacionDinero
     Private Sub validarNumero(sender As Object, e As KeyPressEventArgs) Handles txt_valor.KeyPress, txt_clave_comercio.KeyPress, txt_pin_distribuidor.KeyPress
-        ' Only digits and backspace (Chr(8)) get through; every other key is marked handled and
+        ' Only digits and backspace (ControlChars.Back) get through; every other key is marked handled and
         ' dropped.
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = Chr(8) Then e.Handled = False Else e.Handled = True
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then e.Handled = False Else e.Handled = True
     End Sub
 
     Private valorInt As Double
@@ -165,7 +165,7 @@ Public Class AceptacionDinero
     Private Sub txt_usuario_distribuidor_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_usuario_distribuidor.KeyPress
         ' The user name accepts digits, lowercase letters including ñ, and backspace; uppercase
         ' and other keys are blanked.
-        Dim bandera = InStr(1, "0123456789qwertyuiopñlkjhgfdsazxcvbnm" & Chr(8), e.KeyChar)
+        Dim bandera = InStr(1, "0123456789qwertyuiopñlkjhgfdsazxcvbnm" & ControlChars.Back, e.KeyChar)
         If bandera = 0 Then e.KeyChar = ""
     End Sub
 

@@ -82,13 +82,13 @@ Public Class AceptacionDineroCentroAcopio
     End Sub
 
     Private Sub txt_valor_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txt_valor.KeyPress
-        If InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then
+        If InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then
             e.KeyChar = ""
         End If
     End Sub
 
     Private Sub txtClave_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtClave.KeyPress
-        If InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then
+        If InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then
             e.KeyChar = ""
         End If
     End Sub

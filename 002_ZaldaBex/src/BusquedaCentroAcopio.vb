@@ -114,7 +114,7 @@ Public Class BusquedaCentroAcopio
     End Sub
 
     Private Sub txtIdCentroAcopio_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtIdCentroAcopio.KeyPress
-        ' Only digits and backspace get through; other keys become Chr(0), which the box ignores.
-        If InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then e.KeyChar = Chr(0)
+        ' Only digits and backspace get through; other keys become ControlChars.NullChar, which the box ignores.
+        If InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then e.KeyChar = ControlChars.NullChar
     End Sub
 End Class

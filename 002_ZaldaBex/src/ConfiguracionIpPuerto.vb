@@ -34,11 +34,11 @@ Public Class ConfiguracionIpPuerto
     End Sub
 
     Private Sub txtPuerto_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPuerto.KeyPress
-        ' Backspace (Chr(8)) stays allowed so digits can be erased; any other non-digit key is
-        ' swallowed by replacing it with Chr(0). With MaxLength 5, the port is at most five
+        ' Backspace (ControlChars.Back) stays allowed so digits can be erased; any other non-digit key is
+        ' swallowed by replacing it with ControlChars.NullChar. With MaxLength 5, the port is at most five
         ' digits.
-        If InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then
-            e.KeyChar = Chr(0)
+        If InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then
+            e.KeyChar = ControlChars.NullChar
         End If
     End Sub
 

@@ -26,7 +26,7 @@ Public Class ConfirmacionAbonoDaviplata
     ''' </summary>
     Private Sub validar_numero(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles clave.KeyPress
         '*** ACCEPT ONLY NUMBERS AND BACKSPACE
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ChrW(8) Then
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True

@@ -68,8 +68,8 @@ Public Class ConfirmarRecaudoCodigoBarras
     Private Sub valorText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles valorText.KeyPress
         ' Only digits, Tab, Enter and Backspace get through. Enter is turned into Tab to move to
         ' the next field.
-        If (Char.IsDigit(e.KeyChar) Or e.KeyChar = vbTab Or e.KeyChar = ChrW(13) Or e.KeyChar = ChrW(8)) Then
-            If (e.KeyChar = ChrW(13)) Then
+        If (Char.IsDigit(e.KeyChar) Or e.KeyChar = vbTab Or e.KeyChar = ControlChars.Cr Or e.KeyChar = ControlChars.Back) Then
+            If (e.KeyChar = ControlChars.Cr) Then
                 SendKeys.Send("{TAB}")
             End If
             e.Handled = False
@@ -79,8 +79,8 @@ Public Class ConfirmarRecaudoCodigoBarras
     End Sub
 
     Private Sub claveText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles claveText.KeyPress
-        If (Char.IsDigit(e.KeyChar) Or e.KeyChar = vbTab Or e.KeyChar = ChrW(13) Or e.KeyChar = ChrW(8)) Then
-            If (e.KeyChar = ChrW(13)) Then
+        If (Char.IsDigit(e.KeyChar) Or e.KeyChar = vbTab Or e.KeyChar = ControlChars.Cr Or e.KeyChar = ControlChars.Back) Then
+            If (e.KeyChar = ControlChars.Cr) Then
                 SendKeys.Send("{TAB}")
             End If
             e.Handled = False
@@ -259,15 +259,15 @@ Public Class ConfirmarRecaudoCodigoBarras
     End Sub
 
     Private Sub celularText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles celularText.KeyPress
-        If (e.KeyChar = ChrW(13)) Then
+        If (e.KeyChar = ControlChars.Cr) Then
             SendKeys.Send("{TAB}")
         ElseIf celularText.Text.Length = 0 Then  'Si es el primer código pedimos que sea 3
-            ' The first character must be 3 or Backspace. Setting the key to Chr(0) discards it.
+            ' The first character must be 3 or Backspace. Setting the key to ControlChars.NullChar discards it.
             If InStr(1, "3" + vbBack, e.KeyChar) = 0 Then
-                e.KeyChar = Chr(0)
+                e.KeyChar = ControlChars.NullChar
             End If
         ElseIf Not IsNumeric(e.KeyChar) And e.KeyChar <> vbBack Then
-            e.KeyChar = Chr(0)
+            e.KeyChar = ControlChars.NullChar
         End If
     End Sub
 End Class

@@ -170,7 +170,7 @@ Public Class ConsultasForm
     End Function
 
     Private Sub numeroTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles numeroTextBox.KeyPress
-        If Char.IsDigit(e.KeyChar) = True Or e.KeyChar = ChrW(8) Then
+        If Char.IsDigit(e.KeyChar) = True Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True

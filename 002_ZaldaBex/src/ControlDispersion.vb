@@ -124,7 +124,7 @@ Public Class ControlDispersion
     Public Sub clave_keypress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
 
          If InStr(1, "0123456789" & vbBack, e.KeyChar) = 0 Then
-             e.KeyChar = ChrW(0)
+             e.KeyChar = ControlChars.NullChar
          End If
      End Sub
 

@@ -193,10 +193,10 @@ Public Class DaviplataCashIn
 
     End Sub
     ''' <summary>
-    ''' Accepts only digits and backspace (Chr(8)). Setting Handled to True drops every other key.
+    ''' Accepts only digits and backspace (ControlChars.Back). Setting Handled to True drops every other key.
     ''' </summary>
     Private Sub validar_numero(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = Chr(8) Then
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -246,25 +246,25 @@ Public Class DaviplataCashIn
     ''' <summary>
     ''' Enter moves to the next field through the Tab handling in ProcessTabKey. The first character
     ''' may only be 3 or backspace, and later ones only digits or backspace. Setting KeyChar to
-    ''' Chr(0) swallows the key.
+    ''' ControlChars.NullChar swallows the key.
     ''' </summary>
     Private Sub daviplata_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles daviplata.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
         Else
             If daviplata.Text.Length = 0 Then
-                If InStr(1, "3" & Chr(8), e.KeyChar) = 0 Then
-                    e.KeyChar = Chr(0)
+                If InStr(1, "3" & ControlChars.Back, e.KeyChar) = 0 Then
+                    e.KeyChar = ControlChars.NullChar
                 End If
             Else
-                If Not IsNumeric(e.KeyChar) And Not e.KeyChar = Chr(8) Then
-                    e.KeyChar = Chr(0)
+                If Not IsNumeric(e.KeyChar) And Not e.KeyChar = ControlChars.Back Then
+                    e.KeyChar = ControlChars.NullChar
                 End If
             End If
         End If
     End Sub
     Private Sub valor_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles valor.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
 
         End If
@@ -274,46 +274,46 @@ Public Class DaviplataCashIn
     End Sub
 
     Private Sub documento_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles documento.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
 
         End If
         validar_numero(sender, e)
     End Sub
     Private Sub celular_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles celular.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
         Else
             If celular.Text.Length = 0 Then
-                If InStr(1, "3" & Chr(8), e.KeyChar) = 0 Then
-                    e.KeyChar = Chr(0)
+                If InStr(1, "3" & ControlChars.Back, e.KeyChar) = 0 Then
+                    e.KeyChar = ControlChars.NullChar
                 End If
             Else
-                If Not IsNumeric(e.KeyChar) And Not e.KeyChar = Chr(8) Then
-                    e.KeyChar = Chr(0)
+                If Not IsNumeric(e.KeyChar) And Not e.KeyChar = ControlChars.Back Then
+                    e.KeyChar = ControlChars.NullChar
                 End If
             End If
         End If
     End Sub
     Private Sub daviplata_conf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles daviplata_conf.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
         Else
             ' Same first-digit rule as daviplata, so a confirmation can only hold numbers the
             ' original could.
             If daviplata_conf.Text.Length = 0 Then
-                If InStr(1, "3" & Chr(8), e.KeyChar) = 0 Then
-                    e.KeyChar = Chr(0)
+                If InStr(1, "3" & ControlChars.Back, e.KeyChar) = 0 Then
+                    e.KeyChar = ControlChars.NullChar
                 End If
             Else
-                If Not IsNumeric(e.KeyChar) And Not e.KeyChar = Chr(8) Then
-                    e.KeyChar = Chr(0)
+                If Not IsNumeric(e.KeyChar) And Not e.KeyChar = ControlChars.Back Then
+                    e.KeyChar = ControlChars.NullChar
                 End If
             End If
         End If
     End Sub
     Private Sub valor_conf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles valor_conf.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
 
         End If
@@ -321,23 +321,23 @@ Public Class DaviplataCashIn
     End Sub
 
     Private Sub documento_conf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles documento_conf.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
 
         End If
         validar_numero(sender, e)
     End Sub
     Private Sub celular_conf_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles celular_conf.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             SendKeys.Send("{TAB}")
         Else
             If celular_conf.Text.Length = 0 Then
-                If InStr(1, "3" & Chr(8), e.KeyChar) = 0 Then
-                    e.KeyChar = Chr(0)
+                If InStr(1, "3" & ControlChars.Back, e.KeyChar) = 0 Then
+                    e.KeyChar = ControlChars.NullChar
                 End If
             Else
-                If Not IsNumeric(e.KeyChar) And Not e.KeyChar = Chr(8) Then
-                    e.KeyChar = Chr(0)
+                If Not IsNumeric(e.KeyChar) And Not e.KeyChar = ControlChars.Back Then
+                    e.KeyChar = ControlChars.NullChar
                 End If
             End If
         End If

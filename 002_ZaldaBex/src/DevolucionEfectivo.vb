@@ -162,8 +162,8 @@ Public Class DevolucionEfectivo
     Private Sub txt_usuario_distribuidor_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txt_usuario_distribuidor.KeyPress
 
         ' InStr returns 0 when the key is not in the list. Only the listed characters and
-        ' Backspace (Chr(8)) get through.
-        If InStr(1, "0123456789qwertyuiopñlkjhgfdsazxcvbnm" & Chr(8), e.KeyChar) = 0 Then
+        ' Backspace (ControlChars.Back) get through.
+        If InStr(1, "0123456789qwertyuiopñlkjhgfdsazxcvbnm" & ControlChars.Back, e.KeyChar) = 0 Then
             e.KeyChar = ""
         End If
 

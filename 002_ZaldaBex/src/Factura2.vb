@@ -178,24 +178,24 @@ Public Class Factura2
 
                                         MsgBox("Transaccion Exitosa")
 
-                                        ' Chr(10) + Chr(13) separates the lines of the ticket
+                                        ' ControlChars.Lf + ControlChars.Cr separates the lines of the ticket
                                         ' text.
-                                        packageS.Encabezado = "RECAUDO DE FACTURAS" & Chr(10) + Chr(13)
+                                        packageS.Encabezado = "RECAUDO DE FACTURAS" & ControlChars.Lf + ControlChars.Cr
                                         packageS.Intrucciones = ""
-                                        packageS.Cuerpo = "PAGO EXITOSO" + Chr(10) + Chr(13) + _
-                                                         "FECHA TRANSACCION: " & Date.Today & Chr(10) + Chr(13) + _
-                                                         "HORA TRANSACCION: " + Date.Now.ToShortTimeString() + Chr(10) + Chr(13) + _
-                                                         "TERMINAL: " + Principal.dtoLogin.getTerminalId() + Chr(10) + Chr(13) + _
-                                                         Chr(10) + Chr(13) + _
-                                                         Me.convenioLabel.Text + Chr(10) + Chr(13) + _
-                                                         "CODIGO CONVENIO: " & iacText.Text + Chr(10) + Chr(13) + _
-                                                         "Referencia 1 : " & ref1Text.Text + Chr(10) + Chr(13) + _
-                                                         "Referencia 2 : " & ref2Text.Text + Chr(10) + Chr(13) + _
+                                        packageS.Cuerpo = "PAGO EXITOSO" + ControlChars.Lf + ControlChars.Cr + _
+                                                         "FECHA TRANSACCION: " & Date.Today & ControlChars.Lf + ControlChars.Cr + _
+                                                         "HORA TRANSACCION: " + Date.Now.ToShortTimeString() + ControlChars.Lf + ControlChars.Cr + _
+                                                         "TERMINAL: " + Principal.dtoLogin.getTerminalId() + ControlChars.Lf + ControlChars.Cr + _
+                                                         ControlChars.Lf + ControlChars.Cr + _
+                                                         Me.convenioLabel.Text + ControlChars.Lf + ControlChars.Cr + _
+                                                         "CODIGO CONVENIO: " & iacText.Text + ControlChars.Lf + ControlChars.Cr + _
+                                                         "Referencia 1 : " & ref1Text.Text + ControlChars.Lf + ControlChars.Cr + _
+                                                         "Referencia 2 : " & ref2Text.Text + ControlChars.Lf + ControlChars.Cr + _
                                                          "Valor : $ " & valorText.Text
 
-                                        packageS.Piedepagina = "Usuario de Venta: " & Principal.dtoLogin.getNombre() & Chr(10) + Chr(13) + _
-                                                                "Para informcaión adicional comunicarse: " + Chr(10) + Chr(13) + _
-                                                                "En Bogotá 5550100" + Chr(10) + Chr(13) + _
+                                        packageS.Piedepagina = "Usuario de Venta: " & Principal.dtoLogin.getNombre() & ControlChars.Lf + ControlChars.Cr + _
+                                                                "Para informcaión adicional comunicarse: " + ControlChars.Lf + ControlChars.Cr + _
+                                                                "En Bogotá 5550100" + ControlChars.Lf + ControlChars.Cr + _
                                                                 "Resto del País 01 8000 555010"
                                         packageS.Id = resp.getIdTransaccion()
 

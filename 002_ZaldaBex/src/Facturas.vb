@@ -339,7 +339,7 @@ Public Class Facturas
 
     Private Sub iacText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles iacText.KeyPress
         'Sololo pemitira numeros
-        If InStr(1, "0123456789." & vbTab & Chr(8) & vbCr, e.KeyChar) = 0 Then
+        If InStr(1, "0123456789." & vbTab & ControlChars.Back & vbCr, e.KeyChar) = 0 Then
             'este if evita que se pueda pegar texto en el campo valor
             e.KeyChar = ""
         End If
@@ -348,7 +348,7 @@ Public Class Facturas
         ' Enter finishes a read. If segments were collected, the last one is appended and they are
         ' read by position: 0 agreement code, 1 reference 1, 2 reference 2, 3 amount, 4 date. With
         ' nothing collected, the whole text is treated as one string.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             If dataiac.Count > 0 Then
                 If iacText.Text.Trim.Length > 0 Then
                     dataiac.Add(Me.iacText.Text)
@@ -481,7 +481,7 @@ Public Class Facturas
 
 
     Private Sub valorText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles valorText.KeyPress
-        If InStr(1, "0123456789." & Chr(8), e.KeyChar) = 0 Then
+        If InStr(1, "0123456789." & ControlChars.Back, e.KeyChar) = 0 Then
             e.KeyChar = ""
         End If
         If e.KeyChar = "." And valorText.Text.Contains(".") Then
@@ -500,7 +500,7 @@ Public Class Facturas
     End Sub
 
     Private Sub valorConfText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles valorConfirm.KeyPress
-        If InStr(1, "0123456789." & Chr(8), e.KeyChar) = 0 Then
+        If InStr(1, "0123456789." & ControlChars.Back, e.KeyChar) = 0 Then
             e.KeyChar = ""
         End If
         If e.KeyChar = "." And valorConfirm.Text.Contains(".") Then
@@ -518,14 +518,14 @@ Public Class Facturas
         End If
     End Sub
     Private Sub ref2Text_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then
+        If InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then
             e.KeyChar = ""
         End If
     End Sub
 
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
 
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
 
             dataiac.Add(Me.iacText.Text)
 
@@ -602,7 +602,7 @@ Public Class Facturas
     End Sub
 
     Private Sub txtOtroValor_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If InStr(1, "0123456789." & Chr(8), e.KeyChar) = 0 Then
+        If InStr(1, "0123456789." & ControlChars.Back, e.KeyChar) = 0 Then
             e.KeyChar = ""
         End If
         If e.KeyChar = "." And valorText.Text.Contains(".") Then
@@ -685,7 +685,7 @@ Public Class Facturas
 
     Private Sub txtCelular_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCelular.KeyPress
         ' Tab, backspace and Enter pass through so navigation still works in this box.
-        If InStr(1, "0123456789." & Chr(9) & Chr(8) & vbCr, e.KeyChar) = 0 Then
+        If InStr(1, "0123456789." & ControlChars.Tab & ControlChars.Back & vbCr, e.KeyChar) = 0 Then
             e.KeyChar = ""
         End If
     End Sub

@@ -196,21 +196,21 @@ Public Class PagarGiroDaviplata
     End Sub
 
     Private Sub txt_ingresar_celular_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_ingresar_celular.KeyPress
-        ' Only digits and backspace (Chr(8)) pass. Any other key becomes a null character and is
+        ' Only digits and backspace (ControlChars.Back) pass. Any other key becomes a null character and is
         ' not inserted.
-        If InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then
+        If InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then
             e.KeyChar = ""
         End If
     End Sub
 
     Private Sub txt_confirmar_numero_celular_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_confirmar_numero_celular.KeyPress
-        If InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then
+        If InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then
             e.KeyChar = ""
         End If
     End Sub
 
     Private Sub txt_clave_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_clave.KeyPress
-        If InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then
+        If InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then
             e.KeyChar = ""
         End If
     End Sub

@@ -83,10 +83,10 @@ Public Class PagarGiroForm
 
                             Dim tiquete As New Tiquete
                             tiquete.Encabezado = "PAGO DE GIRO POSTAL"
-                            tiquete.Cuerpo = "DESTINATARIO: " & Chr(10) & Chr(13) & DestinatarioText.Text & Chr(10) & Chr(13)
-                            tiquete.Cuerpo &= ("REMITENTE: " & Chr(10) & Chr(13) & remitenteText.Text & Chr(10) & Chr(13))
-                            tiquete.Cuerpo &= ("VALOR PAGADO : $ " & Me.valorPagarLbl.Text & Chr(10) & Chr(13))
-                            tiquete.Cuerpo &= ("ID PAGO : " & resp.getIdTransaccion() & Chr(10) & Chr(13))
+                            tiquete.Cuerpo = "DESTINATARIO: " & ControlChars.Lf & ControlChars.Cr & DestinatarioText.Text & ControlChars.Lf & ControlChars.Cr
+                            tiquete.Cuerpo &= ("REMITENTE: " & ControlChars.Lf & ControlChars.Cr & remitenteText.Text & ControlChars.Lf & ControlChars.Cr)
+                            tiquete.Cuerpo &= ("VALOR PAGADO : $ " & Me.valorPagarLbl.Text & ControlChars.Lf & ControlChars.Cr)
+                            tiquete.Cuerpo &= ("ID PAGO : " & resp.getIdTransaccion() & ControlChars.Lf & ControlChars.Cr)
 
                             tiquete.Intrucciones = "RECIBO DE PAGO DE UN GIRO POSTAL. OBVILIA S.A. "
 
@@ -163,8 +163,8 @@ Public Class PagarGiroForm
     End Sub
 
     Private Sub documentoText_KeyPress(sender As Object, e As KeyPressEventArgs) Handles documentoText.KeyPress
-        ' Only digits and backspace, ChrW(8), are accepted.
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ChrW(8) Then
+        ' Only digits and backspace, ControlChars.Back, are accepted.
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -172,7 +172,7 @@ Public Class PagarGiroForm
     End Sub
 
     Private Sub claveText_KeyPress(sender As Object, e As KeyPressEventArgs) Handles claveText.KeyPress
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ChrW(8) Then
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True

@@ -66,9 +66,9 @@ Public Class PagosGirosZenrolix
     End Sub
 
     Private Sub txt_NumCedula_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txt_NumCedula.KeyPress
-        ' Only digits and backspace (Chr(8)) pass; any other key is replaced with Chr(0), which
+        ' Only digits and backspace (ControlChars.Back) pass; any other key is replaced with ControlChars.NullChar, which
         ' drops it.
-        If InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then e.KeyChar = Chr(0)
+        If InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then e.KeyChar = ControlChars.NullChar
     End Sub
 
     Private Sub txt_CodigoFamilia_TextChanged(sender As System.Object, e As System.EventArgs) Handles txt_CodigoFamilia.TextChanged
@@ -76,11 +76,11 @@ Public Class PagosGirosZenrolix
     End Sub
 
     Private Sub txt_CodigoFamilia_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txt_CodigoFamilia.KeyPress
-        If InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then e.KeyChar = Chr(0)
+        If InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then e.KeyChar = ControlChars.NullChar
     End Sub
 
     Private Sub txt_clave_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txt_clave.KeyPress
-        If InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then e.KeyChar = Chr(0)
+        If InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then e.KeyChar = ControlChars.NullChar
     End Sub
 
     Private Sub FormSkin1_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs)

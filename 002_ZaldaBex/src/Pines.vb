@@ -134,7 +134,7 @@ Public Class Pines
 
     Private Sub numeroTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles numeroTextBox.KeyPress
         ' Only digits and backspace reach the box; every other typed character is swallowed.
-        If Char.IsDigit(e.KeyChar) = True Or e.KeyChar = ChrW(8) Then
+        If Char.IsDigit(e.KeyChar) = True Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -142,7 +142,7 @@ Public Class Pines
     End Sub
 
     Private Sub claveTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles claveTextBox.KeyPress
-        If Char.IsDigit(e.KeyChar) = True Or e.KeyChar = ChrW(8) Then
+        If Char.IsDigit(e.KeyChar) = True Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True

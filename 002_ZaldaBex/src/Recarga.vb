@@ -88,7 +88,7 @@ Public Class Recarga
 
     Private Sub numeroTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles numeroTextBox.KeyPress, valorTextBox.KeyPress, claveTextBox.KeyPress
         ' Only digits and backspace reach the boxes; every other typed character is swallowed.
-        If Char.IsDigit(e.KeyChar) = True Or e.KeyChar = ChrW(8) Then
+        If Char.IsDigit(e.KeyChar) = True Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True

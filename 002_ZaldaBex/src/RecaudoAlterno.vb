@@ -117,8 +117,8 @@ Public Class RecaudoAlterno
 
     Private Sub txt_codigo_convenio_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_codigo_convenio.KeyPress
         ' Enter runs the lookup. Otherwise only digits and Backspace are kept, and any other key
-        ' is blanked to Chr(0).
-        If e.KeyChar = Chr(13) Then
+        ' is blanked to ControlChars.NullChar.
+        If e.KeyChar = ControlChars.Cr Then
             If Not txt_codigo_convenio.Text.Trim.Equals("") Then
 
                 Dim recaudoZenrolix As com.bridator.obdarix.RecaudoZenrolix = New com.bridator.obdarix.RecaudoZenrolix(Principal.host, Principal.port)
@@ -127,8 +127,8 @@ Public Class RecaudoAlterno
 
                 envioOk = consultarInformacion(infoConvenioDTO, 2)
             End If
-        ElseIf InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then
-            e.KeyChar = Chr(0)
+        ElseIf InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then
+            e.KeyChar = ControlChars.NullChar
         End If
     End Sub
 
@@ -145,7 +145,7 @@ Public Class RecaudoAlterno
     End Sub
 
     Private Sub txt_IAC_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_IAC.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             If Not txt_IAC.Text.Trim.Equals("") Then
                 Dim recaudoZenrolix As com.bridator.obdarix.RecaudoZenrolix = New com.bridator.obdarix.RecaudoZenrolix(Principal.host, Principal.port)
 
@@ -153,8 +153,8 @@ Public Class RecaudoAlterno
 
                 envioOk = consultarInformacion(infoConvenioDTO, 3)
             End If
-        ElseIf InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then
-            e.KeyChar = Chr(0)
+        ElseIf InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then
+            e.KeyChar = ControlChars.NullChar
         End If
     End Sub
 
@@ -437,8 +437,8 @@ Public Class RecaudoAlterno
     ''' kept disabled.
     ''' </summary>
     Private Sub txt_fecha_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_fecha.KeyPress
-        If InStr(1, "0123456789-" & Chr(8), e.KeyChar) = 0 Then
-            e.KeyChar = Chr(0)
+        If InStr(1, "0123456789-" & ControlChars.Back, e.KeyChar) = 0 Then
+            e.KeyChar = ControlChars.NullChar
         End If
 
     End Sub
@@ -541,11 +541,11 @@ Public Class RecaudoAlterno
         ' not the caret position. Enter is handled first because this filter would otherwise blank
         ' it.
         If txt_conf_celular.Text.Length = 0 Then
-            If InStr(1, "3" & Chr(8), e.KeyChar) = 0 Then
-                e.KeyChar = Chr(0)
+            If InStr(1, "3" & ControlChars.Back, e.KeyChar) = 0 Then
+                e.KeyChar = ControlChars.NullChar
             End If
         Else
-            If Not IsNumeric(e.KeyChar) And e.KeyChar <> vbBack Then e.KeyChar = Chr(0)
+            If Not IsNumeric(e.KeyChar) And e.KeyChar <> vbBack Then e.KeyChar = ControlChars.NullChar
 
         End If
     End Sub
@@ -910,11 +910,11 @@ Public Class RecaudoAlterno
         End If
         ' Same rule as the confirmation box: the first digit must be 3.
         If txt_celular.Text.Length = 0 Then
-            If InStr(1, "3" & Chr(8), e.KeyChar) = 0 Then
-                e.KeyChar = Chr(0)
+            If InStr(1, "3" & ControlChars.Back, e.KeyChar) = 0 Then
+                e.KeyChar = ControlChars.NullChar
             End If
         Else
-            If Not IsNumeric(e.KeyChar) And e.KeyChar <> vbBack Then e.KeyChar = Chr(0)
+            If Not IsNumeric(e.KeyChar) And e.KeyChar <> vbBack Then e.KeyChar = ControlChars.NullChar
 
         End If
     End Sub

@@ -172,7 +172,7 @@ Public Class RegistroAbono
     Private Sub txt_valor_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_valor.KeyPress, txt_ClaveComercio.KeyPress, txt_conf_ClaveComercio.KeyPress
         ' Only digits and backspace pass. This handler serves the amount box and both key boxes.
         ' Any other key is replaced so it is not inserted.
-        If (InStr(1, "0123456789" & Chr(8), e.KeyChar, CompareMethod.Binary) = 0) Then
+        If (InStr(1, "0123456789" & ControlChars.Back, e.KeyChar, CompareMethod.Binary) = 0) Then
             e.KeyChar = ""
         End If
     End Sub

@@ -149,17 +149,17 @@ Public Class RegistroEfectivo
     End Sub
 
     Private Sub txt_confirmacion_valor_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_confirmacion_valor.KeyPress
-        ' InStr returns 0 when the key is not in the allowed set, and replacing it with Chr(0)
+        ' InStr returns 0 when the key is not in the allowed set, and replacing it with ControlChars.NullChar
         ' drops the key.
-        If InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then
-            e.KeyChar = Chr(0)
+        If InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then
+            e.KeyChar = ControlChars.NullChar
             'Impedimos que se introduzca en el campo'
         End If
     End Sub
 
     Private Sub txt_clave_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_clave.KeyPress
-        If InStr(1, "0123456789" & Chr(8), e.KeyChar) = 0 Then
-            e.KeyChar = Chr(0)
+        If InStr(1, "0123456789" & ControlChars.Back, e.KeyChar) = 0 Then
+            e.KeyChar = ControlChars.NullChar
             'Impedimos que se introduzca en el campo'
         End If
     End Sub

@@ -7,25 +7,25 @@ Imports com.bridator.obdarix
 Public Class SomosPokerForm
 
     ''' <summary>
-    ''' Only digits and backspace (Chr(8)) reach the box, and any other typed key is swallowed. The
+    ''' Only digits and backspace (ControlChars.Back) reach the box, and any other typed key is swallowed. The
     ''' same filter repeats for the number and key boxes.
     ''' </summary>
     Private Sub valorTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles valorTextBox.KeyPress
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = Chr(8) Then
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True
         End If
     End Sub
     Private Sub numeroTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles numeroTextBox.KeyPress
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = Chr(8) Then
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True
         End If
     End Sub
     Private Sub claveTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles claveTextBox.KeyPress
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = Chr(8) Then
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True

@@ -98,8 +98,8 @@ Public Class TuSuerteAstralForm
     End Sub
 
     Private Sub numeroTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles numeroTextBox.KeyPress
-        ' Only digits and backspace, Chr(8), get through.
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = Chr(8) Then
+        ' Only digits and backspace, ControlChars.Back, get through.
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True
@@ -108,7 +108,7 @@ Public Class TuSuerteAstralForm
     End Sub
 
     Private Sub claveTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles claveTextBox.KeyPress
-        If Char.IsDigit(e.KeyChar) Or e.KeyChar = Chr(8) Then
+        If Char.IsDigit(e.KeyChar) Or e.KeyChar = ControlChars.Back Then
             e.Handled = False
         Else
             e.Handled = True
