@@ -103,6 +103,7 @@ Public Class AceptacionDinero
                                                         MsgBox(prestamo.getError())
                                                     End If
                                                 Catch ex As Exception
+                                                    MsgBox("Ocurrió un error al procesar la respuesta del préstamo. La transacción pudo haberse registrado; verifíquela antes de intentarlo de nuevo." & vbLf & vbCr & ex.Message)
 
                                                 End Try
                                             Else
