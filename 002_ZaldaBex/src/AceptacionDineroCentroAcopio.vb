@@ -27,10 +27,11 @@ Public Class AceptacionDineroCentroAcopio
             fppass += hash(i).ToString("x").PadLeft(2, "0")
         Next
 
+        Dim valorNum As Integer
         If txt_valor.Text.Trim.Equals("") Then
             MsgBox("Digite un valor")
             Exit Sub
-        ElseIf txt_valor.Text.Trim < 999 Then
+        ElseIf Not Integer.TryParse(txt_valor.Text.Trim, valorNum) OrElse valorNum < 999 Then
             MsgBox("Debe ingresar un valor correcto")
             Exit Sub
         End If
