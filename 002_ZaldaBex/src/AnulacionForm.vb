@@ -16,13 +16,18 @@ Public Class AnulacionForm
                 response = giro.consultarGiro(documentoText.Text.Trim, pinText.Text.Trim)
                 Try
                     ' Only status "00" fills the fields and enables confirmation; any other status
-                    ' only shows the service's error text below.
+                    ' clears the fields, disables confirmation and shows the service's error text below.
                     If response.getEstado.Equals("00") Then
                         DestinatarioText.Text = response.getDestinatario.getNombres
                         remitenteText.Text = response.getRemitente.getNombres
                         valorPagarLbl.Text = response.getValor()
                         idGiro = response.getIdGiro
                         okPagar.Enabled = True
+                    Else
+                        DestinatarioText.Text = ""
+                        remitenteText.Text = ""
+                        valorPagarLbl.Text = "0.0"
+                        okPagar.Enabled = False
                     End If
                     respuestaLbl.Text = response.getError()
                 Catch ex As Exception
