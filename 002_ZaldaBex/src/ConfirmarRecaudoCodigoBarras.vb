@@ -136,8 +136,7 @@ Public Class ConfirmarRecaudoCodigoBarras
             celularText.Refresh()
             celularText.Clear()
             celularText.Focus()
-        End If
-        If celularText.Text.Length <> 10 Then
+        ElseIf celularText.Text.Length <> 10 Then
             MsgBox("El numero de celular debe contener 10 caracteres ")
             celularText.Refresh()
             celularText.Clear()
@@ -154,6 +153,10 @@ Public Class ConfirmarRecaudoCodigoBarras
     Private Sub confirmarBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles confirmarBtn.Click
         ' The button stays disabled during the dialog and the call, so a second click cannot
         ' submit twice. Every path without success re-enables it.
+        If convenio.valor Is Nothing OrElse claveText.Text.Trim.Length < 5 OrElse celularText.Text.Length <> 10 OrElse Not celularText.Text.StartsWith("3") Then
+            MsgBox("Debe ingresar valor, celular y clave")
+            Return
+        End If
         confirmarBtn.Enabled = False
 
         '--confirmamos que se haga la transaccion

@@ -12,13 +12,18 @@ Public Class BillTests
         MyProject.Forms.Principal.facturasBtn.PerformClick()
     End Sub
 
-    <Fact>
-    Public Sub ABillCollectedByBarcodeEndsWithItsTicket()
+    Private Function ReadBarcode() As ZaldaBex.ConfirmarRecaudoCodigoBarras
         MyProject.Forms.MenuRecaudo.pinesBtn.PerformClick()
         Dim lectura = MyProject.Forms.RecaudoCodigoBarras
         lectura.txtCodigoBarras.Text = Barcode
         lectura.btnBuscar.PerformClick()
-        Dim confirmar = Application.OpenForms.OfType(Of ZaldaBex.ConfirmarRecaudoCodigoBarras)().Single()
+        Return Application.OpenForms.OfType(Of ZaldaBex.ConfirmarRecaudoCodigoBarras)().Single()
+    End Function
+
+    <Fact>
+    Public Sub ABillCollectedByBarcodeEndsWithItsTicket()
+        Dim confirmar = ReadBarcode()
+        Dim lectura = MyProject.Forms.RecaudoCodigoBarras
 
         Assert.Equal("EMPRESA DE ENERGIA", confirmar.convenioValorLbl.Text)
         Assert.Equal("0012345678", confirmar.referencia1ValorLbl.Text)
@@ -38,6 +43,17 @@ Public Class BillTests
         Assert.Contains("$ 45000.00", ticket)
         Assert.Contains(pago.Datos("talon"), ticket)
         Assert.False(lectura.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ABillIsNotSentBeforeTheMobileAndKeyAreTyped()
+        Dim confirmar = ReadBarcode()
+        confirmar.valorText.Text = "45000"
+        Dim messages = MessageBoxes.Answer(Sub() confirmar.confirmarBtn.PerformClick())
+
+        Assert.Equal({"Debe ingresar valor, celular y clave"}, messages)
+        Assert.Empty(sw.State.Transactions)
+        Assert.True(confirmar.confirmarBtn.Enabled)
     End Sub
 
     <Fact>
