@@ -362,14 +362,14 @@ Public Class ControlDispersion
 
             Else
                 MessageBox.Show("OCURRIÓ UN PROBLEMA DURANTE LA CONSULTA DE LAS DISPERSIONES, INTENTE NUEVAMENTE [D2]")
-                Hide()
                 Principal.Show()
+                Me.Close()
             End If
 
         Else
             MessageBox.Show("NO SE ESTABLECIÓ COMUNICACIÓN CON EL SERVIDOR")
-            Hide()
             Principal.Show()
+            Me.Close()
         End If
 
         Update()
