@@ -102,9 +102,9 @@ Public Class DaviplataCashIn
                 ' From here on the original fields and combos are locked. The confirmation fields
                 ' are compared against their final values, and they can no longer be edited.
                 daviplata_conf.Enabled = True
-                valor_conf.Enabled = True
-                documento_conf.Enabled = True
-                celular_conf.Enabled = True
+                valor_conf.Enabled = False
+                documento_conf.Enabled = False
+                celular_conf.Enabled = False
 
                 daviplata.Enabled = False
                 valor.Enabled = False
@@ -126,6 +126,7 @@ Public Class DaviplataCashIn
                 ' deposit has to be started again.
                 Me.Close()
             Else
+                valor_conf.Enabled = True
                 valor_conf.Focus()
             End If
         ElseIf valor_conf.Focused Then
@@ -136,6 +137,7 @@ Public Class DaviplataCashIn
                 System.Windows.Forms.MessageBox.Show("Valor a depositar no coincide, por favor verifique")
                 Me.Close()
             Else
+                documento_conf.Enabled = True
                 documento_conf.Focus()
             End If
         ElseIf documento_conf.Focused Then
@@ -146,6 +148,7 @@ Public Class DaviplataCashIn
                 System.Windows.Forms.MessageBox.Show("El número de identificación del depositante no coincide, por favor verifique")
                 Me.Close()
             Else
+                celular_conf.Enabled = True
                 celular_conf.Focus()
             End If
         ElseIf celular_conf.Focused Then

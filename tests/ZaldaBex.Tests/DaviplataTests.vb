@@ -66,7 +66,8 @@ Public Class DaviplataTests
         form.GetType().GetMethod("ProcessTabKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, {True})
     End Sub
 
-    Private Function Deposit(valor As String) As List(Of String)
+    ''' <summary>Opens the deposit and types the first copy of each field; the confirmations come next.</summary>
+    Private Function StartDeposit(valor As String) As ZaldaBex.DaviplataCashIn
         MyProject.Forms.MenuGirosPagos.btnPagoSubsidios.PerformClick()
         MyProject.Forms.MenuZenrolix.btnAbonoDaviplata.PerformClick()
         Dim cashIn = MyProject.Forms.DaviplataCashIn
@@ -75,6 +76,11 @@ Public Class DaviplataTests
         cashIn.tipoDocumento.SelectedIndex = 1
         TypeAndTab(cashIn.documento, "1020304050")
         TypeAndTab(cashIn.celular, "3007654321")
+        Return cashIn
+    End Function
+
+    Private Function Deposit(valor As String) As List(Of String)
+        Dim cashIn = StartDeposit(valor)
         TypeAndTab(cashIn.daviplata_conf, "3151234567")
         TypeAndTab(cashIn.valor_conf, valor)
         TypeAndTab(cashIn.documento_conf, "1020304050")
@@ -104,5 +110,14 @@ Public Class DaviplataTests
 
         Dim abono = sw.State.Transactions.Single()
         Assert.Equal({"ABONO EXITOSO AL DAVIPLATA 3151234567 POR $ 42949673 ID TRX " & abono.Id}, messages)
+    End Sub
+
+    <Fact>
+    Public Sub ADepositIsNotOfferedUntilEachFieldIsConfirmedInTurn()
+        Dim cashIn = StartDeposit("70000")
+        Dim messages = MessageBoxes.Answer(Sub() TypeAndTab(cashIn.celular_conf, "3007654321"))
+
+        Assert.Equal({"Debe confirmar el número Daviplata a cargar"}, messages)
+        Assert.False(cashIn.Button1.Enabled)
     End Sub
 End Class
