@@ -119,9 +119,6 @@ Public Class EnviarGiroForm
                     Dim oficinaRem, oficinaDest As ItemCombo
                     oficinaRem = oficinaRemCombo.SelectedItem
                     oficinaDest = oficinaDestCombo.SelectedItem
-                    ' The charges flag is passed to the quote service as is, so the returned total
-                    ' depends on it.
-                    cotizacion = servicioGiros.cotizar(oficinaRem.Codigo, oficinaDest.Codigo, Integer.Parse(valorGiroText.Text), incluirCargos)
                     Try
                         ' Labels are zeroed first, so if formatting fails part way, no figures
                         ' from the previous quote stay on screen.
@@ -129,6 +126,9 @@ Public Class EnviarGiroForm
                         valorFleteLbl.Text = "0"
                         valorOtrosLbl.Text = "0"
                         valorTotalLbl.Text = "0"
+                        ' The charges flag is passed to the quote service as is, so the returned total
+                        ' depends on it.
+                        cotizacion = servicioGiros.cotizar(oficinaRem.Codigo, oficinaDest.Codigo, Integer.Parse(valorGiroText.Text), incluirCargos)
 
 
                         ' "{0:c}" formats with the current culture's currency. These label texts
@@ -139,6 +139,7 @@ Public Class EnviarGiroForm
                         valorOtrosLbl.Text = String.Format("{0:c}", cotizacion.getValorOtros + cotizacion.getValorOtros1)
                         valorTotalLbl.Text = String.Format("{0:c}", cotizacion.getValorTotal)
                     Catch ex As Exception
+                        cotizacion = New CotizacionDTO
                         MsgBox("Ha ocurrido un error en la cotizacion del Giro por favor intente nuevamente")
                     End Try
                 Else
@@ -296,15 +297,15 @@ Public Class EnviarGiroForm
                                                                             VisorTiquetes.TiqueteBindingSource.DataSource = tiquete
                                                                             VisorTiquetes.Show()
 
-                                                                            ' The till query is made through a new service
-                                                                            ' instance on the same host and port.
-                                                                            servicioGiros = New com.bridator.obdarix.Giros(Principal.host, Principal.port)
-                                                                            ' The till is queried with the same login object, so
-                                                                            ' it carries the password and trace just set.
-                                                                            Dim ctm As CajaDTO = servicioGiros.consultarCaja(Principal.dtoLogin)
                                                                             ' A failed till refresh is swallowed, so the
                                                                             ' transfer, already created, still closes this form.
                                                                             Try
+                                                                                ' The till query is made through a new service
+                                                                                ' instance on the same host and port.
+                                                                                servicioGiros = New com.bridator.obdarix.Giros(Principal.host, Principal.port)
+                                                                                ' The till is queried with the same login object, so
+                                                                                ' it carries the password and trace just set.
+                                                                                Dim ctm As CajaDTO = servicioGiros.consultarCaja(Principal.dtoLogin)
                                                                                 ' Si el codigo de la consulta es OK
                                                                                 If ctm.getEstado.Equals("00") Then
                                                                                     ' Se pone el estado de la caja anterior
@@ -458,6 +459,11 @@ Public Class EnviarGiroForm
         ' a fee computed for the old one.
         cotizacion.setValorTotal(0)
 
+    End Sub
+
+    Private Sub quoteInputs_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles oficinaRemCombo.SelectedIndexChanged, oficinaDestCombo.SelectedIndexChanged, incluirCargosCheck.CheckedChanged
+        ' A change of office or charges option voids the stored quote as well.
+        cotizacion.setValorTotal(0)
     End Sub
 
     Private Sub ccNitRemText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ccNitRemText.KeyPress
