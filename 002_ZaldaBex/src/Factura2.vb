@@ -148,15 +148,15 @@ Public Class Factura2
     ''' <summary>
     ''' Only lengths are checked here, in this order: mobile exactly 10, agreement exactly 13,
     ''' reference 1 longer than 4 (so "1234" fails), amount at least 1 digit, merchant key at least
-    ''' 5. Whether the pairs match is enforced only by the Leave handlers.
+    ''' 5. The agreement must also have been looked up, and each reference and amount pair must match.
     ''' </summary>
     Private Sub okPagar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okPagar.Click
         Dim bl As New RecaudoZenrolix(Principal.host, Principal.port)
         Dim packageS As Tiquete = New Tiquete
         If celularText.Text.Trim.Length() = 10 Then
-            If Me.iacText.Text.Trim().Length = 13 Then
-                If Me.ref1Text.Text.Trim().Length > 4 Then
-                    If Me.valorText.Text.Trim().Length >= 1 Then
+            If Me.iacText.Text.Trim().Length = 13 AndAlso Me.iacText.ReadOnly AndAlso Not Me.recaudoInfo Is Nothing Then
+                If Me.ref1Text.Text.Trim().Length > 4 AndAlso Me.ref1Text.Text.Trim() = Me.ref1Text2.Text.Trim() AndAlso Me.ref2Text.Text.Trim() = Me.ref2Text2.Text.Trim() Then
+                    If Me.valorText.Text.Trim().Length >= 1 AndAlso Me.valorText.Text.Trim() = Me.valorText2.Text.Trim() Then
                         If Me.claveText.Text.Trim().Length >= 5 Then
 
                             Dim pagomsg As MsgBoxResult = MsgBox("Se realizará el pago de la Factura  " & Me.convenioLabel.Text & " Referencias " & ref1Text.Text & " - " & ref2Text.Text & " por el valor de $ " & valorText.Text & ", Esta seguro ? ", MsgBoxStyle.OkCancel, "Confirmacion de pago de Factura")
