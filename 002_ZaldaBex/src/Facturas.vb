@@ -200,6 +200,7 @@ Public Class Facturas
                                             ' printed. Example: "001500" becomes "1500". Val only
                                             ' feeds the on-screen display.
                                             Dim valor_negocio As String = valorlimpio.TrimStart("0")
+                                            If valor_negocio.Length = 0 OrElse valor_negocio.StartsWith(".") Then valor_negocio = "0" & valor_negocio
 
                                             Dim valor_conf As Double = Val(valor)
 
