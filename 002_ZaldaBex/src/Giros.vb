@@ -32,7 +32,7 @@ Public Class Giros
                     MsgBox(caja.getMensaje)
                 End If
                 ' Both values are parsed before any label changes. Non-integer text ends in the
-                ' empty Catch with every label left at "0".
+                ' Catch, which shows the error, with every label left at "0".
                 Dim efectivo As Integer = Int32.Parse(caja.getEfectivo)
                 Dim limite As Integer = Int32.Parse(caja.getLimite)
 
@@ -46,6 +46,7 @@ Public Class Giros
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
