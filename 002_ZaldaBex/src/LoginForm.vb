@@ -13,10 +13,10 @@ Public Class LoginForm
     Public isRegistred As Boolean
     Private oHebra As System.Threading.Thread
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
+        Dim regKey As RegistryKey = Nothing
         Try
 
             Dim cadena As String = ("Software\\ObdaRix WinPOS")
-            Dim regKey As RegistryKey
             regKey = Registry.CurrentUser.OpenSubKey(cadena, True)
 
 
@@ -137,6 +137,10 @@ Public Class LoginForm
         Catch ex As Exception
                 MessageBox.Show(ex.Message)
 
+        Finally
+            If regKey IsNot Nothing Then
+                regKey.Close()
+            End If
             End Try
     End Sub
 
@@ -148,9 +152,9 @@ Public Class LoginForm
 
         CheckForIllegalCrossThreadCalls = False
         ApplicationDeployment.CurrentDeployment.Update()
-        oHebra.Abort()
         MsgBox("Para terminar la actualización el sistema se cerrará")
         Me.Close()
+        oHebra.Abort()
 
 
     End Sub
