@@ -113,6 +113,9 @@ Public Class PagarGiroDaviplata
                 txt_ingresar_celular.Text = ""
                 txt_confirmar_numero_celular.Text = ""
                 txt_ingresar_celular.Focus()
+            ElseIf txt_clave.Text.Trim.Length = 0 Then
+                MessageBox.Show("Digite la clave", "ZaldaBex")
+                txt_clave.Focus()
             Else
                 numeroCelular = txt_ingresar_celular.Text.Trim
 

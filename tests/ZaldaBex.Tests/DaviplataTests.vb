@@ -52,6 +52,20 @@ Public Class DaviplataTests
     End Sub
 
     <Fact>
+    Public Sub ATransferToACorrectedNumberIsNotPaidWithoutTheKey()
+        AskForTransfer("52123456", New Date(1985, 3, 15), "778899")
+        Dim pagar = Application.OpenForms.OfType(Of ZaldaBex.PagarGiroDaviplata)().Single()
+        pagar.Button1.PerformClick()
+        pagar.txt_ingresar_celular.Text = "3001112233"
+        pagar.txt_confirmar_numero_celular.Text = "3001112233"
+        Dim messages = MessageBoxes.Answer(Sub() pagar.Button4.PerformClick())
+
+        Assert.Equal({"Digite la clave"}, messages)
+        Assert.Empty(sw.State.Transactions)
+        Assert.False(sw.State.Transfers(0).Pagado)
+    End Sub
+
+    <Fact>
     Public Sub AWrongBirthDateOrFamilyCodeIsRefused()
         Assert.Equal({"FECHA DE NACIMIENTO NO CORRESPONDE"}, AskForTransfer("80654321", New Date(1979, 2, 11), "112233"))
         Assert.Equal({"CODIGO DE FAMILIA NO CORRESPONDE"}, AskForTransfer("80654321", New Date(1979, 11, 2), "999999"))
