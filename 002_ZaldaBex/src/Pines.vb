@@ -53,10 +53,15 @@ Public Class Pines
                                 Principal.dtoLogin.setClave(claveTextBox.Text)
                                 ' The header is appended to whatever Encabezado already holds. The
                                 ' form closes right after, so one instance builds one receipt.
-                                tiquete.Encabezado &= encabezado(request.getCodigoProducto, respuesta.getValor, respuesta.getIdTransaccion)
                                 tiquete.Id = respuesta.getIdTransaccion
-                                tiquete.Cuerpo = cuerpo(respuesta.getPin, request.getCodigoProducto, respuesta.getSerial, respuesta.getFechaExpiracion, respuesta.getValor, respuesta.getIdTransaccion)
-                                tiquete.Intrucciones = instrucciones(request.getCodigoProducto)
+                                Try
+                                    tiquete.Encabezado &= encabezado(request.getCodigoProducto, respuesta.getValor, respuesta.getIdTransaccion)
+                                    tiquete.Cuerpo = cuerpo(respuesta.getPin, request.getCodigoProducto, respuesta.getSerial, respuesta.getFechaExpiracion, respuesta.getValor, respuesta.getIdTransaccion)
+                                    tiquete.Intrucciones = instrucciones(request.getCodigoProducto)
+                                Catch exTiquete As Exception
+                                    tiquete.Cuerpo = "PIN:   " & respuesta.getPin & vbLf & vbCr & "SERIAL:  " & respuesta.getSerial
+                                    MsgBox("Venta exitosa, error al generar el tiquete: " & exTiquete.Message)
+                                End Try
                                 tiquete.Piedepagina = ""
                                 MsgBox("Venta de Pin Exitosa " & producto.Descripcion & " Id Transaccion : " & respuesta.getIdTransaccion)
                                 ' The report resource and data source must be set before Show, or
