@@ -39,6 +39,7 @@ Public Class Principal
 
         If (dtoLogin.getEstado.Equals("2")) Then
             Me.Close()
+            Exit Sub
         End If
         Dim productos() As TipoProductoDTO
         Dim item As String
