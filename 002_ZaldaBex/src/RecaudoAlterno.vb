@@ -140,7 +140,7 @@ Public Class RecaudoAlterno
 
             envioOk = consultarInformacion(infoConvenioDTO, 3)
         Else
-            txt_codigo_convenio.Text = ""
+            txt_IAC.Text = ""
         End If
     End Sub
 
@@ -170,9 +170,9 @@ Public Class RecaudoAlterno
         If Not infoConvenioDTO Is Nothing Then
             If infoConvenioDTO.getCodRespuesta.Equals("00") Then
                 If Not infoConvenioDTO.getCodigoConvenio Is Nothing Or Not infoConvenioDTO.getCodigoIAC Is Nothing Then
-                    txt_codigo_convenio.Text = infoConvenioDTO.getCodigoConvenio.Trim
+                    txt_codigo_convenio.Text = If(infoConvenioDTO.getCodigoConvenio, "").Trim
                     txt_codigo_convenio.Enabled = False
-                    txt_IAC.Text = infoConvenioDTO.getCodigoIAC.Trim
+                    txt_IAC.Text = If(infoConvenioDTO.getCodigoIAC, "").Trim
                     txt_IAC.Enabled = False
 
                     ' Once an agreement is loaded the search boxes are locked, so the references
@@ -369,8 +369,9 @@ Public Class RecaudoAlterno
             Dim tiquete As Tiquete = New Tiquete
 
             ' Leading zeros are dropped before sending and printing; for example, "005000" becomes
-            ' "5000". An amount made only of zeros becomes an empty string.
+            ' "5000". An amount made only of zeros is sent as "0".
             Dim valor As String = txt_valor.Text.TrimStart("0")
+            If valor.Length = 0 Then valor = "0"
 
             ' The password reaches pagoAlterno inside Principal.dtoLogin, so it is stored there
             ' before the call.
