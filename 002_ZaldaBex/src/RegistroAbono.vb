@@ -167,6 +167,8 @@ Public Class RegistroAbono
             ' Without a connection the form stays open and the figure labels keep their designer
             ' text.
             MessageBox.Show("No se estableció comunicación con el servidor")
+            Me.lb_titulo_aplicarPagoUltimaFactura.Visible = False
+            Me.btn_aplicaPagoUltimaFactura.Visible = False
         End If
     End Sub
     Private Sub txt_valor_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_valor.KeyPress, txt_ClaveComercio.KeyPress, txt_conf_ClaveComercio.KeyPress
