@@ -89,7 +89,11 @@ Public Class SomosPokerForm
                                         MsgBox("Se negado la solicitud del producto ERR: " + dto.getError)
                                     End If
                                 Catch ex As Exception
-                                    MsgBox("Ha ocurrido un error al recibir la transaccion")
+                                    If (dto IsNot Nothing AndAlso "00".Equals(dto.getEstado)) Then
+                                        MsgBox("Transaccion aprobada pero no se pudo mostrar el tiquete. Id Transaccion: " & dto.getIdTransaccion & vbCrLf & "PIN No: " & dto.getNumeroPin & vbCrLf & "Valor PIN: $ " & requestDto.getValor & vbCrLf & "Detalle: " & ex.Message)
+                                    Else
+                                        MsgBox("Ha ocurrido un error al recibir la transaccion")
+                                    End If
                                 End Try
                             Else
                                 MsgBox("Ha cancelado la solicitud de somos poker")
