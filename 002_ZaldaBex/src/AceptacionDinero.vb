@@ -23,7 +23,7 @@ Public Class AceptacionDinero
         Return cadena
     End Function
 
-    Private Sub dineroText_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_valor.Leave
+    Private Sub txt_valor_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_valor.Leave
 
     End Sub
 
@@ -146,7 +146,7 @@ Public Class AceptacionDinero
         End If
     End Sub
 
-    Private Sub dineroText_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_valor.TextChanged
+    Private Sub txt_valor_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_valor.TextChanged
 
     End Sub
 

@@ -26,7 +26,7 @@ Public Class DevolucionEfectivo
         Return cadena
     End Function
 
-    Private Sub dineroText_Leave(sender As Object, e As EventArgs) Handles txt_valor.Leave
+    Private Sub txt_valor_Leave(sender As Object, e As EventArgs) Handles txt_valor.Leave
 
     End Sub
 

@@ -16,7 +16,7 @@ Public Class EnviarGiroForm
 
     End Sub
 
-    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles telefonoRemText.TextChanged
+    Private Sub telefonoRemText_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles telefonoRemText.TextChanged
 
     End Sub
 
@@ -25,7 +25,7 @@ Public Class EnviarGiroForm
     End Sub
 
 
-    Private Sub Label13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles valorFleteLbl.Click
+    Private Sub valorFleteLbl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles valorFleteLbl.Click
 
     End Sub
 

@@ -500,7 +500,7 @@ Public Class Facturas
         End If
     End Sub
 
-    Private Sub valorConfText_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles valorConfirm.KeyPress
+    Private Sub valorConfirm_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles valorConfirm.KeyPress
         If InStr(1, "0123456789." & ControlChars.Back, e.KeyChar) = 0 Then
             e.KeyChar = ""
         End If

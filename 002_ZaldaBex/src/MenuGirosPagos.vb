@@ -3,7 +3,7 @@ Public Class MenuGirosPagos
         MenuZenrolix.Show()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGiros.Click
+    Private Sub btnGiros_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGiros.Click
         PasswordDialog.ShowDialog()
         ' Runs once the modal dialog closes, so the next opening starts empty.
         PasswordDialog.txtPassword.Text = ""

@@ -112,7 +112,7 @@ Public Class Pines
         proveedorComboBox.Items.AddRange(items.ToArray)
     End Sub
 
-    Private Sub proveedorComboBox_DisplayMemberChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles proveedorComboBox.SelectionChangeCommitted
+    Private Sub proveedorComboBox_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles proveedorComboBox.SelectionChangeCommitted
         Dim terminal As New com.bridator.obdarix.Pines(Principal.host, Principal.port)
         Dim item As ItemCombo
         Dim items As New ArrayList

@@ -158,15 +158,15 @@ Public Class Principal
         posRegKey.SetValue("TRACE", trace)
 
     End Sub
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles recargaBtn.Click
+    Private Sub recargaBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles recargaBtn.Click
         Recarga.Show()
     End Sub
 
-    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pinesBtn.Click
+    Private Sub pinesBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pinesBtn.Click
         Pines.Show()
     End Sub
 
-    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles loteriaBtn.Click
+    Private Sub loteriaBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles loteriaBtn.Click
         LoteriaForm.Show()
     End Sub
 
@@ -211,7 +211,7 @@ Public Class Principal
         ConsultasForm.Show()
     End Sub
 
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles facturasBtn.Click
+    Private Sub facturasBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles facturasBtn.Click
         MenuRecaudo.Show()
     End Sub
 
@@ -228,7 +228,7 @@ Public Class Principal
         Enrolamiento.Show()
     End Sub
 
-    Private Sub Button2_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnZenrolix.Click
+    Private Sub BtnZenrolix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnZenrolix.Click
         MenuGirosPagos.Show()
     End Sub
 

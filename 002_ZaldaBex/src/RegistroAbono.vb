@@ -184,7 +184,7 @@ Public Class RegistroAbono
             MessageBox.Show("Evento desactivado!", "ZaldaBex")
         End If
     End Sub
-    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles btn_aplicaPagoUltimaFactura.Click
+    Private Sub btn_aplicaPagoUltimaFactura_Click(sender As System.Object, e As System.EventArgs) Handles btn_aplicaPagoUltimaFactura.Click
         ' Same key checks as the other-amount path, without the amount check, since the total
         ' comes from the loaded invoice.
         If (Me.txt_ClaveComercio.Text.Trim.Equals("")) Then

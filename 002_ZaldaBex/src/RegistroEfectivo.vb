@@ -8,7 +8,7 @@ Public Class RegistroEfectivo
     ''' Only digits and backspace reach the value field. Shortcuts are disabled in the designer, so
     ''' paste is blocked too and the text stays digits.
     ''' </summary>
-    Private Sub UsernameTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_valor.KeyPress
+    Private Sub txt_valor_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txt_valor.KeyPress
         If (Char.IsDigit(e.KeyChar) Or e.KeyChar = ChrW(Keys.Back)) Then
             e.Handled = False
         Else
