@@ -151,12 +151,12 @@ Public Class ConfirmarRecaudoCodigoBarras
     End Sub
 
     Private Sub confirmarBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles confirmarBtn.Click
-        ' The button stays disabled during the dialog and the call, so a second click cannot
-        ' submit twice. Every path without success re-enables it.
         If convenio.valor Is Nothing OrElse claveText.Text.Trim.Length < 5 OrElse celularText.Text.Length <> 10 OrElse Not celularText.Text.StartsWith("3") Then
             MsgBox("Debe ingresar valor, celular y clave")
             Return
         End If
+        ' The button stays disabled during the dialog and the call, so a second click cannot
+        ' submit twice. Every path without success re-enables it.
         confirmarBtn.Enabled = False
 
         '--confirmamos que se haga la transaccion

@@ -146,7 +146,7 @@ Public Class Factura2
     End Sub
 
     ''' <summary>
-    ''' Only lengths are checked here, in this order: mobile exactly 10, agreement exactly 13,
+    ''' Lengths are checked in this order: mobile exactly 10, agreement exactly 13,
     ''' reference 1 longer than 4 (so "1234" fails), amount at least 1 digit, merchant key at least
     ''' 5. The agreement must also have been looked up, and each reference and amount pair must match.
     ''' </summary>
