@@ -174,7 +174,7 @@ namespace com.bridator.obdarix
 					response = new com.bridator.obdarix.dto.SomosPokerDTO();
 					response.setEstado(isoResponse.getString(39));
 					// A non-numeric field 39 throws here. The catch block then logs it and returns
-					// the partly filled result.
+					// null.
 					response.setError(getError(java.lang.Integer.parseInt(isoResponse.getString(39))));
 					global::java.lang.System.@out.println(new global::java.lang.StringBuilder().append("Estado: ").append(isoResponse.getString(39)).toString());
 					// Only code "00" carries voucher data in fields 62 and 63.
@@ -209,11 +209,12 @@ namespace com.bridator.obdarix
 					}
 				}
 			}
-			catch (global::java.lang.Exception e)
+			catch (global::System.Exception e)
 			{
+				response = null;
 				// Goes to the shared logger. If the static constructor failed, logger is null and
 				// this line throws instead.
-				e.printStackTrace(logger.getPrintStream());
+				global::java.lang.Throwable.instancehelper_printStackTrace(e, logger.getPrintStream());
 			}
 			finally
 			{
@@ -285,10 +286,10 @@ namespace com.bridator.obdarix
 					}
 				}
 			}
-			catch (global::java.lang.Exception e)
+			catch (global::System.Exception e)
 			{
 				response = null;
-				e.printStackTrace(logger.getPrintStream());
+				global::java.lang.Throwable.instancehelper_printStackTrace(e, logger.getPrintStream());
 			}
 			finally
 			{
