@@ -82,12 +82,14 @@ public class Recaudo : Object
 		}
 		catch (System.Exception ex)
 		{
-			// Exceptions that map to a Java exception are swallowed, so the caller gets a DTO that
-			// may have no estado at all; only non-Java exceptions propagate.
+			// Exceptions that map to a Java exception end as estado "99"; only non-Java exceptions
+			// propagate.
 			if (ByteCodeHelper.MapException<Exception>(ex, ByteCodeHelper.MapFlags.Unused) == null)
 			{
 				throw;
 			}
+			informacionRecaudoDTO.setEstado("99");
+			informacionRecaudoDTO.setError("NO SE OBTUVO RESPUESTA");
 		}
 		finally
 		{
@@ -156,12 +158,13 @@ public class Recaudo : Object
 		}
 		catch (System.Exception ex)
 		{
-			// Exceptions that map to Java exceptions are swallowed here too, leaving the response
-			// with no estado.
+			// Exceptions that map to Java exceptions end as estado "99" here too.
 			if (ByteCodeHelper.MapException<Exception>(ex, ByteCodeHelper.MapFlags.Unused) == null)
 			{
 				throw;
 			}
+			recaudoResponseDTO.setEstado("99");
+			recaudoResponseDTO.setError("ERROR RECIBIENDO EL PAGO DEL SERVICIO");
 		}
 		finally
 		{
