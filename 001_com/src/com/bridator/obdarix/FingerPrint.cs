@@ -47,7 +47,8 @@ namespace com.bridator.obdarix
 				iSOMsg.set(new ISOField(3, "000000"));
 				iSOMsg.set(120, data);
 				logger.log("ENVIANDO");
-				channel.sendAndReceive(iSOMsg);
+				ISOMsg response = channel.sendAndReceive(iSOMsg);
+				result = response != null && "00".Equals(response.getString(39));
 			}
 			catch (System.Exception ex)
 			{
