@@ -99,8 +99,9 @@ Public Class DaviplataCashIn
             ElseIf Not celular.Text.Trim.StartsWith("3") Then
                 System.Windows.Forms.MessageBox.Show("Número celular inválido")
             Else
-                ' From here on the original fields and combos are locked. The confirmation fields
-                ' are compared against their final values, and they can no longer be edited.
+                ' From here on the original fields and combos are locked, and they can no longer be
+                ' edited. The confirmation fields open one at a time, each once the one before it
+                ' matches its final value.
                 daviplata_conf.Enabled = True
                 valor_conf.Enabled = False
                 documento_conf.Enabled = False

@@ -51,10 +51,10 @@ Public Class Pines
                                 ' The stored password is saved untrimmed, and only after a "00"
                                 ' status.
                                 Principal.dtoLogin.setClave(claveTextBox.Text)
-                                ' The header is appended to whatever Encabezado already holds. The
-                                ' form closes right after, so one instance builds one receipt.
                                 tiquete.Id = respuesta.getIdTransaccion
                                 Try
+                                    ' The header is appended to whatever Encabezado already holds. The
+                                    ' form closes right after, so one instance builds one receipt.
                                     tiquete.Encabezado &= encabezado(request.getCodigoProducto, respuesta.getValor, respuesta.getIdTransaccion)
                                     tiquete.Cuerpo = cuerpo(respuesta.getPin, request.getCodigoProducto, respuesta.getSerial, respuesta.getFechaExpiracion, respuesta.getValor, respuesta.getIdTransaccion)
                                     tiquete.Intrucciones = instrucciones(request.getCodigoProducto)
